@@ -1,0 +1,10 @@
+namespace DBE
+{
+    /// <summary>
+    /// Accepts any number of string arguments, including none.
+    /// </summary>
+    public interface IPassArg
+    {
+        void PassArg(params string[] list);
+    }
+}

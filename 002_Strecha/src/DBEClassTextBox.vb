@@ -1,0 +1,29 @@
+Option Strict Off
+
+Public Class DBEClassTextBox
+    Inherits DBE.ClassTextBox
+
+    Public Sub New()
+
+    End Sub
+    Private Sub txtChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
+        Select Case Me._EntryType
+            Case enEntryType.Number
+                ' Assigning Text raises TextChanged again when the value differs, so the
+                ' conversion must leave already converted text unchanged.
+                sender.text = MyMath.CarkaToDot(sender.text)
+        End Select
+    End Sub
+    Private Sub keyEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        Select Case Me._EntryType
+            Case enEntryType.Number
+                If e.KeyChar.ToString = "." Or e.KeyChar.ToString = "," Then
+                    ' Both the period and the comma keys enter the current culture's decimal
+                    ' separator.
+                    e.KeyChar = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+                End If
+        End Select
+    End Sub
+
+
+End Class

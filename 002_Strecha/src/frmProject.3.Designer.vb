@@ -1,0 +1,49 @@
+Partial Class frmProject
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtEkoZivotnost As Strecha.DBEClassTextBox
+    Friend WithEvents gbTepZtraty As System.Windows.Forms.GroupBox
+    Friend WithEvents gbEkonPosouzeni As System.Windows.Forms.GroupBox
+    Friend WithEvents lblT_ext As System.Windows.Forms.Label
+    Friend WithEvents lblTIntVzduch As System.Windows.Forms.Label
+    Friend WithEvents txtEkot_DelkaOtop As Strecha.DBEClassTextBox
+    Friend WithEvents txtEko_Investice As Strecha.DBEClassTextBox
+    Friend WithEvents txtEko_Diskont As Strecha.DBEClassTextBox
+    Friend WithEvents txtEkot_Ext As Strecha.DBEClassTextBox
+    Friend WithEvents txtEkot_Int As Strecha.DBEClassTextBox
+    Friend WithEvents lblOtopObd As System.Windows.Forms.Label
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem3 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As MenuItem
+    Friend WithEvents mnuVypocti As System.Windows.Forms.MenuItem
+    Friend WithEvents mnupreCalc As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuExportExcel As MenuItem
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents TimerProgressBar As System.Windows.Forms.Timer
+    Friend WithEvents TimerEkonomika As System.Windows.Forms.Timer
+    Friend WithEvents TimerAnimace As System.Windows.Forms.Timer
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents statusbar1 As System.Windows.Forms.StatusBar
+    Friend WithEvents panel1 As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents panel2 As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents grd As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UcKlima1 As Strecha.ucKlima
+    Friend WithEvents frmKlimaLokalita1 As Strecha.frmKlimaLokalita
+    Friend WithEvents frmIzotermy As Strecha.frmIzotermy
+    Friend WithEvents frmKlimaVenkovni1 As Strecha.frmKlimaVenkovni
+    Friend WithEvents frmKlimaVnitrni1 As Strecha.frmKlimaVnitrni
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControlGraf As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageGrafRezy As System.Windows.Forms.TabPage
+    Friend WithEvents btnProchazetVlhkost As System.Windows.Forms.RadioButton
+    Friend WithEvents btnProchazetTlak As System.Windows.Forms.RadioButton
+    Friend WithEvents btnProchazetTeplotu As System.Windows.Forms.RadioButton
+    Friend WithEvents btnDalsiMesic As System.Windows.Forms.Button
+    Friend WithEvents btnMinulyMesic As System.Windows.Forms.Button
+    Friend WithEvents btnAnimateVlhkost As System.Windows.Forms.Button
+    Friend WithEvents btnIzotermy As System.Windows.Forms.Button
+    Friend WithEvents btnSchemaTeOplt As System.Windows.Forms.RadioButton
+    Friend WithEvents btnPovrchTeplota As System.Windows.Forms.RadioButton
+    Friend WithEvents btnPovrchVlhkost As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmProject
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuNew As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuEnd As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSave As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuSaveAS As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPrint As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGrafy As System.Windows.Forms.MenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSaveProjekt As System.Windows.Forms.Button
+    Friend WithEvents txtKrSdParobrzdy As Strecha.DBEClassTextBox
+    Friend WithEvents cboKrTypIzolace As DBE.ClassCombo
+    Friend WithEvents cboLatTypIzolace As DBE.ClassCombo
+    Friend WithEvents txtKrVlhkostDreva As Strecha.DBEClassTextBox
+    Friend WithEvents txtKrHustotaDreva As Strecha.DBEClassTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtProjektName As System.Windows.Forms.TextBox
+    Friend WithEvents mnuProjektRemove As System.Windows.Forms.MenuItem
+    Friend WithEvents cboKr_Mezera As DBE.ClassCombo
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents lblTypKce As System.Windows.Forms.Label
+    Friend WithEvents txtDatumTvorby As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents mnuClose As System.Windows.Forms.MenuItem
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents TabVysledky As System.Windows.Forms.TabPage
+    Friend WithEvents txtStav As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents tabKlima As System.Windows.Forms.TabPage
+    Friend WithEvents tabVypocet As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkBilanceNavrhove As DBE.ClassCheckBox
+    Friend WithEvents chkBilance730540 As DBE.ClassCheckBox
+    Friend WithEvents chkBilance13788 As DBE.ClassCheckBox
+    Friend WithEvents chkDimenzeVlhkost3D As DBE.ClassRadio
+    Friend WithEvents chkDimenzeVlhkost2D As DBE.ClassRadio
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkDimenze3DTeplota As DBE.ClassRadio
+    Friend WithEvents chkDimenze2DTeplota As DBE.ClassRadio
+    Friend WithEvents btnSaveKlima As System.Windows.Forms.Button
+    Friend WithEvents btnSave3 As System.Windows.Forms.Button
+    Friend WithEvents tabVstupni As System.Windows.Forms.TabPage
+    Friend WithEvents tabProtokolInfo As System.Windows.Forms.TabPage
+    Friend WithEvents btnKlimaLoad As System.Windows.Forms.Button
+    Friend WithEvents btnKlimaPruvodce As System.Windows.Forms.Button
+    Friend WithEvents tabEkonomika As System.Windows.Forms.TabPage
+    Friend WithEvents grbExterier As System.Windows.Forms.GroupBox
+    Friend WithEvents grbInterier As System.Windows.Forms.GroupBox
+End Class
