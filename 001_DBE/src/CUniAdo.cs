@@ -125,7 +125,7 @@ namespace DBE
 			{
 				case enProvider.ODBC:
 					if(m_Connection == null)
-						m_Connection = new Microsoft.Data.Odbc.OdbcConnection(ConnectString);
+						m_Connection = new System.Data.Odbc.OdbcConnection(ConnectString);
 					break;
 				case enProvider.ACCESS:
 					if(m_Connection == null)
@@ -133,7 +133,7 @@ namespace DBE
 					break;					
 				default:
 					if(m_Connection == null)
-						m_Connection = new Microsoft.Data.Odbc.OdbcConnection(ConnectString);
+						m_Connection = new System.Data.Odbc.OdbcConnection(ConnectString);
 					break;
 			}
   
@@ -236,8 +236,8 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
@@ -248,8 +248,8 @@ namespace DBE
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
@@ -281,9 +281,9 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, (m_Connection as Microsoft.Data.Odbc.OdbcConnection));
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, (m_Connection as System.Data.Odbc.OdbcConnection));
 						if(Transaction)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 					case enProvider.ACCESS:
 						cmd = new System.Data.OleDb.OleDbCommand(sql_, (m_Connection as System.Data.OleDb.OleDbConnection));
@@ -291,9 +291,9 @@ namespace DBE
 							cmd.Transaction = m_Trans as System.Data.OleDb.OleDbTransaction;
 						break;						
 					default:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, (m_Connection as Microsoft.Data.Odbc.OdbcConnection));
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, (m_Connection as System.Data.Odbc.OdbcConnection));
 						if(Transaction)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 				}
 
@@ -321,9 +321,9 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, (m_Connection as Microsoft.Data.Odbc.OdbcConnection));
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, (m_Connection as System.Data.Odbc.OdbcConnection));
 						if(Transaction==true)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 					case enProvider.ACCESS:
 						cmd = new System.Data.OleDb.OleDbCommand(sql_, (m_Connection as System.Data.OleDb.OleDbConnection));
@@ -331,9 +331,9 @@ namespace DBE
 							cmd.Transaction = m_Trans as System.Data.OleDb.OleDbTransaction;
 						break;
 					default:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, (m_Connection as Microsoft.Data.Odbc.OdbcConnection));
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, (m_Connection as System.Data.Odbc.OdbcConnection));
 						if(Transaction==true)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 				}
 
@@ -364,9 +364,9 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, m_Connection as Microsoft.Data.Odbc.OdbcConnection);
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, m_Connection as System.Data.Odbc.OdbcConnection);
 						if(Transaction)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 					case enProvider.ACCESS:
 						cmd = new System.Data.OleDb.OleDbCommand(sql_, m_Connection as System.Data.OleDb.OleDbConnection);
@@ -374,9 +374,9 @@ namespace DBE
 							cmd.Transaction = m_Trans as System.Data.OleDb.OleDbTransaction;
 						break;
 					default:
-						cmd = new Microsoft.Data.Odbc.OdbcCommand(sql_, m_Connection as Microsoft.Data.Odbc.OdbcConnection);
+						cmd = new System.Data.Odbc.OdbcCommand(sql_, m_Connection as System.Data.Odbc.OdbcConnection);
 						if(Transaction)
-							cmd.Transaction = m_Trans as Microsoft.Data.Odbc.OdbcTransaction;
+							cmd.Transaction = m_Trans as System.Data.Odbc.OdbcTransaction;
 						break;
 				}
 
@@ -407,8 +407,8 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
@@ -419,8 +419,8 @@ namespace DBE
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
@@ -456,8 +456,8 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(dt_);
 						break;
@@ -468,8 +468,8 @@ namespace DBE
 						dataAdapterAccess.Fill(dt_);
 						break;
 					default:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as Microsoft.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new Microsoft.Data.Odbc.OdbcDataAdapter(sql_, (Microsoft.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
+						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(dt_);
 						break;
@@ -494,12 +494,12 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = da_ as Microsoft.Data.Odbc.OdbcDataAdapter;
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = da_ as System.Data.Odbc.OdbcDataAdapter;
 						// The builder is created only for its side effect. It registers with the
 						// adapter and generates the INSERT, UPDATE and DELETE commands that Update
 						// uses. For this to work, the adapter's SELECT must return a primary key
 						// or a unique column.
-						Microsoft.Data.Odbc.OdbcCommandBuilder odbcBuilder = new Microsoft.Data.Odbc.OdbcCommandBuilder(dataAdapterOdbc);
+						System.Data.Odbc.OdbcCommandBuilder odbcBuilder = new System.Data.Odbc.OdbcCommandBuilder(dataAdapterOdbc);
 						dataAdapterOdbc.Update(dt_);
 						break;
 					case enProvider.ACCESS:
@@ -508,8 +508,8 @@ namespace DBE
 						dataAdapterAccess.Update(dt_);
 						break;
 					default:
-						Microsoft.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = da_ as Microsoft.Data.Odbc.OdbcDataAdapter;
-						Microsoft.Data.Odbc.OdbcCommandBuilder odbcBuilder1 = new Microsoft.Data.Odbc.OdbcCommandBuilder(dataAdapterOdbc1);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = da_ as System.Data.Odbc.OdbcDataAdapter;
+						System.Data.Odbc.OdbcCommandBuilder odbcBuilder1 = new System.Data.Odbc.OdbcCommandBuilder(dataAdapterOdbc1);
 						dataAdapterOdbc1.Update(dt_);
 						break;
 				}
@@ -557,11 +557,11 @@ namespace DBE
 			switch (Provider)
 			{
 				case enProvider.ODBC:
-					return new Microsoft.Data.Odbc.OdbcCommand();
+					return new System.Data.Odbc.OdbcCommand();
 				case enProvider.ACCESS:
 					return new System.Data.OleDb.OleDbCommand();
 				default:
-					return new Microsoft.Data.Odbc.OdbcCommand();
+					return new System.Data.Odbc.OdbcCommand();
 			}
 		}
         
@@ -571,11 +571,11 @@ namespace DBE
 			switch (Provider)
 			{
 				case enProvider.ODBC:
-					return new Microsoft.Data.Odbc.OdbcParameter();
+					return new System.Data.Odbc.OdbcParameter();
 				case enProvider.ACCESS:
 					return new System.Data.OleDb.OleDbParameter();
 				default:
-					return new Microsoft.Data.Odbc.OdbcParameter();
+					return new System.Data.Odbc.OdbcParameter();
 			}
 		}
 
@@ -584,7 +584,7 @@ namespace DBE
 			switch (Provider)
 			{
 				case enProvider.ODBC:
-					Microsoft.Data.Odbc.OdbcParameter odbcPar = new Microsoft.Data.Odbc.OdbcParameter();
+					System.Data.Odbc.OdbcParameter odbcPar = new System.Data.Odbc.OdbcParameter();
 					odbcPar.DbType = this.GetDBTypeFormColumnType(col);
 					return odbcPar;
 				case enProvider.ACCESS:
@@ -592,7 +592,7 @@ namespace DBE
 					accessPar.OleDbType = this.GetOleDBTypeFormColumnType(col);
 					return accessPar;
 				default:
-					Microsoft.Data.Odbc.OdbcParameter odbcDefPar = new Microsoft.Data.Odbc.OdbcParameter();
+					System.Data.Odbc.OdbcParameter odbcDefPar = new System.Data.Odbc.OdbcParameter();
 					odbcDefPar.DbType = this.GetDBTypeFormColumnType(col);
 					return odbcDefPar;
 			}
@@ -629,7 +629,7 @@ namespace DBE
 						parCntrlStr += ":" + list_[i];
 						break;
 					default:
-						par = new Microsoft.Data.Odbc.OdbcParameter();
+						par = new System.Data.Odbc.OdbcParameter();
 						colCntrlStr += list_[i];
 						parCntrlStr += "?";
 						break;
@@ -833,7 +833,7 @@ namespace DBE
 					default:
 						// Unlike the other branches, this one creates a parameter with no DbType
 						// taken from the column.
-						par = new Microsoft.Data.Odbc.OdbcParameter();
+						par = new System.Data.Odbc.OdbcParameter();
 						colCntrlStr += list_[i];
 						parCntrlStr += "?";
 						break;

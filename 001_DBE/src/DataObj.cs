@@ -10,7 +10,7 @@ using Infragistics.Win.UltraWinGrid;
 using System.Data;
 using System.Data.OleDb;
 
-using Microsoft.Data.Odbc;
+using System.Data.Odbc;
 
 
 /*
@@ -40,11 +40,6 @@ Usage:
 
 namespace DBE
 {
-	public enum rec_state
-	{
-		ADD,
-		EDIT
-	}; 
 
 
 	/************************************

@@ -3,7 +3,7 @@ using System.Collections;
 using System.Drawing;
 using System.Windows.Forms;
 using System.Data;
-using Microsoft.Data.Odbc;
+using System.Data.Odbc;
 using Infragistics.Win.UltraWinGrid;
 using Microsoft.Win32;
 
