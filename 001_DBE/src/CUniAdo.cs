@@ -817,12 +817,12 @@ namespace DBE
 				{
 					case enProvider.ODBC:
 						par = GetDataParameter(col);
-						colCntrlStr += list_[i];
+						colCntrlStr += "[" + list_[i] + "]";
 						parCntrlStr += "?";
 						break;
 					case enProvider.ACCESS:
 						par = GetDataParameter(col);
-						colCntrlStr += list_[i];
+						colCntrlStr += "[" + list_[i] + "]";
 						parCntrlStr += "?";						
 						break;
 					case enProvider.ORACLE:
@@ -901,12 +901,12 @@ namespace DBE
 				{
 					case enProvider.ODBC:
 						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						whereString += "[" + list_[i] + "] = ?";
 						par = GetDataParameter(col);
 						break;
 					case enProvider.ACCESS:
 						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						whereString += "[" + list_[i] + "] = ?";
 						par = GetDataParameter(col);
 						break;
 					case enProvider.ORACLE:

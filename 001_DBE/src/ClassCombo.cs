@@ -13,7 +13,8 @@ namespace DBE
         /// </summary>
         public enum enComboSaveMember : int
         {
-            SaveText, SaveValue
+            SaveText, SaveValue,
+            Text = SaveText, Value = SaveValue
         }
 
         private string m_DataField;

@@ -136,12 +136,14 @@ namespace DBE
 
 		public object _GetValue()
 		{
-			// Empty text becomes DBNull or "" according to _ConvertEmptyValue, before any
+			// Empty text becomes DBNull, "" or 0 according to _ConvertEmptyValue, before any
 			// type-specific handling.
 			if (this.Text.Equals(""))
 			{
 				if  (this._ConvertEmptyValue == enEmptyValue.DbNull)
 					return DBNull.Value;
+				else if (this._ConvertEmptyValue == enEmptyValue.en0)
+					return 0;
 				else
 					return "";
 			}
@@ -323,9 +325,12 @@ namespace DBE
 		{
 			/// <summary>
 			/// DbNull stores empty text as a database null. EmptyChar stores it as "".
+			/// en0 stores it as 0; CONVERT_TO_ZERO is the same.
 			/// </summary>
 			DbNull,
-			EmptyChar
+			EmptyChar,
+			en0,
+			CONVERT_TO_ZERO = en0
 		}
 
 		/**************************
@@ -336,7 +341,14 @@ namespace DBE
 			Text,
 			Numeric,
 			Price,
-			DateShort
+			DateShort,
+			// other names for the same types: text, whole number, decimal number
+			Str = Text,
+			First = Text,
+			enInteger = Numeric,
+			Number = Price,
+			enDouble = Price,
+			eDoubles = Price
 		}
 	
 	}

@@ -65,7 +65,7 @@ namespace DBE
 		 *        update:  [primary_key] = ? -- values are taken from data table
 		 *        insert:  [primary_key] - but the new value is initialized in the data table (only if DBNull, or empty)
 		***********/
-		public bool SaveData(DataTable dt, string tableName_, string PrimaryKey, string[] cols, IDataAdapter dataAdapter)
+		public bool SaveData(DataTable dt, string tableName_, string PrimaryKey, string[] cols = null, IDataAdapter dataAdapter = null)
 		{
 			try
 			{

@@ -13,6 +13,7 @@ namespace DBE
     /// </summary>
     public enum rec_state : byte
     {
-        ADD, EDIT, SAVED, REMOVED, NONE, FIND
+        ADD, EDIT, SAVED, REMOVED, NONE, FIND,
+        insert_state = ADD, update_state = EDIT
     }
 }

@@ -111,6 +111,7 @@ namespace DBE
 			this.grdGrid.Name = "grdGrid";
 			this.grdGrid.Size = new System.Drawing.Size(374, 376);
 			this.grdGrid.TabIndex = 13;
+			this.grdGrid.DoubleClick += new System.EventHandler(this.OnGrdDoubleClick);
 			// 
 			// frmSelectionList
 			// 

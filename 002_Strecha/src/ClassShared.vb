@@ -22,6 +22,17 @@ Public Class ClassShared
             m_MDI = Value
         End Set
     End Property
+    ''' <summary>
+    ''' Reads the rows of sql, whose one ? takes value, into a new table; da comes back ready for
+    ''' ClassDataObj.SaveData.
+    ''' </summary>
+    Public Shared Function GetDataTable(ByVal sql As String, ByVal value As Object, Optional ByRef da As Odbc.OdbcDataAdapter = Nothing) As DataTable
+        Dim dt As New DataTable
+        da = New Odbc.OdbcDataAdapter(sql, CType(ADO.Connection(), Odbc.OdbcConnection))
+        da.SelectCommand.Parameters.AddWithValue("p", value)
+        da.Fill(dt)
+        Return dt
+    End Function
     Public Shared Sub ActivateDummy()
         Dim frm As Form
         ' If several children are named frmDummy, the last one selected stays in front.

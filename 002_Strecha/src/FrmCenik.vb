@@ -34,7 +34,7 @@ Public Class frmCenik
     End Sub
 
     Private dt As DataTable
-    Private da As OleDb.OleDbDataAdapter
+    Private da As Odbc.OdbcDataAdapter
 
     Private Sub frmCenik_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If frmOptions.MySettings.Language <> "Cesky" Then
@@ -43,6 +43,14 @@ Public Class frmCenik
         LoadData()
     End Sub
     Dim ctrl As New DBE.ClassDataObj(ClassShared.ADO)
+
+    ''' <summary>
+    ''' The whole price list, bound to the grid with the adapter that SaveData writes through.
+    ''' </summary>
+    Private Sub LoadData()
+        ClassShared.ADO.GetDataTable("SELECT * FROM Cenik", dt, da)
+        grd.DataSource = dt
+    End Sub
     Dim bIsPWD As Boolean = False
 
     Private Sub btnSaveProjekt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveProjekt.Click

@@ -249,7 +249,7 @@ Partial Friend Class Hlavni 'vypocet
             Exit Function
         End If
     End Function
-    Private Function SorpcniIzotermaDreva(ByVal Rh As Double, ByVal t As Double) As Double
+    Friend Shared Function SorpcniIzotermaDreva(ByVal Rh As Double, ByVal t As Double) As Double
         Dim Vlhkost As Double
         ' Above 0.99 the content is held at 0.3, the same cap used for relative moisture in
         ' RhJakoFceVlhkostiDreva.

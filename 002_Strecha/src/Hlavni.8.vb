@@ -8,6 +8,7 @@ Partial Class Hlavni
 
     Private Sub Excel_RezyRovnobSPovrchem()
         Dim j, k As Integer
+        Dim x, z As Integer
         Dim Rez(,) As Double
         Dim Rez2(,) As String
         Dim Rez3(,) As Double

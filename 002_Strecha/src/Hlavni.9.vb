@@ -396,8 +396,8 @@ Partial Class Hlavni
             bRedistribuce = False
 
 
-            ' Starts in October; with a plain modulo, 10 + 11 wraps to 9, so the run covers
-            ' October to September.
+            ' Starts in October; Modulo wraps 10 + 11 to 9, so the run covers October to
+            ' September.
             prvniMesicVypoctu = 10 : posledniMesicVypoctu = MyMath.Modulo(prvniMesicVypoctu + 11, 12)
 
             t33 = MyMath.time()

@@ -210,7 +210,6 @@ Partial Friend Class Hlavni
     Public Exterier As String
     Public chybaU As Double
     Public chybaU6946 As Double
-    Public U6946Kor As Double
     Public akumulovanaVlhkost13788() As Double
     Public akumulovanaVlhkost730540 As Double
     Public chybaKondenzaveVypHod As Double

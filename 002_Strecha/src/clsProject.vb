@@ -5,8 +5,8 @@ Imports Infragistics.Win.UltraWinGrid
 ''' </summary>
 Public Class clsProject
     Dim dt4 As DataTable
-    Dim da4 As OleDb.OleDbDataAdapter
-    Dim ctrl4 As New ClassDataObj(ClassShared.ADO)
+    Dim da4 As Odbc.OdbcDataAdapter
+    Public ctrl4 As New ClassDataObj(ClassShared.ADO)
     Dim row4 As DataRow
     Dim frm As frmProject
 
@@ -14,6 +14,27 @@ Public Class clsProject
     Public Sub New(ByVal frm_ As Form)
         'values frm sender
         Me.frm = frm_
+    End Sub
+#End Region
+
+#Region "         načtení dat  "
+    ''' <summary>
+    ''' Loads the project's calculation row (a new one when the project has none) into the form's
+    ''' controls.
+    ''' </summary>
+    Public Sub LoadData(ByVal PK As String)
+        dt4 = ClassShared.GetDataTable("SELECT * FROM Klima_Vypocet WHERE Fk_Projekt = ?", PK, da4)
+        If dt4.Rows.Count = 0 Then dt4.Rows.Add(dt4.NewRow())
+        row4 = dt4.Rows(0)
+        ctrl4.ShowControls(row4)
+    End Sub
+
+    ''' <summary>
+    ''' Makes the loaded row a new one, so that the next SaveData inserts it for a copy.
+    ''' </summary>
+    Public Sub SetAdded()
+        dt4.AcceptChanges()
+        row4.SetAdded()
     End Sub
 #End Region
 

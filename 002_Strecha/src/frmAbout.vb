@@ -21,7 +21,7 @@ Public Class frmAbout
     Const TEXT_TIMER_INTERVAL As Integer = 15
     Protected intCurrentGradientShift As Integer = 10
     Protected intGradiantStep As Integer = 5
-    Dim langDir As String = Application.StartupPath.Remove(Application.StartupPath.LastIndexOfAny("\"), Application.StartupPath.Length - Application.StartupPath.LastIndexOfAny("\")) & "\lang"
+    Dim langDir As String = Application.StartupPath.Remove(Application.StartupPath.LastIndexOfAny("\/"), Application.StartupPath.Length - Application.StartupPath.LastIndexOfAny("\/")) & "\lang"
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim gr As Drawing.Graphics = e.Graphics

@@ -40,6 +40,7 @@ Partial Class frmMain
         Me.mnuMdbExport = New System.Windows.Forms.MenuItem()
         Me.mnuMdbObnovit = New System.Windows.Forms.MenuItem()
         Me.mnuMdbOpen = New System.Windows.Forms.MenuItem()
+        Me.mnuCenik = New System.Windows.Forms.MenuItem()
         Me.mnuEkodum = New System.Windows.Forms.MenuItem()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
@@ -133,7 +134,7 @@ Partial Class frmMain
         'mnuMdb
         '
         Me.mnuMdb.Index = 5
-        Me.mnuMdb.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuMdbImport, Me.mnuMdbExport, Me.mnuMdbObnovit, Me.mnuMdbOpen})
+        Me.mnuMdb.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuMdbImport, Me.mnuMdbExport, Me.mnuMdbObnovit, Me.mnuMdbOpen, Me.mnuCenik})
         Me.mnuMdb.MergeType = System.Windows.Forms.MenuMerge.Remove
         Me.mnuMdb.Text = "Databáze"
         '
@@ -160,6 +161,11 @@ Partial Class frmMain
         Me.mnuMdbOpen.Index = 3
         Me.mnuMdbOpen.MergeType = System.Windows.Forms.MenuMerge.Remove
         Me.mnuMdbOpen.Text = "Otevřít"
+        '
+        'mnuCenik
+        '
+        Me.mnuCenik.Index = 4
+        Me.mnuCenik.Text = "Ceník izolací"
         '
         'mnuEkodum
         '
@@ -238,6 +244,7 @@ Partial Class frmMain
     Friend WithEvents mnuMdbImport As System.Windows.Forms.MenuItem
     Friend WithEvents mnuMdbObnovit As System.Windows.Forms.MenuItem
     Friend WithEvents mnuMdbOpen As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCenik As System.Windows.Forms.MenuItem
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents mnuLicence As System.Windows.Forms.MenuItem

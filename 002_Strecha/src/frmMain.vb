@@ -192,6 +192,10 @@ Public Class frmMain
 
         End If
 
+        ' One connection to the materials file, which sees the project tables through its links.
+        ClassShared.MDI = Me
+        ClassShared.ADO = New DBE.CUniAdo(DBE.CUniAdo.enProvider.ODBC, "Driver=" & Application.StartupPath & "/libjetodbc.so;Database=" & dbMaterialyPath)
+        ClassShared.ADO.Connect()
         ShowVypocet()
         Timer1.Start()
         ' Cleared after setup, so the migration above runs only once per version change.
@@ -246,7 +250,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub mnuCenik_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuCenik_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCenik.Click
         Dim fm As New frmCenik
         fm.Show()
     End Sub
@@ -259,6 +263,17 @@ Public Class frmMain
     Private Sub mnuPozadavky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPozadavky.Click
         Process.Start(langDir & "\PozadavkyU.pdf")
     End Sub
+    ''' <summary>
+    ''' Opens a new project window as an MDI child with the shared options; its Load starts an
+    ''' empty project.
+    ''' </summary>
+    Public Sub ShowVypocet()
+        Dim fm As New frmProject
+        fm.fm1 = Options
+        fm.MdiParent = Me
+        fm.Show()
+    End Sub
+
     Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         ShowVypocet()
     End Sub

@@ -22,10 +22,9 @@ Partial Public Class frmProject
     Public Shared m_CalculatinProjectName As String = ""
     ''' <summary>
     ''' This takes the parent folder of the startup folder and appends "\lang". For example,
-    ''' "C:\App\bin" becomes "C:\App\lang". If the startup path had no backslash, LastIndexOfAny
-    ''' would return -1 and Remove would throw while the form is being constructed.
+    ''' "C:\App\bin" becomes "C:\App\lang"; either kind of slash separates the folders.
     ''' </summary>
-    Private langDir As String = Application.StartupPath.Remove(Application.StartupPath.LastIndexOfAny("\"), Application.StartupPath.Length - Application.StartupPath.LastIndexOfAny("\")) & "\lang"
+    Private langDir As String = Application.StartupPath.Remove(Application.StartupPath.LastIndexOfAny("\/"), Application.StartupPath.Length - Application.StartupPath.LastIndexOfAny("\/")) & "\lang"
     ''' <summary>
     ''' The help file's location follows langDir, so moving the lang folder also moves the help
     ''' file.

@@ -8,8 +8,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class frmProject
     Inherits System.Windows.Forms.Form
 
-    Public Property PK_Project As String
-
 
 #Region "DG Events"
 

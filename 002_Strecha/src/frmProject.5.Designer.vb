@@ -388,6 +388,7 @@ Partial Class frmProject
         '
         Me.mnupreCalc.Index = 13
         Me.mnupreCalc.Shortcut = System.Windows.Forms.Shortcut.F9
+        Me.mnupreCalc.Name = "mnupreCalc"
         Me.mnupreCalc.Text = "Orientační výpočet"
         '
         'MenuItem3
@@ -505,7 +506,7 @@ Partial Class frmProject
         'cboKr_Mezera
         '
         Me.cboKr_Mezera._ClearItem = -1
-        Me.cboKr_Mezera._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboKr_Mezera._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboKr_Mezera._DataField = "Kr_Mezera"
         Me.cboKr_Mezera._IsChanged = False
         Me.cboKr_Mezera.DisplayMember = "TEXT"
@@ -813,7 +814,7 @@ Partial Class frmProject
         'cboEko_Cena_Tepla_MJ
         '
         Me.cboEko_Cena_Tepla_MJ._ClearItem = -1
-        Me.cboEko_Cena_Tepla_MJ._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboEko_Cena_Tepla_MJ._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboEko_Cena_Tepla_MJ._DataField = "Cena_Tepla_MJ"
         Me.cboEko_Cena_Tepla_MJ._IsChanged = False
         Me.cboEko_Cena_Tepla_MJ.DisplayMember = "TEXT"
@@ -1388,7 +1389,7 @@ Partial Class frmProject
         'cboKrParobrzda
         '
         Me.cboKrParobrzda._ClearItem = -1
-        Me.cboKrParobrzda._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboKrParobrzda._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboKrParobrzda._DataField = "Kr_Parobrzda"
         Me.cboKrParobrzda._IsChanged = False
         Me.cboKrParobrzda.DisplayMember = "TEXT"
@@ -1738,7 +1739,7 @@ Partial Class frmProject
         'cboTypKonstrukce
         '
         Me.cboTypKonstrukce._ClearItem = -1
-        Me.cboTypKonstrukce._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboTypKonstrukce._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboTypKonstrukce._DataField = "Typ_Kce"
         Me.cboTypKonstrukce._IsChanged = False
         Me.cboTypKonstrukce.BackColor = System.Drawing.Color.Pink
@@ -2309,7 +2310,7 @@ Partial Class frmProject
         'cboKrTypIzolace
         '
         Me.cboKrTypIzolace._ClearItem = -1
-        Me.cboKrTypIzolace._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboKrTypIzolace._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboKrTypIzolace._DataField = "Kr_Typ_Izolace"
         Me.cboKrTypIzolace._IsChanged = False
         Me.cboKrTypIzolace.DisplayMember = "TEXT"
@@ -2420,7 +2421,7 @@ Partial Class frmProject
         'cboLatTypIzolace
         '
         Me.cboLatTypIzolace._ClearItem = -1
-        Me.cboLatTypIzolace._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Text
+        Me.cboLatTypIzolace._ComboSaveMember = DBE.ClassCombo.enComboSaveMember.Value
         Me.cboLatTypIzolace._DataField = "Lat_Typ_Izolace"
         Me.cboLatTypIzolace._IsChanged = False
         Me.cboLatTypIzolace.DisplayMember = "TEXT"

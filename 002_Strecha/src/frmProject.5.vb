@@ -6,8 +6,6 @@ Imports System.Windows.Forms
 Partial Public Class frmProject
     Inherits System.Windows.Forms.Form
 
-    Public Property PK_Project As String
-
     Private Sub btnKlimaLoad_Click(sender As System.Object, e As System.EventArgs) Handles btnKlimaLoad.Click
         Dim PK_Klima As Object
 
@@ -350,8 +348,8 @@ MazeniPouzeTechSoubT:
         If Not Hlavni1.chybaVZadavaniHodnot Then
             m_bIsCalculatingFinished = True
 
-            ' Shifts the month back by one and wraps within 0..11. For example, 3 becomes (3 + 11)
-            ' mod 12 = 2, and 0 becomes 11.
+            ' Shifts the month back by one and wraps within 1..12. For example, 3 becomes 2, and 1
+            ' becomes 12.
             InitHeat(CInt(MyMath.Modulo(Hlavni1.prvniMesicKondenzace13788 + 11, 12)))
 
             panel1.Text = INIAccess.INIRead(frmMain.INIPath, Me.Name, "txtstavEvaluated", "Vypočteno!")

@@ -87,10 +87,10 @@ Partial Public Class frmProject
     ''' A class-level Dim is Private. Filling a DataTable again without clearing it adds rows. Only
     ''' when the table has a primary key are matching rows refreshed instead of duplicated.
     ''' </summary>
-    Dim daProjekt As System.Data.OleDb.OleDbDataAdapter
+    Dim daProjekt As System.Data.Odbc.OdbcDataAdapter
     Dim dtProjekt As System.Data.DataTable
 
-    Dim daEKO As System.Data.OleDb.OleDbDataAdapter
+    Dim daEKO As System.Data.Odbc.OdbcDataAdapter
     Dim dtEKO As System.Data.DataTable
 
     Private preCalc As Boolean

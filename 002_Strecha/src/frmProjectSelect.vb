@@ -11,6 +11,12 @@ Partial Public Class frmProjectSelect
         AddHandler Me.Load, AddressOf frmProjectSelect_Load
     End Sub
 
+    Private Sub frmProjectSelect_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim dt As DataTable
+        ClassShared.ADO.GetDataTable("SELECT PK_Projekt, Nazev_projektu, Datum_Vytvoreni FROM Projekt ORDER BY Nazev_projektu", dt)
+        Me.UltraGrid1.DataSource = dt
+    End Sub
+
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
 
         ' With no row selected both values stay as they were, so the form closes as a cancel.

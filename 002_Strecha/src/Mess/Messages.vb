@@ -602,5 +602,75 @@ Module Messages
         Return (msg)
     End Function
 
+    ''' <summary>
+    ''' Checks and questions of the project form; each value is the index of its text in msg.
+    ''' </summary>
+    Public Enum Valid
+        EmptyRoztecKrokvi = 59
+        EmptyRoztecLati = 60
+        VypocetJeVeStavuBehu = 61
+        ChceteVypocetUlozit = 62
+        ProjektNelzeSmazat = 63
+        SmazatProjektSOpravnenim = 64
+        SmazatProjektOpravneno = 65
+        VymazatAdresar = 66
+        NemozneVymazatAdresar = 67
+    End Enum
+
+    ''' <summary>
+    ''' States of the project shown in txtStav: ZmenaQ "Neuloženo" (changed, not saved),
+    ''' NutnoUlozitQ "Nevypočteno" (saved, results not computed yet; red), Ulozeno "Připraven"
+    ''' (just loaded). The form tests msg(78) and msg(77) by number.
+    ''' </summary>
+    Public Enum Menu
+        NutnoUlozitQ = 77
+        ZmenaQ = 78
+        Ulozeno = 79
+    End Enum
+
+    ''' <summary>
+    ''' Notices shared by several forms; the value is the index of the text in msg.
+    ''' </summary>
+    Public Enum Common
+        ZaznamSmazanInfo = 68
+    End Enum
+
 End Module
+
+''' <summary>
+''' Messages of the calculation by number: I###T is msg(###) (the comment at each use repeats
+''' the text).
+''' </summary>
+Public Enum Message
+        I192T = 192
+        I193T = 193
+        I195T = 195
+        I196T = 196
+        I197T = 197
+        I198T = 198
+        I199T = 199
+        I200T = 200
+        I201T = 201
+        I202T = 202
+        I203T = 203
+        I204T = 204
+        I205T = 205
+        I206T = 206
+        I207T = 207
+        I208T = 208
+        I209T = 209
+        I210T = 210
+        I212T = 212
+        I213T = 213
+        I214T = 214
+        I215T = 215
+        I216T = 216
+        I217T = 217
+        I218T = 218
+        I219T = 219
+        I220T = 220
+        I221T = 221
+        I222T = 222
+        I223T = 223
+End Enum
 End Namespace
