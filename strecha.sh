@@ -1,0 +1,6 @@
+#!/bin/bash
+# Starts Strecha (build it first with ./build.sh); under Xvfb when there is no display.
+export MONO_IOMAP=all LANG=cs_CZ.UTF-8 MONO_HELP_VIEWER=xdg-open
+cd "$(dirname "$0")/002_Strecha/bin"
+if [ -z "${DISPLAY:-}" ]; then exec xvfb-run -a -s "-screen 0 1280x1024x24" mono Strecha.exe "$@"; fi
+exec mono Strecha.exe "$@"
