@@ -270,8 +270,8 @@ Partial Class Hlavni
                         objWrite.WriteLine("set label " & index + 4 - MaterialyPosledniSloupec(Materialy(i)) & Strecha.Mess.Messages.msg(277) & material(Materialy(i)) & "'")
                     Case 41, 61, 62, 63, 64, 65
                         ' Vzduchove vrstvy
-                        DataDoSouboruSchema = DataDoSouboruSchema & CStr(i + 0.1).Replace(",", ".") & " 'light-yellow'," & _
-                        (i + 1).ToString & " 'light-yellow',"
+                        DataDoSouboruSchema = DataDoSouboruSchema & CStr(i + 0.1).Replace(",", ".") & " 'light-goldenrod'," & _
+                        (i + 1).ToString & " 'light-goldenrod',"
                         objWrite.WriteLine("set label " & index + 4 - MaterialyPosledniSloupec(Materialy(i)) & " at screen 0.02, " & _
                         CStr(0.82 - 0.03 * (index - MaterialyPosledniSloupec(Materialy(i)))).Replace(",", "."))
                         objWrite.WriteLine("set label " & index + 4 - MaterialyPosledniSloupec(Materialy(i)) & Strecha.Mess.Messages.msg(278) & material(Materialy(i)) & "'")

@@ -100,7 +100,7 @@ Partial Friend Class Hlavni
             Else : SoucDifVodivostiVrstvy(CisloVrstvy) = SoučDifVodivostiVzduchu / míVrstvy(CisloVrstvy)
             End If
 
-            Select Case MaterialVrstvy(CisloVrstvy)
+            Select Case FkMaterialVrstvy(CisloVrstvy)
                 Case 3, 4, 5, 7, 8, 9, 31, 32, 41, 58, 59, _
                      61, 62, 63, 64, 65, 68, 69, 70, 71 '  IZOLANTY: HOTFROST, ROCKWOOL ... PIR DESKA, PIR kompozit, sádrovláknitá deska
                     'Celková tloušťka izolace

@@ -59,7 +59,7 @@ Partial Friend Class Hlavni
         ' refined here.
         If PočetŘádkůVzduchMZK > 0 Then
             ZjemneniOkraju(PrvníŘádek + PočetŘádkůVzduchMZK, PočetŘádkůUrsaMZK, dUrsaMZK, GS, ZjemneniPovrchu, dy)
-        ElseIf YesNo Then
+        ElseIf YesNo = Windows.Forms.DialogResult.Yes Then
             ZjemniPovrchy(PrvníŘádek + PočetŘádkůFolieShora, PočetŘádkůUrsaMZK - PočetŘádkůFolieShora, dUrsaMZK - dFolieShora, GS, ZjemneniPovrchu, dy)
         Else
             ZjemneniOkraju(PrvníŘádek + PočetŘádkůFolieShora, PočetŘádkůUrsaMZK - PočetŘádkůFolieShora, dUrsaMZK - dFolieShora, GS, ZjemneniPovrchu, dy)
@@ -200,7 +200,7 @@ Partial Friend Class Hlavni
                 Bunka(PrvníŘádek, PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2, h).Lambda _
                 = System.Math.Min(1 / i * (dx(PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2) / 2), 1 / i * (dy(PrvníŘádek) / 2))
                 Bunka(PrvníŘádek + PočetŘádkůVzduchMZK - 1, PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2, h).Lambda _
-                = System.Math.Min(1 / i * (dx(PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2) / 2), 1 / i * dy(PrvníŘádek + PočetŘádkůVzduchMZK - 1))
+                = System.Math.Min(1 / i * (dx(PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2) / 2), 1 / i * (dy(PrvníŘádek + PočetŘádkůVzduchMZK - 1) / 2))
                 Bunka(PrvníŘádek, PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2, h).SoučDifVodivosti = 18.824 * 10 ^ -9 * dy(PrvníŘádek)
                 Bunka(PrvníŘádek + PočetŘádkůVzduchMZK - 1, PočetSloupcůXKrokve + PočetSloupcůXFolieShora + 2, h).SoučDifVodivosti = 18.824 * 10 ^ -9 * dy(PrvníŘádek + PočetŘádkůVzduchMZK - 1)
             End If

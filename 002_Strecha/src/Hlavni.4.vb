@@ -118,7 +118,7 @@ Partial Class Hlavni
                 If Rzu < Rg Then
                     UseZeminou = 2 * LambdaZemina / (PI * Rg + Rzu) * Log(PI * Rg / (Rzu + 0.5 * Rt) + 1)
                 Else
-                    UseZeminou = LambdaZemina / (0.475 * Rg + Rzu + 0.5 * Rt)
+                    UseZeminou = LambdaZemina / (0.457 * Rg + Rzu + 0.5 * Rt)
                 End If
 
                 ' Heating-season loss minus the annual temperature swing term; * 24 / 1000 turns
@@ -202,7 +202,7 @@ Partial Class Hlavni
             parForm.WriteLine("set title" + Msg(113))
             parForm.WriteLine("set key left")
             parForm.WriteLine("set out 'Naklady.png'")
-            parForm.WriteLine("plot 'Naklady.dat' title '" & projektName & "'   with lines lw 3 palette")
+            parForm.WriteLine("plot 'Naklady.dat' title '" & projektName & "'   with lines lw 3")
             parForm.Close()
 
         End If

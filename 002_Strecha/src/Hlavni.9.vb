@@ -165,8 +165,8 @@ Partial Class Hlavni
             For j = 0 To PočetSloupcůZ
                 For i = 0 To PočetSloupcůX
                     PovrchTeplota(i, j) = 0
-                    If (bJsouLate And strDimenzeVypoctu = "3D") And (j <= PočetSloupcůZLatě) Then PovrchTeplota(i, j) = 5
-                    If (bJsouKrokve) And (i <= PočetSloupcůXKrokve) Then PovrchTeplota(i, j) = 10
+                    If (bJsouLate And strDimenzeVypoctu = "3D") And (j <= PočetSloupcůZLatě + 1) Then PovrchTeplota(i, j) = 5
+                    If (bJsouKrokve) And (i <= PočetSloupcůXKrokve + 1) Then PovrchTeplota(i, j) = 10
                 Next
             Next
 

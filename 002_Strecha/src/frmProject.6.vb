@@ -238,7 +238,7 @@ Partial Public Class frmProject
                         ' plot is kept between clicks. The current project's series is written
                         ' only while plot is empty, and every click appends the chosen project
                         ' after it, so the chart gains one series per click.
-                        plot = "plot 'Naklady.dat' title '" + title + "'   with lines lw 3 palette"
+                        plot = "plot 'Naklady.dat' title '" + title + "'   with lines lw 3"
 
                     Else
                         SVC.mbox(Messages.msg(115))
@@ -257,7 +257,7 @@ Partial Public Class frmProject
                                "áäčďéěíĺžňóô öŕšťúů üýřžÁÄČĎÉĚÍĹźŇÓÔ ÖŔŠŤÚŮ ÜÝŘŽ", _
                                "aacdeeilznoo_orstuu_uyrzAACDEEILLNOO_ORSTUU_UYRZ", flag)
 
-                    plot &= ", '" & filePath & "' title '" & title & "'   with lines lw 3 palette"
+                    plot &= ", '" & filePath & "' title '" & title & "'   with lines lw 3"
 
                 Else
                     SVC.mbox(Messages.msg(116) & fp.ProjectName & "!")

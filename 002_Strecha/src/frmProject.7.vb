@@ -426,7 +426,7 @@ Partial Public Class frmProject
                 SW.WriteLine("set out 'Naklady.png'")
                 ' Inside a gnuplot single-quoted string a quote is written as two quotes, so
                 ' apostrophes in the project name are doubled.
-                plot = "plot 'Naklady.dat' title '" & Replace(nadpis, "'", "''") & "'   with lines lw 3 palette"
+                plot = "plot 'Naklady.dat' title '" & Replace(nadpis, "'", "''") & "'   with lines lw 3"
                 SW.WriteLine(plot)
                 SW.Close()
                 'Lokální pracovní adresář 

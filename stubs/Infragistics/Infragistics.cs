@@ -236,7 +236,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGridRow CurrentGridRow()
 		{
 			DataGridViewCell c = CurrentCell;
-			if (c == null || c.RowIndex < 0 || base.Rows[c.RowIndex].IsNewRow) return null;
+			if (c == null || c.RowIndex < 0) return null;
 			return Wrap(base.Rows[c.RowIndex]);
 		}
 
@@ -281,11 +281,96 @@ namespace Infragistics.Win.UltraWinGrid
 			SyncActiveRow();
 		}
 
-		protected override void OnUserAddedRow(DataGridViewRowEventArgs e)
+		//-----------------------------------------------------------------
+		// Add-row (Override.AllowAddNew = TemplateOnBottom). DataGridView's own new row loses
+		// the added row under Mono, so the grid draws an empty template row under the last row;
+		// a click on it, or Down on the last row, adds a row to the bound DataView, raises
+		// AfterRowInsert and activates the new row for editing.
+		//-----------------------------------------------------------------
+		private Rectangle m_template;
+
+		private bool CanAddRow()
 		{
-			base.OnUserAddedRow(e);
-			if (AfterRowInsert != null) AfterRowInsert(this, new RowEventArgs());
+			DataView dv = BoundView();
+			return m_layout.Override.AllowAddNew == AllowAddNew.TemplateOnBottom && dv != null && dv.AllowNew && !ReadOnly;
+		}
+
+		protected override void OnPaint(PaintEventArgs e)
+		{
+			base.OnPaint(e);
+			m_template = Rectangle.Empty;
+			if (!CanAddRow()) return;
+			int n = base.Rows.Count;
+			int top = ColumnHeadersVisible ? ColumnHeadersHeight : 0;
+			if (n > 0)
+			{
+				Rectangle last = GetRowDisplayRectangle(n - 1, false);
+				if (last.IsEmpty) return;
+				top = last.Bottom;
+			}
+			int height = RowTemplate.Height, right = RowHeadersVisible ? RowHeadersWidth : 0;
+			foreach (DataGridViewColumn c in Columns)
+				if (c.Visible) right = Math.Max(right, GetColumnDisplayRectangle(c.Index, false).Right);
+			m_template = new Rectangle(0, top, right, height);
+			using (Pen pen = new Pen(GridColor))
+			{
+				e.Graphics.FillRectangle(SystemBrushes.Window, m_template);
+				if (RowHeadersVisible)
+				{
+					e.Graphics.FillRectangle(SystemBrushes.Control, 0, top, RowHeadersWidth, height);
+					e.Graphics.DrawString("*", Font, SystemBrushes.ControlText, 4, top + 2);
+				}
+				foreach (DataGridViewColumn c in Columns)
+					if (c.Visible)
+					{
+						Rectangle r = GetColumnDisplayRectangle(c.Index, false);
+						e.Graphics.DrawLine(pen, r.Right - 1, top, r.Right - 1, top + height - 1);
+					}
+				e.Graphics.DrawLine(pen, 0, top + height - 1, right, top + height - 1);
+			}
+		}
+
+		protected override void OnMouseDown(MouseEventArgs e)
+		{
+			if (e.Button == MouseButtons.Left && m_template.Contains(e.Location) && CanAddRow())
+			{
+				int col = -1;
+				foreach (DataGridViewColumn c in Columns)
+					if (c.Visible && GetColumnDisplayRectangle(c.Index, false).Contains(e.X, GetColumnDisplayRectangle(c.Index, false).Top)) col = c.Index;
+				AddRow(col);
+				return;
+			}
+			base.OnMouseDown(e);
+		}
+
+		private void AddRow(int column)
+		{
+			if (!EndEdit()) return;
+			CommitRow();
+			DataView dv = BoundView();
+			DataRowView drv = dv.AddNew();
+			drv.EndEdit();
+			int index = -1;
+			for (int i = 0; i < base.Rows.Count; i++)
+				if (base.Rows[i].DataBoundItem == drv || (base.Rows[i].DataBoundItem is DataRowView && ((DataRowView)base.Rows[i].DataBoundItem).Row == drv.Row)) index = i;
+			if (index < 0) return;
+			bool binding = m_binding;
+			m_binding = true;
+			try
+			{
+				if (column < 0 || !Columns[column].Visible) column = FirstVisibleColumn();
+				if (column >= 0) CurrentCell = base.Rows[index].Cells[column];
+				if (AfterRowInsert != null) AfterRowInsert(this, new RowEventArgs());
+			}
+			finally { m_binding = binding; }
 			SyncActiveRow();
+			if (CurrentCell != null && CurrentCell.RowIndex == index && !CurrentCell.ReadOnly) BeginEdit(true);
+		}
+
+		private int FirstVisibleColumn()
+		{
+			foreach (DataGridViewColumn c in Columns) if (c.Visible) return c.Index;
+			return -1;
 		}
 
 		protected override void OnUserDeletedRow(DataGridViewRowEventArgs e)
@@ -318,7 +403,7 @@ namespace Infragistics.Win.UltraWinGrid
 			if (e.Cancel || !IsCurrentCellInEditMode || BeforeCellUpdate == null || e.RowIndex < 0) return;
 			DataGridViewCell cell = base.Rows[e.RowIndex].Cells[e.ColumnIndex];
 			string old = Convert.ToString(cell.FormattedValue);
-			if (cell.OwningRow.IsNewRow || Convert.ToString(cell.EditedFormattedValue) == old) return;
+			if (Convert.ToString(cell.EditedFormattedValue) == old) return;
 			BeforeCellUpdateEventArgs a = new BeforeCellUpdateEventArgs(new UltraGridCell(Wrap(base.Rows[e.RowIndex]), Col(Columns[e.ColumnIndex])));
 			BeforeCellUpdate(this, a);
 			if (!a.Cancel) return;
@@ -387,9 +472,15 @@ namespace Infragistics.Win.UltraWinGrid
 			if (dd != null) dd.DroppedDown = true;
 		}
 
-		// Enter on the grid itself (not in an editor) reaches KeyDown, as the forms expect.
+		// Enter on the grid itself (not in an editor) reaches KeyDown, as the forms expect; Down on
+		// the last row goes to the add-row.
 		protected override bool ProcessDialogKey(Keys keyData)
 		{
+			if (keyData == Keys.Down && CurrentCell != null && CurrentCell.RowIndex == base.Rows.Count - 1 && CanAddRow())
+			{
+				AddRow(CurrentCell.ColumnIndex);
+				return true;
+			}
 			if (keyData == Keys.Enter && !IsCurrentCellInEditMode)
 			{
 				KeyEventArgs ke = new KeyEventArgs(keyData);
@@ -647,7 +738,7 @@ namespace Infragistics.Win.UltraWinGrid
 		public AllowAddNew AllowAddNew
 		{
 			get { return m_allowAddNew; }
-			set { m_allowAddNew = value; if (m_grid != null) m_grid.AllowUserToAddRows = value == AllowAddNew.TemplateOnBottom; }
+			set { m_allowAddNew = value; if (m_grid != null) m_grid.Invalidate(); }
 		}
 
 		public DefaultableBoolean AllowRowFiltering
@@ -787,7 +878,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		public int Count
 		{
-			get { return Base.Count - (m_grid.AllowUserToAddRows && Base.Count > 0 && Base[Base.Count - 1].IsNewRow ? 1 : 0); }
+			get { return Base.Count; }
 		}
 
 		public UltraGridRow this[int index]
@@ -823,9 +914,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			get
 			{
-				int n = 0;
-				foreach (DataGridViewRow r in m_grid.SelectedRows) if (!r.IsNewRow) n++;
-				return n;
+				return m_grid.SelectedRows.Count;
 			}
 		}
 
