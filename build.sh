@@ -15,6 +15,7 @@ XUNIT=$(ls -d "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.
 cp "$XUNIT"/xunit.* "$BIN"/
 if [ "${1:-}" = test ]; then
     export MONO_IOMAP=all LANG=cs_CZ.UTF-8 MONO_HELP_VIEWER=xdg-open
-    export XDG_DATA_HOME=$(mktemp -d) XDG_CONFIG_HOME=$(mktemp -d)
+    export HOME=$(mktemp -d)
+    export XDG_DATA_HOME=$HOME/.local/share XDG_CONFIG_HOME=$HOME/.config
     xvfb-run -a mono "$BIN/xunit.console.exe" 001_DBE/tests/bin/DBE.Tests.dll "$BIN/Strecha.Tests.dll" -noshadow -appdomains denied -parallel none
 fi

@@ -46,10 +46,12 @@ namespace DBE.Example
 			if (!ado.Connect())
 				return;
 
-			frmMaterialList frm = new frmMaterialList(ado);
-			Application.Run(frm);
-			if (frm.Chosen != null)
-				Console.WriteLine(string.Join(" | ", frm.Chosen.Row.ItemArray));
+			using (frmMaterialList frm = new frmMaterialList(ado))
+			{
+				frm.ShowDialog();
+				if (frm.Chosen != null)
+					Console.WriteLine(string.Join(" | ", frm.Chosen.Row.ItemArray));
+			}
 			ado.DisConnect();
 		}
 

@@ -1,8 +1,11 @@
 using System;
 using System.Data;
 using System.IO;
+using System.Reflection;
 using System.Runtime.CompilerServices;
+using System.Windows.Forms;
 using DBE;
+using Timer = System.Windows.Forms.Timer;
 using Xunit;
 
 namespace DBE.Tests
@@ -15,6 +18,7 @@ namespace DBE.Tests
 	{
 		protected readonly string m_Dir = Path.Combine(Path.GetTempPath(), "dbe-tests-" + Guid.NewGuid().ToString("N"));
 		protected readonly CUniAdo ado;
+		readonly Timer m_Watch = new Timer();
 
 		public TempDb()
 		{
@@ -25,11 +29,24 @@ namespace DBE.Tests
 			Directory.CreateDirectory(m_Dir);
 			File.Copy(Path.Combine(app, "lang/Cesky/Materialy.mdb"), Path.Combine(m_Dir, "Materialy.mdb"));
 			ado = new CUniAdo(CUniAdo.enProvider.ODBC, "Driver=" + driver + ";Database=" + Path.Combine(m_Dir, "Materialy.mdb"));
+			// DBE shows its failures in message boxes: each is printed and closed, so the test fails instead of waiting
+			m_Watch.Tick += delegate
+			{
+				foreach (Form f in Application.OpenForms)
+					if (f.GetType().Name == "MessageBoxForm")
+					{
+						Console.WriteLine("DBE: " + f.GetType().GetField("msgbox_text", BindingFlags.Instance | BindingFlags.NonPublic).GetValue(f));
+						f.Close();
+						break;
+					}
+			};
+			m_Watch.Start();
 			Assert.True(ado.Connect());
 		}
 
 		public void Dispose()
 		{
+			m_Watch.Dispose();
 			ado.DisConnect();
 			Directory.Delete(m_Dir, true);
 		}

@@ -203,7 +203,7 @@ Public Class frmKlimaVenkovni
     Private Sub btnMapa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapa.Click
         ' TrimEnd removes any trailing run of the characters '\', 'b', 'i' and 'n', not the
         ' literal "\bin" suffix.
-        frmMapa.pbMapa.Image = System.Drawing.Image.FromFile(Application.StartupPath.TrimEnd("\bin".ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\MapaOblasti" & ".png")
+        frmMapa.pbMapa.Image = System.Drawing.Image.FromFile((Application.StartupPath.TrimEnd("\bin".ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\MapaOblasti" & ".png").Replace("\", "/"))
         frmMapa.pbMapa.Visible = True
         frmMapa.ShowDialog()
     End Sub

@@ -85,7 +85,7 @@ Public Class frmOptions
         'standardizace jmena
         If frmOptions.MySettings.Nickname = "" Then
             fileParts = My.User.Name.Split("\"c)
-            frmOptions.MySettings.Nickname = fileParts(1) & "_________"
+            frmOptions.MySettings.Nickname = fileParts(fileParts.Length - 1) & "_________"
             frmOptions.MySettings.Nickname = frmOptions.MySettings.Nickname.Substring(0, 6)
             frmOptions.MySettings.Nickname = My.User.Name
         End If
@@ -424,8 +424,8 @@ Public Class frmOptions
 
             ' Each language folder needs both Translate.ini and Flag.bmp. FromFile throws if the
             ' bitmap is missing.
-            pbLang.Image = System.Drawing.Bitmap.FromFile(Application.StartupPath.TrimEnd("\bin".ToCharArray) + _
-               "\lang\" + cboLanguage.Text + "\Flag.bmp")
+            pbLang.Image = System.Drawing.Bitmap.FromFile((Application.StartupPath.TrimEnd("\bin".ToCharArray) + _
+               "\lang\" + cboLanguage.Text + "\Flag.bmp").Replace("\", "/"))
             MySettings.LanguageChanged = True
             objReader.Close()
 

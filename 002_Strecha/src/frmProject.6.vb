@@ -71,7 +71,7 @@ Partial Public Class frmProject
 
             Try
                 If File.Exists(dataDir & "\" & grafRezy & mesic & ".png") Then
-                    pbGrafRezy.Image = Image.FromFile(dataDir & "\" & grafRezy & mesic & ".png")
+                    pbGrafRezy.Image = Image.FromFile((dataDir & "\" & grafRezy & mesic & ".png").Replace("\", "/"))
                     pbGrafRezy.Refresh()
                     ' A found chart ends the search without advancing mesic.
                     Exit Do
@@ -303,7 +303,7 @@ Partial Public Class frmProject
                     TabMain.SelectedIndex = 5
                     ' načtení aktuální pbEkonomika
                     If File.Exists(dataDir & "\Naklady.png") Then
-                        pbEkonomika.Image = Image.FromFile(dataDir & "\Naklady.png")
+                        pbEkonomika.Image = Image.FromFile((dataDir & "\Naklady.png").Replace("\", "/"))
                         pbEkonomika.Refresh()
                     End If
                 Catch ex As Exception

@@ -136,7 +136,7 @@ Partial Public Class frmProject
         Try
             ' The cost graph is read from dir, while the log above comes from dataDir.
             If IO.File.Exists(dir & "\Naklady.png") Then
-                pbEkonomika.Image = Image.FromFile(dir & "\Naklady.png") : pbEkonomika.Refresh()
+                pbEkonomika.Image = Image.FromFile((dir & "\Naklady.png").Replace("\", "/")) : pbEkonomika.Refresh()
             End If
         Catch ex As Exception
             gShowError(ex, "LoadGraphs")
@@ -365,7 +365,7 @@ Partial Public Class frmProject
             If Not pbGrafTeOplt.Image Is Nothing Then pbGrafTeOplt.Image.Dispose()
             pbGrafTeOplt.Image = Nothing
             If IO.File.Exists(dataDir & "\PovrchTeplotaSchema.png") Then
-                pbGrafTeOplt.Image = Image.FromFile(dataDir & "\PovrchTeplotaSchema.png") : pbGrafTeOplt.Refresh()
+                pbGrafTeOplt.Image = Image.FromFile((dataDir & "\PovrchTeplotaSchema.png").Replace("\", "/")) : pbGrafTeOplt.Refresh()
             Else
                 ' Soubor grafu povrchové teploty neexistuje.
                 mbox(mess.msg(134))
@@ -383,7 +383,7 @@ Partial Public Class frmProject
         Try
             ' The file name comes from grafRezy, which is set just above to the schema graph.
             If IO.File.Exists(dataDir & "\" & grafRezy & ".png") Then
-                pbGrafRezy.Image = Image.FromFile(dataDir & "\" & grafRezy & ".png") : pbGrafRezy.Refresh()
+                pbGrafRezy.Image = Image.FromFile((dataDir & "\" & grafRezy & ".png").Replace("\", "/")) : pbGrafRezy.Refresh()
             Else
                 'Soubor grafu povrchové teploty  neexistuje.
                 mbox(mess.msg(134))
@@ -457,7 +457,7 @@ Partial Public Class frmProject
                     ' Switches to the cost tab so the new graph is visible once loaded.
                     Me.TabMain.SelectedIndex = 5
                     If IO.File.Exists(dataDir & "\Naklady.png") Then
-                        pbEkonomika.Image = Image.FromFile(dataDir & "\Naklady.png") : pbEkonomika.Refresh()
+                        pbEkonomika.Image = Image.FromFile((dataDir & "\Naklady.png").Replace("\", "/")) : pbEkonomika.Refresh()
                     End If
                 Catch ex As Exception
                     gShowError(ex, "SubTimerEkonomika")

@@ -63,7 +63,7 @@ Partial Public Class frmProject
             If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
                 ' The new frame is loaded before the old one is disposed, so the box never shows
                 ' an empty frame between ticks. Me.img is kept so OnPaint can restore it.
-                Me.img = Me.img.FromFile(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png")
+                Me.img = Me.img.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                 If Not Me.pbGrafRezy.Image Is Nothing Then Me.pbGrafRezy.Image.Dispose()
                 Me.pbGrafRezy.Image = Me.img
                 Me.pbGrafRezy.Refresh()
@@ -95,7 +95,7 @@ Partial Public Class frmProject
                 If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
                     ' FromFile is Shared, so the Nothing image in front of it is never
                     ' dereferenced.
-                    Me.pbGrafRezy.Image = pbGrafRezy.Image.FromFile(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png")
+                    Me.pbGrafRezy.Image = pbGrafRezy.Image.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                     pbGrafRezy.Refresh()
                     Exit Do
                 Else
@@ -131,7 +131,7 @@ Partial Public Class frmProject
             Try
 
                 If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
-                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png")
+                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                     Me.pbGrafRezy.Refresh()
                     Exit Do
                 Else
@@ -161,7 +161,7 @@ Partial Public Class frmProject
             ' A missing moisture balance file leaves the box empty with no message. The 730540
             ' balance instead reports message 139.
             If System.IO.File.Exists(Me.dataDir & "\AkumulVlhkost13788" & ".png") Then
-                Me.pbBilanceVlhkosti.Image = Me.pbBilanceVlhkosti.Image.FromFile(Me.dataDir & "\AkumulVlhkost13788" & ".png")
+                Me.pbBilanceVlhkosti.Image = Me.pbBilanceVlhkosti.Image.FromFile((Me.dataDir & "\AkumulVlhkost13788" & ".png").Replace("\", "/"))
                 Me.pbBilanceVlhkosti.Refresh()
             End If
 
@@ -207,7 +207,7 @@ Partial Public Class frmProject
             Try
 
                 If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
-                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png")
+                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                     Me.pbGrafRezy.Refresh()
                     Exit Do
                 Else
@@ -244,7 +244,7 @@ Partial Public Class frmProject
             Try
 
                 If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
-                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png")
+                    Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                     Me.pbGrafRezy.Refresh()
                     Exit Do
                 Else
@@ -274,7 +274,7 @@ Partial Public Class frmProject
         Try
             ' Unlike the sections, the schema file name carries no month number.
             If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & ".png") Then
-                Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile(Me.dataDir & "\" & Me.grafRezy & ".png")
+                Me.pbGrafRezy.Image = Me.pbGrafRezy.Image.FromFile((Me.dataDir & "\" & Me.grafRezy & ".png").Replace("\", "/"))
                 Me.pbGrafRezy.Refresh()
             Else
                 SVC.mbox(Messages.msg(139))
@@ -289,7 +289,7 @@ Partial Public Class frmProject
             If Not Me.pbGrafTeOplt.Image Is Nothing Then Me.pbGrafTeOplt.Image.Dispose()
             Me.pbGrafTeOplt.Image = Nothing
             If System.IO.File.Exists(Me.dataDir & "\" & "PovrchTeplota" & ".png") Then
-                Me.pbGrafTeOplt.Image = Me.pbGrafTeOplt.Image.FromFile(Me.dataDir & "\" & "PovrchTeplota" & ".png")
+                Me.pbGrafTeOplt.Image = Me.pbGrafTeOplt.Image.FromFile((Me.dataDir & "\" & "PovrchTeplota" & ".png").Replace("\", "/"))
                 Me.pbGrafTeOplt.Refresh()
             End If
 
@@ -304,7 +304,7 @@ Partial Public Class frmProject
             If Not Me.pbGrafTeOplt.Image Is Nothing Then Me.pbGrafTeOplt.Image.Dispose()
             Me.pbGrafTeOplt.Image = Nothing
             If System.IO.File.Exists(Me.dataDir & "\" & "PovrchRh" & ".png") Then
-                Me.pbGrafTeOplt.Image = Me.pbGrafTeOplt.Image.FromFile(Me.dataDir & "\" & "PovrchRh" & ".png")
+                Me.pbGrafTeOplt.Image = Me.pbGrafTeOplt.Image.FromFile((Me.dataDir & "\" & "PovrchRh" & ".png").Replace("\", "/"))
                 Me.pbGrafTeOplt.Refresh()
             Else
                 SVC.mbox(Messages.msg(139))
@@ -321,7 +321,7 @@ Partial Public Class frmProject
         Me.pbBilanceVlhkosti.Image = Nothing
         Try
             If System.IO.File.Exists(Me.dataDir & "\" & "Bilance730540" & ".png") Then
-                Me.pbBilanceVlhkosti.Image = Me.pbBilanceVlhkosti.Image.FromFile(Me.dataDir & "\" & "Bilance730540" & ".png")
+                Me.pbBilanceVlhkosti.Image = Me.pbBilanceVlhkosti.Image.FromFile((Me.dataDir & "\" & "Bilance730540" & ".png").Replace("\", "/"))
                 Me.pbBilanceVlhkosti.Refresh()
             Else
                 SVC.mbox(Messages.msg(139))

@@ -42,8 +42,6 @@ namespace Infragistics.Win
 	{
 		private List<ValueListItem> m_list = new List<ValueListItem>();
 
-		public int Count { get { return m_list.Count; } }
-		public ValueListItem this[int index] { get { return m_list[index]; } }
 		public void Clear() { m_list.Clear(); }
 		public ValueListItem Add(object dataValue, string displayText)
 		{
@@ -59,7 +57,6 @@ namespace Infragistics.Win
 		internal ValueListItem(object dataValue, string displayText) { DataValue = dataValue; DisplayText = displayText; }
 		public object DataValue { get; private set; }
 		public string DisplayText { get; private set; }
-		public override string ToString() { return DisplayText; }
 	}
 
 	public class Appearance
@@ -173,10 +170,13 @@ namespace Infragistics.Win.UltraWinGrid
 							col.HeaderText = pd.DisplayName;
 							col.ValueType = pd.PropertyType;
 							col.Tag = new UltraGridColumn(this, col, pd.Name);
+							if (m_rowFiltering) col.SortMode = DataGridViewColumnSortMode.NotSortable;
 							Columns.Add(col);
 						}
 					}
 					base.DataSource = value;
+					IBindingList list = value == null ? null : ListBindingHelper.GetList(value) as IBindingList;
+					ReadOnly = list != null && !list.AllowEdit;
 					m_active = null;
 					if (value != null && InitializeLayout != null) InitializeLayout(this, new InitializeLayoutEventArgs(m_layout));
 				}
@@ -185,7 +185,8 @@ namespace Infragistics.Win.UltraWinGrid
 			}
 		}
 
-		/// <summary>The row with the current cell; null when there is none or it is the add-row template.</summary>
+		/// <summary>The row with the current cell (null when there is none). Setting null commits the
+		/// cell edit and the row, and deactivates the row.</summary>
 		public UltraGridRow ActiveRow
 		{
 			get { return m_leaving != null ? m_leaving : CurrentGridRow(); }
@@ -193,7 +194,7 @@ namespace Infragistics.Win.UltraWinGrid
 			{
 				if (value == null)
 				{
-					EndEdit();
+					EndCellEdit();
 					CurrentCell = null;
 					CommitRow();
 				}
@@ -208,7 +209,7 @@ namespace Infragistics.Win.UltraWinGrid
 		/// <summary>Commits the cell being edited and the active row to the data source.</summary>
 		public void UpdateData()
 		{
-			EndEdit();
+			EndCellEdit();
 			CommitRow();
 		}
 
@@ -238,6 +239,13 @@ namespace Infragistics.Win.UltraWinGrid
 			DataGridViewCell c = CurrentCell;
 			if (c == null || c.RowIndex < 0) return null;
 			return Wrap(base.Rows[c.RowIndex]);
+		}
+
+		// Ends the cell edit. Mono's EndEdit focuses the grid unless the context is LeaveControl,
+		// so a grid that has lost the focus (Leave handlers) does not take it back.
+		private bool EndCellEdit()
+		{
+			return EndEdit(ContainsFocus ? DataGridViewDataErrorContexts.Commit : DataGridViewDataErrorContexts.LeaveControl);
 		}
 
 		// Writes the pending row edit (DataRowView.EndEdit) through the currency manager.
@@ -284,7 +292,7 @@ namespace Infragistics.Win.UltraWinGrid
 		//-----------------------------------------------------------------
 		// Add-row (Override.AllowAddNew = TemplateOnBottom). DataGridView's own new row loses
 		// the added row under Mono, so the grid draws an empty template row under the last row;
-		// a click on it, or Down on the last row, adds a row to the bound DataView, raises
+		// a click on it, or Down on the last row, adds a row to the bound table, raises
 		// AfterRowInsert and activates the new row for editing.
 		//-----------------------------------------------------------------
 		private Rectangle m_template;
@@ -332,11 +340,16 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnMouseDown(MouseEventArgs e)
 		{
+			// Mono's grid does not always take the focus back on a click after an edit.
+			if (!ContainsFocus) Focus();
 			if (e.Button == MouseButtons.Left && m_template.Contains(e.Location) && CanAddRow())
 			{
 				int col = -1;
 				foreach (DataGridViewColumn c in Columns)
-					if (c.Visible && GetColumnDisplayRectangle(c.Index, false).Contains(e.X, GetColumnDisplayRectangle(c.Index, false).Top)) col = c.Index;
+				{
+					Rectangle r = GetColumnDisplayRectangle(c.Index, false);
+					if (c.Visible && e.X >= r.Left && e.X < r.Right) col = c.Index;
+				}
 				AddRow(col);
 				return;
 			}
@@ -345,14 +358,19 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private void AddRow(int column)
 		{
-			if (!EndEdit()) return;
+			if (!EndCellEdit()) return;
 			CommitRow();
-			DataView dv = BoundView();
-			DataRowView drv = dv.AddNew();
-			drv.EndEdit();
+			// A row added to the table reaches the grid as one new item (DataView.AddNew gives two
+			// grid rows under Mono).
+			DataTable table = BoundView().Table;
+			DataRow row = table.NewRow();
+			table.Rows.Add(row);
 			int index = -1;
 			for (int i = 0; i < base.Rows.Count; i++)
-				if (base.Rows[i].DataBoundItem == drv || (base.Rows[i].DataBoundItem is DataRowView && ((DataRowView)base.Rows[i].DataBoundItem).Row == drv.Row)) index = i;
+			{
+				DataRowView drv = base.Rows[i].DataBoundItem as DataRowView;
+				if (drv != null && drv.Row == row) index = i;
+			}
 			if (index < 0) return;
 			bool binding = m_binding;
 			m_binding = true;
@@ -373,10 +391,34 @@ namespace Infragistics.Win.UltraWinGrid
 			return -1;
 		}
 
-		protected override void OnUserDeletedRow(DataGridViewRowEventArgs e)
+		// While a cell list is open its keys stay with it, and Enter or Escape closes it (raising
+		// AfterCellListCloseUp); Down on the last row goes to the add-row; Delete removes
+		// the selected rows from the data source, then raises AfterRowsDeleted.
+		protected override bool ProcessDataGridViewKey(KeyEventArgs e)
 		{
-			base.OnUserDeletedRow(e);
+			DropDownEditor dd = EditingControl as DropDownEditor;
+			if (dd != null && dd.DroppedDown)
+			{
+				if (e.KeyCode == Keys.Enter || e.KeyCode == Keys.Escape) dd.DroppedDown = false;
+				return true;
+			}
+			if (m_listClosed && e.KeyCode == Keys.Enter) return true;
+			if (e.KeyData == Keys.Down && CurrentCell != null && CurrentCell.RowIndex == base.Rows.Count - 1 && CanAddRow())
+			{
+				AddRow(CurrentCell.ColumnIndex);
+				return true;
+			}
+			if (e.KeyCode != Keys.Delete || IsCurrentCellInEditMode || !AllowUserToDeleteRows || ReadOnly || SelectedRows.Count == 0)
+				return base.ProcessDataGridViewKey(e);
+			DataView dv = BoundView();
+			if (dv == null || !dv.AllowDelete) return true;
+			CommitRow();
+			List<DataRowView> rows = new List<DataRowView>();
+			foreach (DataGridViewRow r in SelectedRows)
+				if (r.DataBoundItem is DataRowView) rows.Add((DataRowView)r.DataBoundItem);
+			foreach (DataRowView drv in rows) drv.Delete();
 			if (AfterRowsDeleted != null) AfterRowsDeleted(this, EventArgs.Empty);
+			return true;
 		}
 
 		// A cell without an editor (check box) reports its change here, an editor by its text.
@@ -453,8 +495,12 @@ namespace Infragistics.Win.UltraWinGrid
 			if (udd != null) udd.RaiseBeforeDropDown();
 		}
 
+		private bool m_listClosed;   // the Enter that closed a cell list does not move the row
+
 		private void EditorDropDownClosed(object sender, EventArgs e)
 		{
+			m_listClosed = true;
+			if (IsHandleCreated) BeginInvoke((MethodInvoker)delegate { m_listClosed = false; });
 			if (AfterCellListCloseUp != null) AfterCellListCloseUp(this, new CellEventArgs());
 		}
 
@@ -472,15 +518,9 @@ namespace Infragistics.Win.UltraWinGrid
 			if (dd != null) dd.DroppedDown = true;
 		}
 
-		// Enter on the grid itself (not in an editor) reaches KeyDown, as the forms expect; Down on
-		// the last row goes to the add-row.
+		// Enter on the grid itself (not in an editor) reaches KeyDown, as the forms expect.
 		protected override bool ProcessDialogKey(Keys keyData)
 		{
-			if (keyData == Keys.Down && CurrentCell != null && CurrentCell.RowIndex == base.Rows.Count - 1 && CanAddRow())
-			{
-				AddRow(CurrentCell.ColumnIndex);
-				return true;
-			}
 			if (keyData == Keys.Enter && !IsCurrentCellInEditMode)
 			{
 				KeyEventArgs ke = new KeyEventArgs(keyData);
@@ -540,7 +580,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private void SetFilter(DataView dv, string key, object value)
 		{
-			EndEdit();
+			EndCellEdit();
 			CommitRow();
 			if (value == null) m_filters.Remove(key); else m_filters[key] = value;
 			List<string> parts = new List<string>();
@@ -708,7 +748,6 @@ namespace Infragistics.Win.UltraWinGrid
 		private List<UltraGridColumn> m_list;
 		internal ColumnsCollection(List<UltraGridColumn> list) { m_list = list; }
 
-		public int Count { get { return m_list.Count; } }
 		public UltraGridColumn this[int index] { get { return m_list[index]; } }
 
 		/// <summary>The column by key, without regard to case.</summary>
@@ -734,7 +773,7 @@ namespace Infragistics.Win.UltraWinGrid
 
 		internal UltraGridOverride(UltraGrid grid) { m_grid = grid; }
 
-		/// <summary>TemplateOnBottom shows DataGridView's new row at the bottom.</summary>
+		/// <summary>TemplateOnBottom shows the add-row under the last row.</summary>
 		public AllowAddNew AllowAddNew
 		{
 			get { return m_allowAddNew; }
@@ -841,7 +880,7 @@ namespace Infragistics.Win.UltraWinGrid
 			m_col.HeaderCell.Style.Font = new Font(name, f.Size, f.Style);
 		}
 
-		private void Repaint() { if (m_grid != null && m_col != null) m_grid.InvalidateColumn(m_col.Index); }
+		private void Repaint() { if (m_grid != null && m_col != null && m_col.Index >= 0) m_grid.InvalidateColumn(m_col.Index); }
 	}
 
 	public class ColumnHeader
@@ -868,7 +907,6 @@ namespace Infragistics.Win.UltraWinGrid
 	//---------------------------------------------------------------------
 	// Rows and cells
 	//---------------------------------------------------------------------
-	/// <summary>The data rows (the add-row template is not one).</summary>
 	public class RowsCollection : IEnumerable
 	{
 		private UltraGrid m_grid;
@@ -876,24 +914,13 @@ namespace Infragistics.Win.UltraWinGrid
 
 		private DataGridViewRowCollection Base { get { return ((DataGridView)m_grid).Rows; } }
 
-		public int Count
-		{
-			get { return Base.Count; }
-		}
-
-		public UltraGridRow this[int index]
-		{
-			get
-			{
-				if (index < 0 || index >= Count) throw new ArgumentOutOfRangeException("index");
-				return m_grid.Wrap(Base[index]);
-			}
-		}
+		public int Count { get { return Base.Count; } }
+		public UltraGridRow this[int index] { get { return m_grid.Wrap(Base[index]); } }
 
 		public IEnumerator GetEnumerator()
 		{
 			List<UltraGridRow> res = new List<UltraGridRow>();
-			for (int i = 0; i < Count; i++) res.Add(this[i]);
+			foreach (DataGridViewRow r in Base) res.Add(m_grid.Wrap(r));
 			return res.GetEnumerator();
 		}
 	}
@@ -910,13 +937,7 @@ namespace Infragistics.Win.UltraWinGrid
 		private UltraGrid m_grid;
 		internal SelectedRowsCollection(UltraGrid grid) { m_grid = grid; }
 
-		public int Count
-		{
-			get
-			{
-				return m_grid.SelectedRows.Count;
-			}
-		}
+		public int Count { get { return m_grid.SelectedRows.Count; } }
 
 		public void Clear() { m_grid.ClearSelection(); }
 	}
