@@ -99,6 +99,12 @@ Public Class frmMain
         ' Only exceptions raised after this point reach the handler.
         AddHandler Application.ThreadException, AddressOf eh.Application_ThreadException
 
+        ' Mono's Czech culture has an empty NaN symbol, with which "" parses as NaN and counts as a
+        ' number; the program's threads get the culture with the usual symbol.
+        Dim kultura As Globalization.CultureInfo = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
+        kultura.NumberFormat.NaNSymbol = "NaN"
+        Globalization.CultureInfo.DefaultThreadCurrentCulture = kultura
+        Threading.Thread.CurrentThread.CurrentCulture = kultura
 
         Options.Read()
         ' Invalid options force the dialog before the rest of Load runs. Valid ones are written
