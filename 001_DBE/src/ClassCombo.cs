@@ -33,6 +33,8 @@ namespace DBE
             m_SaveMember = enComboSaveMember.SaveValue;
 
             this.SelectedIndexChanged += new EventHandler(OnSelectedIndexChanged);
+            // typing changes it as well (setting Text by code raises no KeyPress)
+            this.KeyPress += new System.Windows.Forms.KeyPressEventHandler(OnSelectedIndexChanged);
 
         }
 

@@ -342,7 +342,7 @@ namespace DBE
 			Numeric,
 			Price,
 			DateShort,
-			// other names for the same types: text, whole number, decimal number
+			// other names for the same types: text, number, decimal number
 			Str = Text,
 			First = Text,
 			enInteger = Numeric,

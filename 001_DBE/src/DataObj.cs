@@ -501,7 +501,14 @@ namespace DBE
 					Cmb = obj as ClassCombo;
 					// save the value from database or the text from combobox
 					if (Cmb._ComboSaveMember == ClassCombo.enComboSaveMember.SaveValue)
-						row[Cmb._DataField] = Cmb._GetSelItemDBVAL(); 
+					{
+						// an editable combo writes only a value the user gave it, also a typed one
+						// that is not among its items; otherwise the field keeps its value
+						if (Cmb.DropDownStyle != ComboBoxStyle.DropDown)
+							row[Cmb._DataField] = Cmb._GetSelItemDBVAL(); 
+						else if (Cmb._IsChanged)
+							row[Cmb._DataField] = (Cmb.SelectedItem == null && !Cmb.Text.Equals("")) ? Cmb.Text : Cmb._GetSelItemDBVAL();
+					}
 					else
 					{
 						cl_ = (ClassList)Cmb.SelectedItem;
@@ -606,7 +613,11 @@ namespace DBE
                         Cmb = obj as ClassCombo;
 						// set as data are saved -- save member or text
 						if (Cmb._ComboSaveMember == ClassCombo.enComboSaveMember.SaveValue)
-							Cmb._SetItemByVAL(cs.nlTXT(row[Cmb._DataField]));
+						{
+							// an editable combo shows a value that is not among its items as its text
+							if (!Cmb._SetItemByVAL(cs.nlTXT(row[Cmb._DataField])) && Cmb.DropDownStyle == ComboBoxStyle.DropDown)
+								Cmb.Text = cs.nlTXT(row[Cmb._DataField]);
+						}
 						else
 						{
 							// set by text, combosavemember is text

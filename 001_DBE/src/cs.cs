@@ -355,6 +355,11 @@ namespace DBE
             if (keyargs.KeyChar < 20)
                 return;
 
+            // The decimal point and comma pass, as in EBoxPrice: the program's number fields also
+            // hold decimals (a conductivity of 0,18).
+            if ((keyargs.KeyChar.ToString() == ".") || (keyargs.KeyChar.ToString() == ","))
+                return;
+
             // A non-digit key is rejected, but the method keeps going, so the length check below
             // may beep a second time.
             if (!(IsNumeric(keyargs.KeyChar.ToString())))

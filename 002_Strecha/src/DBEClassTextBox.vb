@@ -8,7 +8,7 @@ Public Class DBEClassTextBox
     End Sub
     Private Sub txtChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.TextChanged
         Select Case Me._EntryType
-            Case enEntryType.Number
+            Case enEntryType.Number, enEntryType.Numeric
                 ' Assigning Text raises TextChanged again when the value differs, so the
                 ' conversion must leave already converted text unchanged.
                 sender.text = MyMath.CarkaToDot(sender.text)
@@ -16,7 +16,7 @@ Public Class DBEClassTextBox
     End Sub
     Private Sub keyEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Select Case Me._EntryType
-            Case enEntryType.Number
+            Case enEntryType.Number, enEntryType.Numeric
                 If e.KeyChar.ToString = "." Or e.KeyChar.ToString = "," Then
                     ' Both the period and the comma keys enter the current culture's decimal
                     ' separator.

@@ -616,6 +616,9 @@ jump4:
                 If poradi13788 = 1 Then
                     akumulovanaVlhkost13788(0) = akumulovanaVlhkost(0)
                 End If
+                ' The month computed before this one (October follows the start value, January
+                ' follows December), not slot i - 1 as PřepočetVlhkosti takes it.
+                ZmenaVlhkostiZaMesic(i) = akumulovanaVlhkost13788(poradi13788) - akumulovanaVlhkost13788(poradi13788 - 1)
 
                 roVlhkostiKrokve13788(i) = roVlhkostiKrokve13788(i)
 

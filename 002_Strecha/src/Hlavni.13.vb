@@ -325,7 +325,8 @@ Partial Friend Class Hlavni
 
         vlhkostKrokve(mesic) = roVlhkostiKrokve13788(mesic) / HustotaKrokev
 
-        ' This needs akumulovanaVlhkost(mesic - 1); month 0 is set by PřepočetZabudVlhkosti.
+        ' This needs akumulovanaVlhkost(mesic - 1); month 0 is set by PřepočetZabudVlhkosti. The
+        ' 13788 run sets it again from the previous month (KlimatickyCyklus13788).
         ZmenaVlhkostiZaMesic(mesic) = akumulovanaVlhkost(mesic) - akumulovanaVlhkost(mesic - 1)
 
 

@@ -21,16 +21,16 @@ Partial Friend Class Hlavni
             Me.myparent = parent
 
             'data pro investici
-            dtMaterial = NactiTabulku("SELECT * FROM Material", Nothing)
-            dtProjekt_Vrstvy = NactiTabulku("SELECT * FROM Projekt_Vrstvy WHERE Fk_projekt = ? ORDER BY Cislo_Vrstvy", pkProject)
+            ClassShared.ADO.GetDataTable("SELECT * FROM Material", dtMaterial)
+            dtProjekt_Vrstvy = ClassShared.GetDataTable("SELECT * FROM Projekt_Vrstvy WHERE Fk_projekt = ? ORDER BY Cislo_Vrstvy", pkProject)
             If onlyInputs Then Exit Sub
 
             'okrajové podmínky a ekonomika
-            dtKlima_Vypocet = NactiTabulku("SELECT * FROM Klima_Vypocet WHERE Fk_Projekt = ?", pkProject)
-            dtKlima_VypoctoveHodnoty = NactiTabulku("SELECT * FROM Klima_VypoctoveHodnoty WHERE Fk_Projekt = ?", pkProject)
-            dtKlima13788 = NactiTabulku("SELECT * FROM Klima13788 WHERE Fk_Projekt = ?", pkProject)
-            dtKlima730540 = NactiTabulku("SELECT * FROM Klima730540 WHERE Fk_Projekt = ?", pkProject)
-            dtProjekt_Ekonomika = NactiTabulku("SELECT * FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", pkProject)
+            dtKlima_Vypocet = ClassShared.GetDataTable("SELECT * FROM Klima_Vypocet WHERE Fk_Projekt = ?", pkProject)
+            dtKlima_VypoctoveHodnoty = ClassShared.GetDataTable("SELECT * FROM Klima_VypoctoveHodnoty WHERE Fk_Projekt = ?", pkProject)
+            dtKlima13788 = ClassShared.GetDataTable("SELECT * FROM Klima13788 WHERE Fk_Projekt = ?", pkProject)
+            dtKlima730540 = ClassShared.GetDataTable("SELECT * FROM Klima730540 WHERE Fk_Projekt = ?", pkProject)
+            dtProjekt_Ekonomika = ClassShared.GetDataTable("SELECT * FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", pkProject)
 
             ' The engine reads this project's row as Rows(0) (VypocetVlhkosti, KlimatickyCyklus13788).
             drVypocet = dtKlima_Vypocet.Rows(0)
@@ -47,10 +47,13 @@ Partial Friend Class Hlavni
             vypocetProVypoctoveHodnoty = bilanceNavrhove
 
             'nejistoty: U ve W/m2K, teplota povrchu v K, kondenzace v kg/m2 za 30 dní
+            ' Tighter U tolerances do not help: the heat iteration then runs thousands of steps and
+            ' U wanders away (0.001 gave U 4 % higher and almost no condensation where Glaser's
+            ' method gives some).
             If preCalc Then
-                nejistotaU = 0.01 : nejistotaTmin = 1 : nejistotaKondenzace = 0.01
+                nejistotaU = 0.03 : nejistotaTmin = 0.5 : nejistotaKondenzace = 0.03
             Else
-                nejistotaU = 0.001 : nejistotaTmin = 0.1 : nejistotaKondenzace = 0.001
+                nejistotaU = 0.01 : nejistotaTmin = 0.1 : nejistotaKondenzace = 0.01
             End If
 
             ' 10 for U, 10 for the surface temperatures, 10 per ČSN 730540 period, 120 per 13788 year.
@@ -88,26 +91,6 @@ Partial Friend Class Hlavni
             gShowError(ex, "HlavníProgram")
         End Try
     End Sub
-
-    ''' <summary>
-    ''' One table from the project database; pk (the project key) is the value of the
-    ''' statement's single parameter.
-    ''' </summary>
-    Private Function NactiTabulku(ByVal sql As String, ByVal pk As String) As DataTable
-        Dim dt As New DataTable
-        Dim cmd As IDbCommand = ClassShared.ADO.GetDataCommand()
-        cmd.Connection = ClassShared.ADO.Connection()
-        cmd.CommandText = sql
-        If pk IsNot Nothing Then
-            Dim par As IDbDataParameter = ClassShared.ADO.GetDataParameter()
-            par.Value = CInt(Val(pk))
-            cmd.Parameters.Add(par)
-        End If
-        Using rd As IDataReader = cmd.ExecuteReader()
-            dt.Load(rd)
-        End Using
-        Return dt
-    End Function
 
     ''' <summary>
     ''' Runs gnuplot on the project's script in dataDir, whose data and pictures are named without

@@ -83,7 +83,7 @@ Public Class frmMain
                 ' The second button is the default. Yes opens the site, Cancel keeps the window
                 ' open, and any other answer closes it.
                 answer = mboxqs(aa, MessageBoxDefaultButton.Button2)
-                If answer = DialogResult.Yes Then Process.Start(ss)
+                If answer = DialogResult.Yes Then Process.Start("xdg-open", ss)
                 If answer = DialogResult.Cancel Then e.Cancel = True
 
             End If
@@ -242,10 +242,10 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Process.Start opens the file with its associated application.
+    ''' xdg-open opens the file with its associated application.
     ''' </summary>
     Private Sub mnuLicence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLicence.Click, mnuLic.Click
-        Process.Start(langDir & "/licence.rtf")
+        Process.Start("xdg-open", """" & (langDir & "/licence.rtf").Replace("\", "/") & """")
     End Sub
 
     Private Sub mnuMoznosti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions.Click, mnuMoznosti.Click
@@ -267,7 +267,7 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuPozadavky_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPozadavky.Click
-        Process.Start(langDir & "\PozadavkyU.pdf")
+        Process.Start("xdg-open", """" & (langDir & "\PozadavkyU.pdf").Replace("\", "/") & """")
     End Sub
     ''' <summary>
     ''' Opens a new project window as an MDI child with the shared options; its Load starts an
@@ -309,9 +309,9 @@ Public Class frmMain
     Private Sub mnuWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWeb.Click
         If frmOptions.MySettings.CompanyName.ToUpper = "URSA" Then
             Dim ss As String = msg(378)
-            Process.Start(ss)
+            Process.Start("xdg-open", ss)
         Else
-            Process.Start("http://www.selneza.example")
+            Process.Start("xdg-open", "http://www.selneza.example")
         End If
 
     End Sub
@@ -376,6 +376,8 @@ Public Class frmMain
         Catch ex As Exception
             gShowError(ex, "mnuMdbImport")
         End Try
+        ' Connects again, so the project windows read and save the new database.
+        ADO.Connect()
 
 
     End Sub
@@ -405,6 +407,7 @@ Public Class frmMain
         Catch ex As Exception
             gShowError(ex, "mnuMdbExport")
         End Try
+        ADO.Connect()
     End Sub
 
     Private Sub mnuMdbObnovit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMdbObnovit.Click
@@ -440,13 +443,14 @@ Public Class frmMain
                 gShowError(ex, "mnuMdbObnovit")
             End Try
         End If
+        ADO.Connect()
     End Sub
 
     Private Sub mnuMdbOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuMdbOpen.Click
 
 
         ' Opens the database in the application associated with .mdb.
-        Process.Start(dbProjektyPath)
+        Process.Start("xdg-open", """" & dbProjektyPath.Replace("\", "/") & """")
 
     End Sub
 

@@ -366,7 +366,7 @@ Public Class frmOptions
         Dim objFBrws As New Windows.Forms.OpenFileDialog
         objFBrws.CheckFileExists = True
         objFBrws.CheckPathExists = True
-        objFBrws.Filter = "exe |*.exe"
+        objFBrws.Filter = "exe, gnuplot |*.exe;gnuplot*"
 
         Try
             If System.IO.File.Exists(txtGnuPlotExeFile.Text) = True Then

@@ -21,6 +21,10 @@ Partial Public Class frmProject
         Me.UltraDropDown1.DataSource = dtMaterial
         Me.UltraDropDown1.DisplayMember = "Nazev_Materialu"
         Me.UltraDropDown1.ValueMember = "Pk_Material"
+        Me.grd.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.TemplateOnBottom
+        ' Mono widens the anchored grid by the tab page's growth before it scales it, so that it
+        ' covers btnUP and btnDown; it ends beside them, as designed.
+        Me.grd.Width = Me.btnUP.Left - 2 - Me.grd.Left
 
         ' Typ_Kce is the position in this list, 1 to 5.
         For i As Integer = 380 To 384
@@ -101,7 +105,6 @@ Partial Public Class frmProject
         Me.UcKlima1.PK_Project = PK
         Me.UcKlima1.LoadProjectData(False, PK)
         EnableTabs(True)
-        EnableDisbaleTAB(-1)
         justLoading = False
         SetUpdate(False, True)
     End Sub
@@ -146,12 +149,12 @@ Partial Public Class frmProject
     End Function
 
     ''' <summary>
-    ''' The rafter group box is for a rafter layer (8), the batten one for a batten layer (9).
+    ''' The rafter group box shows for a rafter layer (8), the batten one for a batten layer (9).
     ''' </summary>
     Private Sub EnableDisbaleTAB(ByVal fk_material As Object)
         If Not bEnable_EnableDisableTAB Then Exit Sub
-        Me.grbKrokve.Enabled = (CStr(fk_material) = "8")
-        Me.grbLate.Enabled = (CStr(fk_material) = "9")
+        Me.grbKrokve.Visible = (CStr(fk_material) = "8")
+        Me.grbLate.Visible = (CStr(fk_material) = "9")
     End Sub
 #End Region
 
@@ -167,6 +170,8 @@ Partial Public Class frmProject
         For Each dt As DataTable In New DataTable() {dtProjekt, dtEKO}
             dt.AcceptChanges()
             For Each r As DataRow In dt.Rows
+                ' The grid may write into its active row while another row changes.
+                r.AcceptChanges()
                 r.SetAdded()
             Next
         Next

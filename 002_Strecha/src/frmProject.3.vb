@@ -208,6 +208,10 @@ Partial Public Class frmProject
         ' Commits the value picked from the cell list to the data source immediately instead of
         ' waiting for the cell to be left.
         grd.UpdateData()
+        ' A material picked for the row shows its group box and its thicknesses at once.
+        Dim material As Object = grd.ActiveRow.Cells("fk_material").Value
+        Me.EnableDisbaleTAB(ClassUF.nlTXT(material))
+        Me.UpdateTloustkamaterialuCBOvGridu(ClassUF.nlTXT(material))
         Cursor.Current = Cursors.Default
     End Sub
 

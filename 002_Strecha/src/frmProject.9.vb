@@ -40,6 +40,11 @@ Partial Public Class frmProject
             frmKlimaVenkovni1.txtPlochaKce.Text = txtEko_Plocha_Strechy.Text
             frmKlimaVenkovni1.txtCelkW.Text = txtEko_CelkW.Text
 
+            ' Mono's ShowDialog, unlike .NET's, keeps the DialogResult of the last showing, so
+            ' closing a step's window would count as OK; each step starts from None.
+            frmKlimaLokalita1.DialogResult = Windows.Forms.DialogResult.None
+            frmKlimaVenkovni1.DialogResult = Windows.Forms.DialogResult.None
+            frmKlimaVnitrni1.DialogResult = Windows.Forms.DialogResult.None
             If frmKlimaLokalita1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Me.SendToBack()
                 Exit Sub
@@ -73,7 +78,9 @@ Partial Public Class frmProject
             Exit Sub
         End If
 
-        frmKlimaVnitrni1.cboVlhkostniTrida.SelectedItem = txtEko_RhTrida.Text
+        ' The items are VlhTrida objects, so the stored class is found by its text; an unknown text
+        ' keeps the current class.
+        If frmKlimaVnitrni1.cboVlhkostniTrida.FindStringExact(txtEko_RhTrida.Text) <> -1 Then frmKlimaVnitrni1.cboVlhkostniTrida.SelectedIndex = frmKlimaVnitrni1.cboVlhkostniTrida.FindStringExact(txtEko_RhTrida.Text)
         frmKlimaVnitrni1.cboZpusobVytapeni.SelectedItem = txtEko_Vytapeni.Text
         frmKlimaVnitrni1.txtTiVzduch.Text = txtEkot_Int.Text
         frmKlimaVnitrni1.txtVlhkostVnitrni.Text = txtEko_RhInt.Text
@@ -318,8 +325,9 @@ Partial Public Class frmProject
         txtEkot_Ext.TextChanged, txtEkot_Int.TextChanged
 
         ' Only the roof area triggers a recalculation and a new investment, which uses the area
-        ' and the current layer row count. The other fields are just checked as numbers.
-        If sender.name = txtEko_Plocha_Strechy.Name Then
+        ' and the current layer row count; an emptied area (a cleared form) gives none. The other
+        ' fields are just checked as numbers.
+        If sender.name = txtEko_Plocha_Strechy.Name AndAlso txtEko_Plocha_Strechy.Text <> "" Then
             Hlavni1.HlavníProgram(mnuExportExcel.Checked, PK_Project, preCalc, fm, Me, 1, True)
 
             txtEko_Investice.Text = MyMath.RoundTXT(Hlavni1.Investice(txtEko_Plocha_Strechy.Text, Hlavni1.dtProjekt_Vrstvy.Rows.Count), 1)

@@ -24,6 +24,9 @@ Public Class ucKlima
     Private da730540 As Odbc.OdbcDataAdapter
     Private dtNavrhove As DataTable
     Private daNavrhove As Odbc.OdbcDataAdapter
+    ' One data object saves through the adapters above: DBE adds its row handler to an adapter on
+    ' every save, and the handler of a data object that is done no longer knows the key column.
+    Private ctrl As New DBE.ClassDataObj(ClassShared.ADO)
 
     Private m_prumTeVzduch As Double
     Private m_maxTeVzduch As Double
@@ -320,7 +323,6 @@ Public Class ucKlima
         Try
             If m_PK_Project = "" Or m_PK_Project = "-1" Then Return False
             Dim PK As Long = CLng(m_PK_Project)
-            Dim ctrl As New DBE.ClassDataObj(ClassShared.ADO)
 
             ' Finishes a cell edit that is still open.
             Me.grd.UpdateData()
