@@ -32,7 +32,8 @@ Public Class frmMain
     Dim dbProjektyPath As String = Application.LocalUserAppDataPath & "\Projekty.mdb"
     Dim newdbProjektyPath As String
     Dim dbMaterialyPath As String
-    Public INIPath As String
+    ' Shared: the calculation thread reads it too, and default form instances are per thread.
+    Public Shared INIPath As String
 
 #Region " Windows Form Designer generated code "
 
