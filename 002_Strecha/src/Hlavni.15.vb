@@ -24,6 +24,11 @@ Partial Friend Class Hlavni
             ClassShared.ADO.GetDataTable("SELECT * FROM Material", dtMaterial)
             dtProjekt_Vrstvy = ClassShared.GetDataTable("SELECT * FROM Projekt_Vrstvy WHERE Fk_projekt = ? ORDER BY Cislo_Vrstvy", pkProject)
             If onlyInputs Then Exit Sub
+            If dtProjekt_Vrstvy.Rows.Count = 0 Then
+                mboxEx(Mess.Messages.msg(192) & "1")      'Není definována vrstva č.
+                chybaVZadavaniHodnot = True
+                Exit Sub
+            End If
 
             'okrajové podmínky a ekonomika
             dtKlima_Vypocet = ClassShared.GetDataTable("SELECT * FROM Klima_Vypocet WHERE Fk_Projekt = ?", pkProject)
@@ -31,6 +36,11 @@ Partial Friend Class Hlavni
             dtKlima13788 = ClassShared.GetDataTable("SELECT * FROM Klima13788 WHERE Fk_Projekt = ?", pkProject)
             dtKlima730540 = ClassShared.GetDataTable("SELECT * FROM Klima730540 WHERE Fk_Projekt = ?", pkProject)
             dtProjekt_Ekonomika = ClassShared.GetDataTable("SELECT * FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", pkProject)
+            If dtKlima_VypoctoveHodnoty.Rows.Count = 0 Then
+                mboxEx(Mess.Messages.msg(11))      'Nejprve definujte návrhové okrajové podmínky!
+                chybaVZadavaniHodnot = True
+                Exit Sub
+            End If
 
             ' The engine reads this project's row as Rows(0) (VypocetVlhkosti, KlimatickyCyklus13788).
             drVypocet = dtKlima_Vypocet.Rows(0)

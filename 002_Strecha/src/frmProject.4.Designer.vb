@@ -11,7 +11,7 @@ Partial Class frmProject
     Friend WithEvents tabPageGrafPovrchTeOplt As System.Windows.Forms.TabPage
     Friend WithEvents tabPageGrafEkonomika As System.Windows.Forms.TabPage
     Friend WithEvents tabPageRTB As System.Windows.Forms.TabPage
-    Friend WithEvents rtb As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtb As Strecha.frmRTB.RtfTextBox
     Friend WithEvents pbGrafTeOpltSchema As System.Windows.Forms.PictureBox
     Friend WithEvents pbBilanceVlhkosti As System.Windows.Forms.PictureBox
     Friend WithEvents pbEkonomika As System.Windows.Forms.PictureBox

@@ -189,7 +189,7 @@ Partial Class frmProject
         Me.grbKrokve = New System.Windows.Forms.GroupBox
         Me.Label35 = New System.Windows.Forms.Label
         Me.lblmiKrIzol = New System.Windows.Forms.Label
-        Me.rtb = New System.Windows.Forms.RichTextBox
+        Me.rtb = New Strecha.frmRTB.RtfTextBox
         Me.GroupBox7 = New System.Windows.Forms.GroupBox
         Me.cboKrTypIzolace = New DBE.ClassCombo
         Me.txtKrSirkaJedne = New DBEClassTextBox

@@ -264,7 +264,7 @@ MazeniPouzeTechSoubT:
         Dim ctrl As Windows.Forms.Control
         Dim ctrlMain As Windows.Forms.Control
         Dim ctrlDeeper As Windows.Forms.Control
-        ' Switched off because this method is also called from WorkerThreadFunction1.
+        ' Switched off because the engine's worker thread sets controls too (Hlavni).
         Control.CheckForIllegalCrossThreadCalls = False
 
         txtStav.Text = Mess.Messages.msg(79)
@@ -320,14 +320,15 @@ MazeniPouzeTechSoubT:
             rtb.BackColor = Color.White
             m_bIsCalculating = False
 
-            ' timeStart is set in Vypocti just before the worker starts.
+            ' timeStart is set in Vypocti just before the worker starts. The whole log is taken over
+            ' again, as on each timer tick, because the engine's last lines come after the last tick.
             timeElapsed = Now - timeStart
-            rtb.Text += vbNewLine & "Výpočet trval: " & timeElapsed.TotalSeconds.ToString & " s"
+            rtb.Text = Hlavni1.rtbReport.Text & Hlavni2.rtbReport.Text & vbNewLine & "Výpočet trval: " & timeElapsed.TotalSeconds.ToString & " s"
             ProgressBar1.Value = 0
             ProgressBar2.Value = 0
-            ' This runs from the worker before it sets dataDir = Hlavni1.dataDir, so the log is
-            ' saved and the graphs are loaded from the folder built in Vypocti.
-            rtb.SaveFile(dataDir & "\" & "PrubehVypoctu.rtf")
+            ' This runs before WorkerThreadFunction1Konec sets dataDir = Hlavni1.dataDir, so the
+            ' log is saved and the graphs are loaded from the folder built in Vypocti.
+            IO.File.WriteAllText(dataDir & "\" & "PrubehVypoctu.rtf", rtb.Rtf)
             LoadGraphs(dataDir)
         End If
 
@@ -335,12 +336,19 @@ MazeniPouzeTechSoubT:
 
     Private Sub WorkerThreadFunction1()
 
-        Dim Row As DataRow
         ' Runs synchronously on the worker thread, and the form is passed in.
         Hlavni1.HlavníProgram(mnuExportExcel.Checked, PK_Project, preCalc, fm, Me, 1, False)
 
-        ' Called from the worker thread. Passing False clears m_bIsCalculating. Together with
-        ' m_bIsCalculatingFinished, that lets the timer tick call Print.
+        ' The rest sets controls, so it runs on the form's thread: Mono's controls break when a
+        ' control is changed from another thread while the form's thread paints it.
+        Me.Invoke(New MethodInvoker(AddressOf WorkerThreadFunction1Konec))
+    End Sub
+
+    Private Sub WorkerThreadFunction1Konec()
+        Dim Row As DataRow
+
+        ' Passing False clears m_bIsCalculating. Together with m_bIsCalculatingFinished, that
+        ' lets the timer tick call Print.
         ThreadAdjustForm(False, True)
 
         ' On an input error m_bIsCalculatingFinished stays False, so the timer never prints and

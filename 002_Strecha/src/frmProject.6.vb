@@ -28,7 +28,7 @@ Partial Public Class frmProject
             Try
                 ' Opens the protocol with its associated application. If that fails, the message
                 ' shows the path.
-                Process.Start(protokolPath)
+                Process.Start("xdg-open", """" & protokolPath.Replace("\", "/") & """")
             Catch ex As Exception
                 SVC.mboxEx(Messages.msg(104) _
                            & vbCrLf & vbCrLf & protokolPath & vbCrLf & vbCrLf _
@@ -257,7 +257,7 @@ Partial Public Class frmProject
                                "áäčďéěíĺžňóô öŕšťúů üýřžÁÄČĎÉĚÍĹźŇÓÔ ÖŔŠŤÚŮ ÜÝŘŽ", _
                                "aacdeeilznoo_orstuu_uyrzAACDEEILLNOO_ORSTUU_UYRZ", flag)
 
-                    plot &= ", '" & filePath & "' title '" & title & "'   with lines lw 3"
+                    plot &= ", '" & filePath.Replace("\", "/") & "' title '" & title & "'   with lines lw 3"
 
                 Else
                     SVC.mbox(Messages.msg(116) & fp.ProjectName & "!")
@@ -267,7 +267,8 @@ Partial Public Class frmProject
                 ' Closed before the second writer appends the plot line to the same file.
                 sw.Close()
 
-                Dim sw2 As New StreamWriter(dataDir & "\Naklady.txt", True, Encoding.GetEncoding("windows-1250"))
+                ' gnuplot opens the paths of the plot line by their bytes, which are UTF-8 here.
+                Dim sw2 As New StreamWriter(dataDir & "\Naklady.txt", True, Encoding.UTF8)
                 sw2.WriteLine(plot)
                 sw2.Close()
 

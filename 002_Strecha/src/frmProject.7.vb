@@ -117,7 +117,7 @@ Partial Public Class frmProject
     Public Sub LoadGraphs(ByVal dir As String)
         Call ClearGraphs()
         If IO.File.Exists(dataDir & "\PrubehVypoctu.rtf") Then
-            rtb.LoadFile(dataDir & "\PrubehVypoctu.rtf")
+            rtb.Rtf = IO.File.ReadAllText(dataDir & "\PrubehVypoctu.rtf")
         Else
             'Na zadaný adresář neexistuje soubor běhu výpočet 
             rtb.Text = mess.msg(122)

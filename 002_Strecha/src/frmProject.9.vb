@@ -398,10 +398,11 @@ Partial Public Class frmProject
 
     End Sub
 
-    Private Sub TabMain_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabMain.Selecting
-        ' During Selecting, SelectedIndex is still the tab being left. This therefore blocks
-        ' leaving tab 2 while the state shows message 78 and the project has a name.
-        Select Case TabMain.SelectedIndex
+    Private Sub TabMain_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabMain.Deselecting
+        ' During Deselecting, e.TabPageIndex is the tab being left (Mono raises Selecting after the
+        ' new tab is selected). This blocks leaving tab 2 while the state shows message 78 and the
+        ' project has a name.
+        Select Case e.TabPageIndex
             Case 2 'kluzavy teplotni tok
                 If txtStav.Text = Mess.Messages.msg(78) AndAlso txtProjektName.Text <> "" Then
                     SVC.mbox(Mess.Messages.msg(387))

@@ -39,6 +39,71 @@ Public Class Program
         Return CType(children(children.Length - 1), frmProject)
     End Function
 
+    ''' <summary>Does act to the first shown form that matches, once the next step opens it (modally).</summary>
+    Public Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Windows.Forms.Application.OpenForms
+                                   If f.Visible AndAlso match(f) Then
+                                       t.Dispose()
+                                       act(f)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Adds a layer as the user does: a click on the grid's add-row in the material column, the
+    ''' material picked from the cell's list, then the thickness and conductivity cells.
+    ''' </summary>
+    Public Shared Sub AddLayer(ByVal f As frmProject, ByVal material As String, ByVal tloustka As String, ByVal lambda As String)
+        Dim grd = f.grd
+        grd.Refresh()
+        Dim x As Integer = grd.GetColumnDisplayRectangle(grd.Columns("Fk_Material").Index, False).Left + 5
+        Dim y As Integer = grd.ColumnHeadersHeight + grd.RowTemplate.Height \ 2
+        If grd.Rows.Count > 0 Then y = grd.GetRowDisplayRectangle(grd.Rows.Count - 1, False).Bottom + grd.RowTemplate.Height \ 2
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grd, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Dim list = CType(grd.EditingControl, ComboBox)
+        list.DroppedDown = True
+        list.SelectedIndex = list.FindStringExact(material)
+        list.DroppedDown = False
+        grd.ActiveRow.Cells("Tloustka_Vrstvy").Value = tloustka
+        grd.ActiveRow.Cells("Souc_Tepelne_Vodivosti").Value = lambda
+    End Sub
+
+    ''' <summary>
+    ''' The boundary conditions from the wizard, once the project window has read its locality list:
+    ''' the locality, the outdoor exterior, 20 °C and 50 % inside with radiators.
+    ''' </summary>
+    Public Shared Sub Climate(ByVal f As frmProject, ByVal lokalita As String)
+        Dim until = Date.Now.AddSeconds(20)
+        Do Until (f.frmKlimaLokalita1.Enabled AndAlso f.frmKlimaLokalita1.cboLokalita.Items.Count > 0) OrElse Date.Now > until
+            Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        WhenShown(Function(x) TypeOf x Is frmKlimaLokalita,
+                  Sub(x)
+                      f.frmKlimaLokalita1.cboLokalita.SelectedItem = lokalita
+                      f.frmKlimaLokalita1.btnOK.PerformClick()
+                  End Sub)
+        WhenShown(Function(x) TypeOf x Is frmKlimaVenkovni,
+                  Sub(x)
+                      f.frmKlimaVenkovni1.cboExterier.SelectedItem = Mess.Messages.msg(319)
+                      f.frmKlimaVenkovni1.btnOK.PerformClick()
+                  End Sub)
+        WhenShown(Function(x) TypeOf x Is frmKlimaVnitrni,
+                  Sub(x)
+                      f.frmKlimaVnitrni1.txtTeplotaVnitrni.Text = "20"
+                      f.frmKlimaVnitrni1.txtVlhkostVnitrni.Text = "50"
+                      f.frmKlimaVnitrni1.cboZpusobVytapeni.SelectedItem = "Radiátory"
+                      f.frmKlimaVnitrni1.btnOK.PerformClick()
+                  End Sub)
+        f.TabMain.SelectedTab = f.tabKlima
+        f.btnKlimaPruvodce.PerformClick()
+    End Sub
+
     Private Shared Sub watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watch.Tick
         For Each f As Form In Windows.Forms.Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" Then
