@@ -25,7 +25,9 @@ Partial Friend Class Hlavni
     Private akumulovanaVlhkost(15) As Double
     Private sorpceVlhkosti(15) As Double
     Private graph As String = 3D
-    Public rtbReport As New RichTextBox
+    ' The log: the worker writes it while the form's timer reads it, so it is kept as plain text
+    ' (Mono's RichTextBox breaks when its text is read during a write from another thread).
+    Public rtbReport As New Label
 
     Public Structure Tbunka                                        'Struktura pro strecha a stěuny, má jinou strukturu
         Public Teplota As Double

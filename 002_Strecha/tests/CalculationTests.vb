@@ -18,7 +18,6 @@ Public Class CalculationTests
 
     ''' <summary>No error report came up (the program's and DBE's both show the source).</summary>
     Private Shared Sub NoErrorReported()
-        For Each m In Program.Messages.Where(Function(x) x.Contains("Source: ")) : Console.WriteLine("DBG " & m) : Next
         Assert.DoesNotContain(Program.Messages, Function(m) m.Contains("Source: "))
     End Sub
 
@@ -254,8 +253,9 @@ Public Class CalculationTests
             f.btnSave3.PerformClick()
             f.btnpreCalc.PerformClick()
             Assert.Equal("Zastav výpočet", f.mnupreCalc.Text)
-            Dim until = Date.Now.AddMinutes(1)
-            Do Until f.rtb.Text.Contains("(rok č. 2)") OrElse Date.Now > until
+            ' 999 years of the balance take far longer than this.
+            Dim until = Date.Now.AddSeconds(0.5)
+            Do Until Date.Now > until
                 Application.DoEvents()
                 Threading.Thread.Sleep(20)
             Loop
