@@ -10,24 +10,10 @@ Public Class KlimaTests
         Return ClassShared.ADO.ExecuteScalar(query)
     End Function
 
-    ''' <summary>Does act to the first shown form that matches, once the next step opens it (modally).</summary>
-    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Visible AndAlso match(f) Then
-                                       t.Dispose()
-                                       act(f)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
 
     ''' <summary>Picks the project of that name in the next project list.</summary>
     Private Shared Sub ChooseProject(ByVal name As String)
-        WhenShown(Function(f) TypeOf f Is frmProjectSelect,
+        Program.WhenShown(Function(f) TypeOf f Is frmProjectSelect,
                   Sub(f)
                       Dim grid As DataGridView = CType(f, frmProjectSelect).UltraGrid1
                       For Each r As DataGridViewRow In grid.Rows
@@ -59,18 +45,18 @@ Public Class KlimaTests
     ''' </summary>
     Private Shared Sub Wizard(ByVal f As frmProject, ByVal lokalita As String, ByVal exterier As String, ByVal trida As Integer,
                               Optional ByVal cancel As Boolean = False, Optional ByVal venkovni As Action(Of frmKlimaVenkovni) = Nothing)
-        WhenShown(Function(x) TypeOf x Is frmKlimaLokalita,
+        Program.WhenShown(Function(x) TypeOf x Is frmKlimaLokalita,
                   Sub(x)
                       f.frmKlimaLokalita1.cboLokalita.SelectedItem = lokalita
                       f.frmKlimaLokalita1.btnOK.PerformClick()
                   End Sub)
-        WhenShown(Function(x) TypeOf x Is frmKlimaVenkovni,
+        Program.WhenShown(Function(x) TypeOf x Is frmKlimaVenkovni,
                   Sub(x)
                       f.frmKlimaVenkovni1.cboExterier.SelectedItem = exterier
                       If venkovni IsNot Nothing Then venkovni(f.frmKlimaVenkovni1)
                       f.frmKlimaVenkovni1.btnOK.PerformClick()
                   End Sub)
-        WhenShown(Function(x) TypeOf x Is frmKlimaVnitrni,
+        Program.WhenShown(Function(x) TypeOf x Is frmKlimaVnitrni,
                   Sub(x)
                       Dim d = f.frmKlimaVnitrni1
                       d.txtTeplotaVnitrni.Text = "20"
@@ -94,7 +80,7 @@ Public Class KlimaTests
             Dim f = ProjectOfType(p, 1)
             Dim mapa As Drawing.Size
             Wizard(f, "Jihlava", Messages.msg(319), 0, venkovni:=Sub(d)
-                                                                    WhenShown(Function(x) TypeOf x Is frmMapa,
+                                                                    Program.WhenShown(Function(x) TypeOf x Is frmMapa,
                                                                               Sub(x)
                                                                                   mapa = CType(x, frmMapa).pbMapa.Image.Size
                                                                                   x.Close()
@@ -213,8 +199,8 @@ Public Class KlimaTests
             Wizard(f, "Jihlava", Messages.msg(319), 0)
             Wizard(f, "Praha", Messages.msg(321), 1, cancel:=True)
             ' The exterior step has no Zrušit: its window is closed.
-            WhenShown(Function(x) TypeOf x Is frmKlimaLokalita, Sub(x) f.frmKlimaLokalita1.btnOK.PerformClick())
-            WhenShown(Function(x) TypeOf x Is frmKlimaVenkovni, Sub(x) x.Close())
+            Program.WhenShown(Function(x) TypeOf x Is frmKlimaLokalita, Sub(x) f.frmKlimaLokalita1.btnOK.PerformClick())
+            Program.WhenShown(Function(x) TypeOf x Is frmKlimaVenkovni, Sub(x) x.Close())
             f.btnKlimaPruvodce.PerformClick()
             Assert.Equal(-15.0, f.UcKlima1.grdNavrhove.Rows(0).Cells("t_ext").Value)
             Assert.Equal("0,04", f.UcKlima1.txtRse.Text)

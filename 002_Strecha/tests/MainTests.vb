@@ -12,20 +12,6 @@ Public Class MainTests
         Return ClassShared.ADO.ExecuteScalar(query)
     End Function
 
-    ''' <summary>Does act to the first shown form that matches, once the next step opens it (modally).</summary>
-    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Visible AndAlso match(f) Then
-                                       t.Dispose()
-                                       act(f)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
 
     ''' <summary>The file dialog shown by this form (Mono shows a file dialog as a form that keeps the dialog as its owner), or Nothing.</summary>
     Private Shared Function FileDialogOf(ByVal f As Form) As FileDialog
@@ -45,7 +31,7 @@ Public Class MainTests
         Dim nextFile As Integer = 0
         Dim answer As Action = Nothing
         answer = Sub()
-                     WhenShown(Function(f) FileDialogOf(f) IsNot Nothing AndAlso FileDialogOf(f) IsNot answered,
+                     Program.WhenShown(Function(f) FileDialogOf(f) IsNot Nothing AndAlso FileDialogOf(f) IsNot answered,
                                Sub(f)
                                    answered = FileDialogOf(f)
                                    Dim file As String = files(nextFile)
@@ -144,18 +130,18 @@ Public Class MainTests
             Dim folder As String = NewFolder("Projekty")
             Dim o = frmMain.Options
             ' The user types the folder, then finds gnuplot with the browse button in /usr/bin.
-            WhenShown(Function(f) f Is o,
+            Program.WhenShown(Function(f) f Is o,
                       Sub(f)
                           o.txtWorkingDir.Text = folder
                           o.txtGnuPlotExeFile.Text = ""
                           o.cboLanguage.Text = "Cesky"
                           Dim browsed As Boolean
-                          WhenShown(Function(d) FileDialogOf(d) IsNot Nothing,
+                          Program.WhenShown(Function(d) FileDialogOf(d) IsNot Nothing,
                                     Sub(d)
                                         Dim browse = FileDialogOf(d)
                                         Dim listed = Function() Part(Of ListView)(browse, "mwfFileView").Items.Cast(Of ListViewItem).Any(Function(i) i.Text = "gnuplot")
                                         Dim until = Date.Now.AddSeconds(10)
-                                        WhenShown(Function(x) listed() OrElse Date.Now > until,
+                                        Program.WhenShown(Function(x) listed() OrElse Date.Now > until,
                                                   Sub(x)
                                                       browsed = True
                                                       If Not listed() Then Part(Of Button)(browse, "cancelButton").PerformClick() : Return
@@ -165,7 +151,7 @@ Public Class MainTests
                                         Part(Of ComboBox)(browse, "fileNameComboBox").Text = "/usr/bin"
                                         Part(Of Button)(browse, "openSaveButton").PerformClick()
                                     End Sub)
-                          WhenShown(Function(x) x Is o AndAlso browsed AndAlso Application.OpenForms.Cast(Of Form).All(Function(d) FileDialogOf(d) Is Nothing OrElse Not d.Visible),
+                          Program.WhenShown(Function(x) x Is o AndAlso browsed AndAlso Application.OpenForms.Cast(Of Form).All(Function(d) FileDialogOf(d) Is Nothing OrElse Not d.Visible),
                                     Sub(x)
                                         o.btnOK.PerformClick()
                                         If o.Visible Then o.btnStorno.PerformClick()
@@ -189,7 +175,7 @@ Public Class MainTests
             frmOptions.MySettings.pocetIzocar = 7
             Dim o = frmMain.Options
             Dim openAfterOK As Boolean, reread As String = "", reset As String = ""
-            WhenShown(Function(f) f Is o,
+            Program.WhenShown(Function(f) f Is o,
                       Sub(f)
                           o.txtWorkingDir.Text = "/nenalezeno/Projekty"
                           o.btnOK.PerformClick()
@@ -285,7 +271,7 @@ Public Class MainTests
             Using p As New Program
                 Dim main = p.Main()
                 Dim version As String = ""
-                WhenShown(Function(f) TypeOf f Is frmAbout,
+                Program.WhenShown(Function(f) TypeOf f Is frmAbout,
                           Sub(f)
                               Dim about = CType(f, frmAbout)
                               version = about.txtVersion.Text

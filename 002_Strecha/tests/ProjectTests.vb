@@ -55,24 +55,10 @@ Public Class ProjectTests
         Return f
     End Function
 
-    ''' <summary>Does act to the first shown form that matches, once the next step opens it (modally).</summary>
-    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Visible AndAlso match(f) Then
-                                       t.Dispose()
-                                       act(f)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
 
     ''' <summary>Answers the next input box (a plain form with a text box) with text.</summary>
     Private Shared Sub AnswerInput(ByVal text As String)
-        WhenShown(Function(f) f.GetType() Is GetType(Form),
+        Program.WhenShown(Function(f) f.GetType() Is GetType(Form),
                   Sub(f)
                       f.Controls.OfType(Of TextBox).First().Text = text
                       CType(f.AcceptButton, Button).PerformClick()
@@ -81,7 +67,7 @@ Public Class ProjectTests
 
     ''' <summary>Picks the project of that name in the next project list; rows gets the list's visible texts.</summary>
     Private Shared Sub ChooseProject(ByVal name As String, ByVal rows As List(Of String))
-        WhenShown(Function(f) TypeOf f Is frmProjectSelect,
+        Program.WhenShown(Function(f) TypeOf f Is frmProjectSelect,
                   Sub(f)
                       Dim grid As DataGridView = CType(f, frmProjectSelect).UltraGrid1
                       For Each r As DataGridViewRow In grid.Rows

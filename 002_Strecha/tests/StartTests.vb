@@ -5,20 +5,6 @@ Public Class StartTests
         Return ClassShared.ADO.ExecuteScalar(query)
     End Function
 
-    ''' <summary>Does act to the first shown form that matches, once the next step opens it (modally).</summary>
-    Private Shared Sub WhenShown(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Visible AndAlso match(f) Then
-                                       t.Dispose()
-                                       act(f)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
 
     <Fact>
     Public Sub FirstStartCopiesTheDatabasesAndOpensAnEmptyProject()
@@ -82,7 +68,7 @@ Public Class StartTests
         Using p As New Program
             frmOptions.MySettings.gnuplotExeFilePath = "/nenalezeno/gnuplot"
             Dim shown As Boolean
-            WhenShown(Function(f) f Is frmMain.Options,
+            Program.WhenShown(Function(f) f Is frmMain.Options,
                       Sub(f)
                           shown = True
                           frmMain.Options.txtGnuPlotExeFile.Text = "/usr/bin/gnuplot"
