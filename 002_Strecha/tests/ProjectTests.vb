@@ -16,28 +16,10 @@ Public Class ProjectTests
         Assert.DoesNotContain(Program.Messages, Function(m) m.Contains("Source: "))
     End Sub
 
-    ''' <summary>
-    ''' Adds a layer as the user does: a click on the grid's add-row in the material column, the
-    ''' material picked from the cell's list, then the thickness and conductivity cells.
-    ''' </summary>
-    Private Shared Sub AddLayer(ByVal f As frmProject, ByVal material As String, ByVal tloustka As String, ByVal lambda As String)
-        Dim grd = f.grd
-        grd.Refresh()
-        Dim x As Integer = grd.GetColumnDisplayRectangle(grd.Columns("Fk_Material").Index, False).Left + 5
-        Dim y As Integer = grd.ColumnHeadersHeight + grd.RowTemplate.Height \ 2
-        If grd.Rows.Count > 0 Then y = grd.GetRowDisplayRectangle(grd.Rows.Count - 1, False).Bottom + grd.RowTemplate.Height \ 2
-        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grd, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
-        Dim list = CType(grd.EditingControl, ComboBox)
-        list.DroppedDown = True
-        list.SelectedIndex = list.FindStringExact(material)
-        list.DroppedDown = False
-        grd.ActiveRow.Cells("Tloustka_Vrstvy").Value = tloustka
-        grd.ActiveRow.Cells("Souc_Tepelne_Vodivosti").Value = lambda
-    End Sub
 
     ''' <summary>A rafter layer with its group box filled in.</summary>
     Private Shared Sub AddRafters(ByVal f As frmProject)
-        AddLayer(f, "Krokve", "160", "0,13")
+        Program.AddLayer(f, "Krokve", "160", "0,13")
         f.txtKrRoztec.Text = "900"
         f.txtKrSirkaJedne.Text = "80"
         f.txtKrLDreva.Text = "0,13"
@@ -48,7 +30,7 @@ Public Class ProjectTests
     Private Shared Function SavedProject(ByVal p As Program, ByVal name As String) As frmProject
         Dim f = p.Project()
         AddRafters(f)
-        AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
+        Program.AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
         f.txtProjektName.Text = name
         f.cboTypKonstrukce.SelectedIndex = 0
         f.btnSaveProjekt.PerformClick()
@@ -106,7 +88,7 @@ Public Class ProjectTests
             Assert.Equal("Nový projekt (neuloženo)", f.Text)
             Assert.Equal("", f.txtProjektName.Text)
             Assert.Equal(0, f.grd.Rows.Count)
-            AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
+            Program.AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
             f.txtProjektName.Text = "Druhý"
             f.btnSaveProjekt.PerformClick()
             Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt"))
@@ -120,7 +102,7 @@ Public Class ProjectTests
     Public Sub LayerGridTakesMaterialsRaftersAndPriceListThicknesses()
         Using p As New Program
             Dim f = p.Project()
-            AddLayer(f, "Minerální vata skelná", "100", "0,037")
+            Program.AddLayer(f, "Minerální vata skelná", "100", "0,037")
             Dim thicknesses = CType(f.grd.DisplayLayout.Bands(0).Columns("Tloustka_Vrstvy").ValueList, Infragistics.Win.ValueList)
             Assert.Equal({"50", "100", "120", "140", "160", "200"}, thicknesses.ValueListItems.Cast(Of Infragistics.Win.ValueListItem).Select(Function(i) i.DisplayText))
             Assert.False(f.grbKrokve.Visible)
@@ -263,9 +245,9 @@ Public Class ProjectTests
         Using p As New Program
             Dim f = p.Project()
             Assert.True(f.grd.Right < f.btnUP.Left)
-            AddLayer(f, "Asfaltový pás", "4", "0,21")
-            AddLayer(f, "OSB deska", "15", "0,13")
-            AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
+            Program.AddLayer(f, "Asfaltový pás", "4", "0,21")
+            Program.AddLayer(f, "OSB deska", "15", "0,13")
+            Program.AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
             f.btnUP.PerformClick()
             f.btnUP.PerformClick()
             f.grd.Rows(1).Activate()
@@ -303,7 +285,7 @@ Public Class ProjectTests
     Public Sub SaveRefusesAProjectWithoutAName()
         Using p As New Program
             Dim f = p.Project()
-            AddLayer(f, "OSB deska", "15", "0,13")
+            Program.AddLayer(f, "OSB deska", "15", "0,13")
             f.btnSaveProjekt.PerformClick()
             Assert.Contains(Messages.msg(57), Program.Messages)
             Assert.Equal("0", Sql("SELECT COUNT(*) FROM Projekt"))
@@ -315,8 +297,8 @@ Public Class ProjectTests
     Public Sub RaftersWithoutSpacingAreRefused()
         Using p As New Program
             Dim f = p.Project()
-            AddLayer(f, "Krokve", "160", "0,13")
-            AddLayer(f, "OSB deska", "15", "0,13")
+            Program.AddLayer(f, "Krokve", "160", "0,13")
+            Program.AddLayer(f, "OSB deska", "15", "0,13")
             Assert.Equal(1, Program.Messages.Where(Function(m) m = Messages.msg(Messages.Valid.EmptyRoztecKrokvi)).Count())
             f.txtProjektName.Text = "Bez rozteče"
             f.btnSaveProjekt.PerformClick()
