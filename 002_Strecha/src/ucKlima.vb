@@ -120,16 +120,17 @@ Public Class ucKlima
     End Sub
 
     Private Sub NactiKlima(ByVal PK As Long)
-        ClassShared.ADO.GetDataTable("SELECT Pk_Klima, " & Join(cols13788, ", ") & " FROM Klima13788 WHERE Fk_Projekt = " & PK & " ORDER BY Mesic_Cislo", dt13788, da13788)
-        ClassShared.ADO.GetDataTable("SELECT Pk_Klima, " & Join(cols730540, ", ") & " FROM Klima730540 WHERE Fk_Projekt = " & PK & " ORDER BY Období_Cislo", dt730540, da730540)
-        ClassShared.ADO.GetDataTable("SELECT Pk_Klima_Vyp, " & Join(colsNavrhove, ", ") & " FROM Klima_VypoctoveHodnoty WHERE Fk_Projekt = " & PK, dtNavrhove, daNavrhove)
+        dt13788 = ClassShared.GetDataTable("SELECT Pk_Klima, " & Join(cols13788, ", ") & " FROM Klima13788 WHERE Fk_Projekt = ? ORDER BY Mesic_Cislo", PK, da13788)
+        dt730540 = ClassShared.GetDataTable("SELECT Pk_Klima, " & Join(cols730540, ", ") & " FROM Klima730540 WHERE Fk_Projekt = ? ORDER BY Období_Cislo", PK, da730540)
+        dtNavrhove = ClassShared.GetDataTable("SELECT Pk_Klima_Vyp, " & Join(colsNavrhove, ", ") & " FROM Klima_VypoctoveHodnoty WHERE Fk_Projekt = ?", PK, daNavrhove)
         Me.grd.DataSource = dt13788
         Me.grd730540.DataSource = dt730540
         Me.grdNavrhove.DataSource = dtNavrhove
 
         ' Rse and Rsi of the U calculation live in the project's Klima_Vypocet row; no row gives "".
-        Me.txtRse.Text = ClassShared.ADO.ExecuteScalar("SELECT Rse FROM Klima_Vypocet WHERE Fk_Projekt = " & PK)
-        Me.txtRsi.Text = ClassShared.ADO.ExecuteScalar("SELECT Rsi FROM Klima_Vypocet WHERE Fk_Projekt = " & PK)
+        Dim dtVypocet As DataTable = ClassShared.GetDataTable("SELECT Rse, Rsi FROM Klima_Vypocet WHERE Fk_Projekt = ?", PK)
+        Me.txtRse.Text = If(dtVypocet.Rows.Count > 0, ClassUF.nlTXT(dtVypocet.Rows(0)("Rse")), "")
+        Me.txtRsi.Text = If(dtVypocet.Rows.Count > 0, ClassUF.nlTXT(dtVypocet.Rows(0)("Rsi")), "")
     End Sub
 
     ''' <summary>
@@ -333,9 +334,8 @@ Public Class ucKlima
             If Not UlozTabulku(ctrl, dt730540, da730540, "Klima730540", "Pk_Klima", cols730540, PK) Then Return False
             If Not UlozTabulku(ctrl, dtNavrhove, daNavrhove, "Klima_VypoctoveHodnoty", "Pk_Klima_Vyp", colsNavrhove, PK) Then Return False
 
-            Dim dtVypocet As DataTable
             Dim daVypocet As Odbc.OdbcDataAdapter
-            ClassShared.ADO.GetDataTable("SELECT Pk_Klima_Vypocet, Rse, Rsi FROM Klima_Vypocet WHERE Fk_Projekt = " & PK, dtVypocet, daVypocet)
+            Dim dtVypocet As DataTable = ClassShared.GetDataTable("SELECT Pk_Klima_Vypocet, Rse, Rsi FROM Klima_Vypocet WHERE Fk_Projekt = ?", PK, daVypocet)
             For Each row As DataRow In dtVypocet.Rows
                 row("Rse") = Me.txtRse.Text
                 row("Rsi") = Me.txtRsi.Text
@@ -353,7 +353,9 @@ Public Class ucKlima
     ''' </summary>
     Private Function UlozTabulku(ByVal ctrl As DBE.ClassDataObj, ByVal dt As DataTable, ByVal da As Odbc.OdbcDataAdapter, ByVal tableName As String, ByVal primaryKey As String, ByVal cols() As String, ByVal PK As Long) As Boolean
         If dt Is Nothing Then Return True
-        If Not ClassShared.ADO.ExecuteNonQuery("DELETE FROM " & tableName & " WHERE Fk_Projekt = " & PK) Then Return False
+        Dim cmd As New Odbc.OdbcCommand("DELETE FROM " & tableName & " WHERE Fk_Projekt = ?", CType(ClassShared.ADO.Connection(), Odbc.OdbcConnection))
+        cmd.Parameters.AddWithValue("p", PK)
+        cmd.ExecuteNonQuery()
         For Each row As DataRow In dt.Rows
             If row.RowState <> DataRowState.Deleted Then row("Fk_Projekt") = PK
         Next
