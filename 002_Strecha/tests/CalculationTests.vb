@@ -244,7 +244,7 @@ Public Class CalculationTests
         End Using
     End Sub
 
-    <Fact(Skip:="Sometimes crashes the process in Debian's SQLite ODBC driver: the stop click saves the project while the worker still runs")>
+    <Fact>
     Public Sub StoppingARunEndsItWithoutResults()
         Using p As New Program
             Dim f = Roof(p, "Zastavená")
