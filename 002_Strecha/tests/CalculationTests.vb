@@ -12,10 +12,6 @@ Public Class CalculationTests
     ' one-dimensional, so U = 1 / (Rse + Σ d/λ + Rsi) = 0,3317 W/m2K.
     Private Shared ReadOnly UByHand As Double = 1 / (0.04 + 0.015 / 0.13 + 0.1 / 0.037 + 0.0125 / 0.22 + 0.1)
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Return ClassShared.ADO.ExecuteScalar(query)
-    End Function
-
     ''' <summary>No error report came up (the program's and DBE's both show the source).</summary>
     Private Shared Sub NoErrorReported()
         Assert.DoesNotContain(Program.Messages, Function(m) m.Contains("Source: "))
@@ -287,7 +283,7 @@ Public Class CalculationTests
             f.mnuSave.PerformClick()
             f.TabMain.SelectedTab = f.tabVypocet
             Assert.Same(f.tabVypocet, f.TabMain.SelectedTab)
-            Assert.Equal("100", Sql("SELECT Plocha_Strechy FROM Projekt_Ekonomika WHERE Fk_Projekt = " & f.PK_Project))
+            Assert.Equal("100", Sql("SELECT Plocha_Strechy FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", f.PK_Project))
             NoErrorReported()
         End Using
     End Sub

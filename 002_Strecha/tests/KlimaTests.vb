@@ -6,11 +6,6 @@ Imports Strecha.Mess
 ''' </summary>
 Public Class KlimaTests
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Return ClassShared.ADO.ExecuteScalar(query)
-    End Function
-
-
     ''' <summary>Picks the project of that name in the next project list.</summary>
     Private Shared Sub ChooseProject(ByVal name As String)
         Program.WhenShown(Function(f) TypeOf f Is frmProjectSelect,
@@ -120,14 +115,14 @@ Public Class KlimaTests
                 Assert.Equal(MyMath.DnuVMesici(i), CDbl(obdobi.Select("Období_Cislo=" & i).Single()("Pocet_Dni")))
             Next
             Assert.Equal(-12.0, CDbl(EngineTable("SELECT * FROM Klima_VypoctoveHodnoty WHERE Fk_Projekt = ?", pk).Rows.Cast(Of DataRow).Single()("t_ext")))
-            Assert.Equal("0,1", Sql("SELECT Rsi FROM Klima_Vypocet WHERE Fk_Projekt = " & pk))
+            Assert.Equal("0,1", Sql("SELECT Rsi FROM Klima_Vypocet WHERE Fk_Projekt = ?", pk))
 
             ' A hand edit saved again replaces the rows.
             f.UcKlima1.grd.Rows(0).Cells("t_ext").Value = -5
             f.btnSaveKlima.PerformClick()
             Assert.DoesNotContain(Program.Messages, Function(m) m.StartsWith("Description"))
-            Assert.Equal("12", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = " & pk))
-            Assert.Equal("-5", Sql("SELECT t_ext FROM Klima13788 WHERE Mesic_Cislo = 1 AND Fk_Projekt = " & pk))
+            Assert.Equal("12", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = ?", pk))
+            Assert.Equal("-5", Sql("SELECT t_ext FROM Klima13788 WHERE Mesic_Cislo = 1 AND Fk_Projekt = ?", pk))
 
             f.mnuSmaz.PerformClick()
             Assert.Equal(0, f.UcKlima1.grd.Rows.Count)
@@ -166,11 +161,11 @@ Public Class KlimaTests
             b.txtProjektName.Text = "Kopie"
             b.btnSaveKlima.PerformClick()
             For Each table In {"Klima13788", "Klima730540", "Klima_VypoctoveHodnoty"}
-                Assert.Equal(Sql("SELECT group_concat(t_ext || '/' || Rh_int) FROM " & table & " WHERE Fk_Projekt = " & a.PK_Project),
-                             Sql("SELECT group_concat(t_ext || '/' || Rh_int) FROM " & table & " WHERE Fk_Projekt = " & b.PK_Project))
+                Assert.Equal(Sql("SELECT group_concat(t_ext || '/' || Rh_int) FROM " & table & " WHERE Fk_Projekt = ?", a.PK_Project),
+                             Sql("SELECT group_concat(t_ext || '/' || Rh_int) FROM " & table & " WHERE Fk_Projekt = ?", b.PK_Project))
             Next
-            Assert.Equal("12", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = " & a.PK_Project))
-            Assert.Equal("2 - Kanceláře a obchody s nucenou výměnou vzduchu", Sql("SELECT RhTrida FROM Projekt_Ekonomika WHERE Fk_Projekt = " & b.PK_Project))
+            Assert.Equal("12", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = ?", a.PK_Project))
+            Assert.Equal("2 - Kanceláře a obchody s nucenou výměnou vzduchu", Sql("SELECT RhTrida FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", b.PK_Project))
         End Using
     End Sub
 
@@ -187,8 +182,8 @@ Public Class KlimaTests
             Assert.Equal(0, f.UcKlima1.grdNavrhove.Rows.Count)
             Assert.Equal("", f.UcKlima1.txtRse.Text)
             f.btnSaveKlima.PerformClick()
-            Assert.Equal("0", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = " & f.PK_Project))
-            Assert.Equal("4", Sql("SELECT Typ_Kce FROM Klima_Vypocet WHERE Fk_Projekt = " & f.PK_Project))
+            Assert.Equal("0", Sql("SELECT COUNT(*) FROM Klima13788 WHERE Fk_Projekt = ?", f.PK_Project))
+            Assert.Equal("4", Sql("SELECT Typ_Kce FROM Klima_Vypocet WHERE Fk_Projekt = ?", f.PK_Project))
         End Using
     End Sub
 

@@ -8,11 +8,6 @@ Imports Strecha.Mess
 ''' </summary>
 Public Class MainTests
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Return ClassShared.ADO.ExecuteScalar(query)
-    End Function
-
-
     ''' <summary>The file dialog shown by this form (Mono shows a file dialog as a form that keeps the dialog as its owner), or Nothing.</summary>
     Private Shared Function FileDialogOf(ByVal f As Form) As FileDialog
         Dim formType = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
@@ -210,7 +205,7 @@ Public Class MainTests
             ' The file to import, then no backup of the current database.
             AnswerFiles(imported, Nothing)
             main.mnuMdbImport.PerformClick()
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = 'Předaný'"))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = ?", "Předaný"))
             Assert.True(ClassShared.ADO.ExecuteNonQuery("INSERT INTO Projekt (Nazev_projektu) VALUES ('Nový')"))
             Dim exported As String = Path.Combine(folder, "Export.mdb")
             AnswerFiles(exported)

@@ -127,3 +127,16 @@ Public Class Program
         If ClassShared.ADO IsNot Nothing Then ClassShared.ADO.DisConnect()
     End Sub
 End Class
+
+''' <summary>SQL for the tests' checks on the user's database.</summary>
+Public Module Db
+    ''' <summary>The first value of query, whose ? marks take values in order, as text.</summary>
+    Public Function Sql(ByVal query As String, ByVal ParamArray values() As Object) As String
+        Using cmd As New Odbc.OdbcCommand(query, CType(ClassShared.ADO.Connection(), Odbc.OdbcConnection))
+            For Each value In values
+                cmd.Parameters.AddWithValue("p", value)
+            Next
+            Return Convert.ToString(cmd.ExecuteScalar())
+        End Using
+    End Function
+End Module

@@ -7,15 +7,10 @@ Imports Strecha.Mess
 ''' </summary>
 Public Class ProjectTests
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Return ClassShared.ADO.ExecuteScalar(query)
-    End Function
-
     ''' <summary>No error report came up (the program's and DBE's both show the source).</summary>
     Private Shared Sub NoErrorReported()
         Assert.DoesNotContain(Program.Messages, Function(m) m.Contains("Source: "))
     End Sub
-
 
     ''' <summary>A rafter layer with its group box filled in.</summary>
     Private Shared Sub AddRafters(ByVal f As frmProject)
@@ -36,7 +31,6 @@ Public Class ProjectTests
         f.btnSaveProjekt.PerformClick()
         Return f
     End Function
-
 
     ''' <summary>Answers the next input box (a plain form with a text box) with text.</summary>
     Private Shared Sub AnswerInput(ByVal text As String)
@@ -92,8 +86,8 @@ Public Class ProjectTests
             f.txtProjektName.Text = "Druhý"
             f.btnSaveProjekt.PerformClick()
             Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt"))
-            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = (SELECT PK_Projekt FROM Projekt WHERE Nazev_projektu = 'První')"))
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = (SELECT PK_Projekt FROM Projekt WHERE Nazev_projektu = 'Druhý')"))
+            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = (SELECT PK_Projekt FROM Projekt WHERE Nazev_projektu = ?)", "První"))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = (SELECT PK_Projekt FROM Projekt WHERE Nazev_projektu = ?)", "Druhý"))
             NoErrorReported()
         End Using
     End Sub
@@ -130,9 +124,9 @@ Public Class ProjectTests
             Assert.Equal("Formulář projektu: Střecha", f.Text)
             Assert.Equal(Messages.msg(77), f.txtStav.Text)
             Assert.Equal("Střecha", Sql("SELECT Nazev_projektu FROM Projekt"))
-            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = " & f.PK_Project))
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt_Ekonomika WHERE Fk_Projekt = " & f.PK_Project))
-            Assert.Equal("1", Sql("SELECT Typ_Kce FROM Klima_Vypocet WHERE Fk_Projekt = " & f.PK_Project))
+            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = ?", f.PK_Project))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", f.PK_Project))
+            Assert.Equal("1", Sql("SELECT Typ_Kce FROM Klima_Vypocet WHERE Fk_Projekt = ?", f.PK_Project))
 
             f.txtEko_Inflace.Text = "3,5"
             Assert.Equal(Messages.msg(78), f.txtStav.Text)
@@ -154,13 +148,13 @@ Public Class ProjectTests
             f.mnuSaveAS.PerformClick()
             Assert.NotEqual(original, f.PK_Project)
             Assert.Equal("Formulář projektu: Kopie", f.Text)
-            Assert.Equal("Kopie", Sql("SELECT Nazev_projektu FROM Projekt WHERE PK_Projekt = " & f.PK_Project))
+            Assert.Equal("Kopie", Sql("SELECT Nazev_projektu FROM Projekt WHERE PK_Projekt = ?", f.PK_Project))
             For Each table In {"Projekt_Vrstvy", "Projekt_Ekonomika", "Klima_Vypocet"}
-                Assert.Equal(Sql("SELECT COUNT(*) FROM " & table & " WHERE Fk_Projekt = " & original),
-                             Sql("SELECT COUNT(*) FROM " & table & " WHERE Fk_Projekt = " & f.PK_Project))
+                Assert.Equal(Sql("SELECT COUNT(*) FROM " & table & " WHERE Fk_Projekt = ?", original),
+                             Sql("SELECT COUNT(*) FROM " & table & " WHERE Fk_Projekt = ?", f.PK_Project))
             Next
-            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_Projekt = " & original))
-            Assert.Equal("900", Sql("SELECT Kr_Roztec FROM Projekt_Vrstvy WHERE Fk_Material = 8 AND Fk_Projekt = " & f.PK_Project))
+            Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_Projekt = ?", original))
+            Assert.Equal("900", Sql("SELECT Kr_Roztec FROM Projekt_Vrstvy WHERE Fk_Material = 8 AND Fk_Projekt = ?", f.PK_Project))
             NoErrorReported()
         End Using
     End Sub

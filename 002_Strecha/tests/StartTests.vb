@@ -1,11 +1,6 @@
 ''' <summary>Job 1: the start.</summary>
 Public Class StartTests
 
-    Private Shared Function Sql(ByVal query As String) As String
-        Return ClassShared.ADO.ExecuteScalar(query)
-    End Function
-
-
     <Fact>
     Public Sub FirstStartCopiesTheDatabasesAndOpensAnEmptyProject()
         Using p As New Program
@@ -16,8 +11,8 @@ Public Class StartTests
             Assert.Equal("Nový projekt (neuloženo)", project.Text)
             Assert.StartsWith(" URSA  " & Application.ProductName & "  " & SVC.version.ToString(), p.Main().Text)
             Assert.True(p.Main().Timer1.Enabled)
-            Assert.Equal("1", ClassShared.ADO.ExecuteScalar("SELECT COUNT(*) FROM Material WHERE Pk_Material = 8"))
-            Assert.Equal("0", ClassShared.ADO.ExecuteScalar("SELECT COUNT(*) FROM Projekt"))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Material WHERE Pk_Material = 8"))
+            Assert.Equal("0", Sql("SELECT COUNT(*) FROM Projekt"))
         End Using
     End Sub
 
@@ -39,7 +34,7 @@ Public Class StartTests
             Dim second = p.Main()
             Assert.NotSame(main, second)
             Assert.Empty(Program.Messages)
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = 'Zachovaný'"))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = ?", "Zachovaný"))
             Assert.Equal("Nový projekt (neuloženo)", p.Project().Text)
         End Using
     End Sub
@@ -58,7 +53,7 @@ Public Class StartTests
             db.DisConnect()
             p.Main()
             Assert.Contains(Program.Messages, Function(m) m.Contains("byla úspěšně aktualizována"))
-            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = 'Starý'"))
+            Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = ?", "Starý"))
             Assert.Equal("0", Sql("SELECT COUNT(Vypocet_U) FROM Projekt"))
         End Using
     End Sub
