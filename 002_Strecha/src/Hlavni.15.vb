@@ -24,6 +24,11 @@ Partial Friend Class Hlavni
             ClassShared.ADO.GetDataTable("SELECT * FROM Material", dtMaterial)
             dtProjekt_Vrstvy = ClassShared.GetDataTable("SELECT * FROM Projekt_Vrstvy WHERE Fk_projekt = ? ORDER BY Cislo_Vrstvy", pkProject)
             If onlyInputs Then Exit Sub
+            ' The same name and transliteration as the form uses for dataDir and the script file.
+            projektName = parent.txtProjektName.Text
+            projektNameBezDiak = MyMath.Holic(projektName, "áäčďéěíĺžňóô öŕšťúů üýřžÁÄČĎÉĚÍĹźŇÓÔ ÖŔŠŤÚŮ ÜÝŘŽ", "aacdeeilznoo_orstuu_uyrzAACDEEILLNOO_ORSTUU_UYRZ", False)
+            ' Ini starts this run's log before a refusal, so that no other run's log is shown.
+            Ini()
             If dtProjekt_Vrstvy.Rows.Count = 0 Then
                 mboxEx(Mess.Messages.msg(192) & "1")      'Není definována vrstva č.
                 chybaVZadavaniHodnot = True
@@ -50,9 +55,6 @@ Partial Friend Class Hlavni
             bSorpce = nlBOOL(drVypocet("Je_Sorpce"))
             typKce = CInt(nlNUM(drVypocet("Typ_Kce")))
 
-            ' The same name and transliteration as the form uses for dataDir and the script file.
-            projektName = parent.txtProjektName.Text
-            projektNameBezDiak = MyMath.Holic(projektName, "áäčďéěíĺžňóô öŕšťúů üýřžÁÄČĎÉĚÍĹźŇÓÔ ÖŔŠŤÚŮ ÜÝŘŽ", "aacdeeilznoo_orstuu_uyrzAACDEEILLNOO_ORSTUU_UYRZ", False)
             ' PřepočetVlhkosti looks for the wettest cell (matKondenzaceNavrhove) only with this set.
             vypocetProVypoctoveHodnoty = bilanceNavrhove
 
@@ -72,7 +74,6 @@ Partial Friend Class Hlavni
             If bilance730540 Then progressBar1Maximum += 10 * dtKlima730540.Rows.Count
             If bilance13788 Then progressBar1Maximum += 120
 
-            Ini()
             If preCalc Then
                 rtbReport.Text &= vbNewLine & Mess.Messages.msg(186) & projektName & "'" & vbNewLine & vbNewLine      'Orientační výpočet projektu
             Else

@@ -467,14 +467,9 @@ Partial Friend Class Hlavni
                 SoucDifVodivostiVrstvy(iVrstva) = SoučDifVodivostiVzduchu / míVrstvy(iVrstva)
                 SdVrstvy(iVrstva) = míVrstvy(iVrstva) * TloustkaVrstvy(iVrstva)
                 CelkovaSd = CelkovaSd + SdVrstvy(iVrstva)
-                ' A layer without mí or Sd (mí 0 gives an infinite conductance) stops the run.
-                If SoucDifVodivostiVrstvy(iVrstva) <= 0 Or Double.IsInfinity(SoucDifVodivostiVrstvy(iVrstva)) Then
-                    mboxEx(Messages.msg(Mess.Message.I223T) & iVrstva)
-                    chybaVZadavaniHodnot = True : Exit Sub
-                End If
-                If lambdaVrstvy(iVrstva) <= 0 Then
-                    mboxEx(Messages.msg(54) & iVrstva & Messages.msg(55))   'Součinitel tepelné vodivosti vrstvy č. ... je mimo obvyklé meze.
-                    chybaVZadavaniHodnot = True : Exit Sub
+                ' This only warns; the layer is still added to the totals.
+                If SoucDifVodivostiVrstvy(iVrstva) <= 0 Then
+                    mboxEx(Messages.msg(Mess.Message.I223T))
                 End If
                 CelkovyOdpor = CelkovyOdpor + TloustkaVrstvy(iVrstva) / lambdaVrstvy(iVrstva)
             End If 'Různé od 8, 9

@@ -5,6 +5,9 @@ Partial Public Class dsMain
     Inherits Global.System.Data.DataSet
     
 
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
     Partial Public Class Klima13788DataTable
         Inherits Global.System.Data.TypedTableBase(Of Klima13788Row)
 

@@ -418,8 +418,8 @@ MazeniPouzeTechSoubT:
 
             ' The whole log is rebuilt from both reports on every tick, not appended.
             rtb.Text = Hlavni1.rtbReport.Text & Hlavni2.rtbReport.Text
-            ' Selects the second-to-last character so the box scrolls to the end. With fewer than
-            ' two characters the start is negative and Select throws, which the Catch handles.
+            ' Selects the second-to-last character so the box scrolls to the end. The engine's Ini
+            ' gives the log its first line before the worker can refuse the run.
             rtb.Select(rtb.Text.Length - 2, 1)
             rtb.ScrollToCaret()
             ' InfoMess is cleared on every tick after the log is copied.

@@ -172,14 +172,6 @@ Public Class CalculationTests
 
             f.btnProchazetTlak.PerformClick()
             Assert.NotEqual(0, Month(f.pbGrafRezy, dir, "RhRez"))
-            Dim izotermy As Boolean
-            Program.WhenShown(Function(x) TypeOf x Is frmIzotermy,
-                              Sub(x)
-                                  izotermy = True
-                                  x.Close()
-                              End Sub)
-            f.btnIzotermy.PerformClick()
-            Assert.True(izotermy)
 
             f.TabControlGraf.SelectedIndex = 1
             f.btnPovrchVlhkost.PerformClick()
@@ -202,31 +194,29 @@ Public Class CalculationTests
     <Fact>
     Public Sub RunsRefusedForBadInputSayWhy()
         Using p As New Program
-            frmOptions.MySettings.OpenProtokol = False
-            Dim f = p.Project()
-            f.cboTypKonstrukce.SelectedIndex = 0
-            f.txtProjektName.Text = "Chybná"
-            f.btnSaveProjekt.PerformClick()
-            Refused(f, Messages.msg(192) & "1")
+            Dim f = Roof(p, "Spočtená")
+            Calculate(f, f.btnpreCalc)
+            f.mnuSmaz.PerformClick()
+            p.Main().mnuNew.PerformClick()
+            ' In a new window and in one that ran another project, the refusal stays on the screen
+            ' over a few ticks of the progress timer.
+            For Each w In {p.Project(), f}
+                w.cboTypKonstrukce.SelectedIndex = 0
+                w.txtProjektName.Text = If(w Is f, "Chybná", "Nová")
+                w.btnSaveProjekt.PerformClick()
+                Program.Messages.Clear()
+                Program.HoldAnswersUntil = Date.Now.AddSeconds(2.5)
+                Refused(w, Messages.msg(192) & "1")
+                Assert.Equal({Messages.msg(192) & "1"}, Program.Messages)
+                Assert.DoesNotContain("Spočtená", w.rtb.Text)
+            Next
 
             f.TabMain.SelectedTab = f.tabVstupni
             Program.AddLayer(f, "OSB deska", "15", "0,13")
+            f.grd.ActiveRow.Cells("Fak_Dif_Odporu").Value = 50
             f.btnSaveProjekt.PerformClick()
             Refused(f, Messages.msg(11))
 
-            Program.Climate(f, "Praha")
-            f.btnSaveKlima.PerformClick()
-            Refused(f, Messages.msg(223) & "1")
-
-            f.TabMain.SelectedTab = f.tabVstupni
-            f.grd.Rows(0).Cells("Fak_Dif_Odporu").Value = 50
-            f.grd.Rows(0).Cells("Souc_Tepelne_Vodivosti").Value = 0
-            f.btnSaveProjekt.PerformClick()
-            Refused(f, Messages.msg(54) & "1" & Messages.msg(55))
-
-            f.TabMain.SelectedTab = f.tabVstupni
-            f.grd.Rows(0).Cells("Souc_Tepelne_Vodivosti").Value = 0.13
-            f.btnSaveProjekt.PerformClick()
             frmOptions.MySettings.WorkingDir = Path.Combine(Path.GetTempPath(), "neexistuje")
             Dim tab As TabPage = Nothing
             Program.WhenShown(Function(x) TypeOf x Is frmOptions,

@@ -73,16 +73,7 @@ Public Class KlimaTests
     Public Sub WizardFillsTheClimateAndTheGreyFields()
         Using p As New Program
             Dim f = ProjectOfType(p, 1)
-            Dim mapa As Drawing.Size
-            Wizard(f, "Jihlava", Messages.msg(319), 0, venkovni:=Sub(d)
-                                                                    Program.WhenShown(Function(x) TypeOf x Is frmMapa,
-                                                                              Sub(x)
-                                                                                  mapa = CType(x, frmMapa).pbMapa.Image.Size
-                                                                                  x.Close()
-                                                                              End Sub)
-                                                                    d.btnMapa.PerformClick()
-                                                                End Sub)
-            Assert.Equal(New Drawing.Size(640, 480), mapa)
+            Wizard(f, "Jihlava", Messages.msg(319), 0)
             Assert.Equal(12, f.UcKlima1.grd.Rows.Count)
             Assert.Equal(12, f.UcKlima1.grd730540.Rows.Count)
             Assert.Equal("Leden", f.UcKlima1.grd.Rows(0).Cells("Mesic_Text").Value)

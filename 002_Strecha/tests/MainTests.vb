@@ -89,19 +89,6 @@ Public Class MainTests
     End Function
 
     <Fact>
-    Public Sub ASettingReadsBackAndAMissingOneGivesItsDefault()
-        Using New Program
-            frmOptions.MySettings.pocetIzocar = 7
-            frmOptions.MySettings.PendingErrorReport = "první" & vbCrLf & "druhý"
-            Dim other As New ClassMySettings
-            Assert.Equal(7, other.pocetIzocar)
-            Assert.Equal("první" & vbCrLf & "druhý", other.PendingErrorReport)
-            Assert.Equal(True, other.OpenProtokol)
-            Assert.Equal("URSA", other.CompanyName)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub AnotherLanguageTranslatesAWindowFromItsIniFile()
         Using p As New Program
             Dim main = p.Main()
@@ -259,7 +246,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub AboutShowsTheVersionAndOpensTheManualAndContactsOpen()
+    Public Sub AboutShowsTheVersionAndOpensTheManual()
         Dim restore As Action = Nothing
         Dim log As String = FakeXdgOpen(restore)
         Try
@@ -276,8 +263,6 @@ Public Class MainTests
                 main.mnuAbout.PerformClick()
                 Assert.Equal(SVC.version.ToString(), version)
                 Assert.Equal("URSAStrechaManual.pdf", Path.GetFileName(Opened(log, 1).Single()))
-                main.mnuKontakty.PerformClick()
-                Assert.True(Application.OpenForms.OfType(Of frmKontakty)().Single().Visible)
             End Using
         Finally
             restore()

@@ -13,6 +13,8 @@ Public Class Program
 
     Public Shared ReadOnly Messages As New List(Of String)
     Public Shared ReadOnly Answers As New Queue(Of DialogResult)
+    ''' <summary>Until then nothing is answered, as while the user reads a message.</summary>
+    Public Shared HoldAnswersUntil As Date
     Private Shared WithEvents watch As New Timer With {.Interval = 50}
 
     Public Sub New()
@@ -105,6 +107,7 @@ Public Class Program
     End Sub
 
     Private Shared Sub watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles watch.Tick
+        If Date.Now < HoldAnswersUntil Then Exit Sub
         For Each f As Form In Windows.Forms.Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))

@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports Strecha.Mess
 
 ''' <summary>
-''' Jobs 2–7, 16 and 18: the project window (new project, the layers, save, save as, open,
-''' delete, the description) and the price list, through the menus and buttons the user has.
+''' Jobs 2–7, 10, 16 and 18: the project window (new project, the layers, save, save as, open,
+''' delete, the calculation options, the description) and the price list, through the menus and buttons the user has.
 ''' </summary>
 Public Class ProjectTests
 
@@ -177,6 +177,26 @@ Public Class ProjectTests
             Assert.Equal("900", f.txtKrRoztec.Text)
             Assert.Equal("Minerální vata skelná", f.cboKrTypIzolace.Text)
             Assert.Equal(Messages.msg(79), f.txtStav.Text)
+            NoErrorReported()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CalculationOptionsAreSavedWithTheProject()
+        Using p As New Program
+            Dim f = SavedProject(p, "Volby")
+            f.TabMain.SelectedTab = f.tabVypocet
+            f.chkDimenzeU3D.Checked = True
+            f.chkDimenze2DTeplota.Checked = True
+            f.chkBilance730540.Checked = False
+            f.chkSorpce.Checked = True
+            f.txtCyklusLet.Text = "3"
+            f.btnSave3.PerformClick()
+            f.mnuSmaz.PerformClick()
+            ChooseProject("Volby", New List(Of String))
+            f.mnuOpen.PerformClick()
+            Assert.Equal(New Object() {True, True, False, True, True, "3"},
+                         New Object() {f.chkDimenzeU3D.Checked, f.chkDimenze2DTeplota.Checked, f.chkBilance730540.Checked, f.chkSorpce.Checked, f.chkBilance13788.Checked, f.txtCyklusLet.Text})
             NoErrorReported()
         End Using
     End Sub
