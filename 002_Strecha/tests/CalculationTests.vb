@@ -76,10 +76,19 @@ Public Class CalculationTests
         Return 0
     End Function
 
-    ''' <summary>The picture box shows that picture, pixel for pixel.</summary>
+    ''' <summary>
+    ''' The picture box shows the top of that picture on the screen, pixel for pixel (the tab's buttons lie
+    ''' over its lower right corner).
+    ''' </summary>
     Private Shared Function Shows(ByVal pb As PictureBox, ByVal b As Drawing.Bitmap) As Boolean
-        Dim a = TryCast(pb.Image, Drawing.Bitmap)
-        Return a IsNot Nothing AndAlso a.Size = b.Size AndAlso Pixels(a).SequenceEqual(Pixels(b))
+        pb.FindForm().Refresh()
+        Dim top As New Drawing.Rectangle(0, 0, b.Width, 150)
+        Using screen As New Drawing.Bitmap(top.Width, top.Height), picture = b.Clone(top, b.PixelFormat)
+            Using g = Drawing.Graphics.FromImage(screen)
+                g.CopyFromScreen(pb.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, top.Size)
+            End Using
+            Return Pixels(screen).SequenceEqual(Pixels(picture))
+        End Using
     End Function
 
     Private Shared Function Pixels(ByVal b As Drawing.Bitmap) As Integer()
@@ -287,6 +296,8 @@ Public Class CalculationTests
             Dim g = Roof(p, "Silnější", "200")
             Calculate(g, g.btnpreCalc)
             g.Close()
+            ' Mono leaves the other window minimized: the user maximizes it again.
+            f.WindowState = FormWindowState.Maximized
 
             f.TabMain.SelectedTab = f.TabVysledky
             f.TabControlGraf.SelectedIndex = 3

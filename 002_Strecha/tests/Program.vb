@@ -28,9 +28,10 @@ Public Class Program
         watch.Start()
     End Sub
 
-    ''' <summary>The main window, started.</summary>
+    ''' <summary>The main window, started, over the whole screen as its maximized state asks (Xvfb has no window manager to do it).</summary>
     Public Function Main() As frmMain
         MyProject.Forms.frmMain.Show()
+        MyProject.Forms.frmMain.Bounds = Screen.PrimaryScreen.Bounds
         Application.DoEvents()
         Return MyProject.Forms.frmMain
     End Function
