@@ -461,6 +461,11 @@ jump4:
 
         Dim j As Integer
         For j = 1 To pocetRokuCyklu
+            ' Each year sums its own months.
+            For mesicRoku As Integer = 1 To 12
+                KondenzátZaMěsícNetto13788(mesicRoku) = 0
+                CelkovyPrirustekVlhkostiZaMesic(mesicRoku) = 0
+            Next
 
             If j = pocetRokuCyklu Then
                 If Me.ukladatData Then gnuplotHlavickaTaT(j)

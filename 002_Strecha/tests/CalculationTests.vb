@@ -103,18 +103,24 @@ Public Class CalculationTests
     Public Sub PreCalculationGivesTheRoofsUValueAndMoistureBalance()
         Using p As New Program
             Dim f = Roof(p, "Plochá")
+            f.TabMain.SelectedTab = f.tabVypocet
+            f.txtCyklusLet.Text = "2"
+            f.btnSave3.PerformClick()
             Calculate(f, f.btnpreCalc)
             Assert.Equal("Vypočteno!", f.txtStav.Text)
             ' The log comes back from PrubehVypoctu.rtf, whole and in Czech.
             Dim log As String = f.rtb.Text
             Assert.Equal(Math.Round(UByHand, 3), CDbl(Regex.Match(log, "U = ([0-9,]+) \(W/m2K\)").Groups(1).Value))
             Dim balance = log.Substring(log.IndexOf("Bilance vlhkosti dle ČSN EN ISO 13788 (rok č. 1):"))
-            Dim months = Regex.Matches(balance, "(\w+): akumulovaná vlhkost = ([0-9,]+),").Cast(Of Match)().ToList()
+            Dim months = Regex.Matches(balance, "(\w+): akumulovaná vlhkost = ([0-9,]+), zkondenzuje za měsíc = ([-0-9,]+)").Cast(Of Match)().ToList()
             Assert.Equal({"Říjen", "Listopad", "Prosinec", "Leden", "Únor", "Březen", "Duben", "Květen", "Červen", "Červenec", "Srpen", "Září"},
-                         months.Select(Function(m) m.Groups(1).Value))
-            ' Condensate gathers under the OSB in winter and dries out by the summer.
+                         months.Take(12).Select(Function(m) m.Groups(1).Value))
+            ' Condensate gathers under the OSB in winter and dries out by the summer, so the second
+            ' year's months condense as much as the first year's did.
             Assert.True(CDbl(months(4).Groups(2).Value) > 0)
             Assert.Equal(0.0, CDbl(months(11).Groups(2).Value))
+            Assert.True(CDbl(months(4).Groups(3).Value) > 0)
+            Assert.Equal(months.Take(12).Select(Function(m) m.Groups(3).Value), months.Skip(12).Select(Function(m) m.Groups(3).Value))
             Assert.EndsWith("Konec výpočtu!" & vbLf & "Hotovo!", log.Substring(0, log.LastIndexOf(vbLf & "Výpočet trval")).TrimEnd())
             NoErrorReported()
         End Using
