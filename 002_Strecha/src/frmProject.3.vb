@@ -207,11 +207,25 @@ Partial Public Class frmProject
     Private Sub grd_AfterCellListCloseUp(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles grd.AfterCellListCloseUp
         ' Commits the value picked from the cell list to the data source immediately instead of
         ' waiting for the cell to be left.
+        Dim before As Object = grd.ActiveRow.Cells("fk_material").Value
         grd.UpdateData()
         ' A material picked for the row shows its group box and its thicknesses at once.
         Dim material As Object = grd.ActiveRow.Cells("fk_material").Value
         Me.EnableDisbaleTAB(ClassUF.nlTXT(material))
         Me.UpdateTloustkamaterialuCBOvGridu(ClassUF.nlTXT(material))
+        If Not IsDBNull(material) Then
+            ' A newly picked material fills the layer's constants, which the user may then overwrite.
+            If Not material.Equals(before) Then
+                Dim m As DataRow = dtMaterialFULL.Select("Pk_Material= " & material)(0)
+                For Each col As String In {"Souc_Tepelne_Vodivosti", "Fak_Dif_Odporu", "Sd", "ed", "eh", "Hustota", "Vlhkost"}
+                    grd.ActiveRow.Cells(col).Value = ClassUF.nlNUM(m(col))
+                Next
+            End If
+            ' The price list's price of the material, narrowed by the thickness as in KalkulaceCenyKr.
+            Dim row() As DataRow = dtCenik.Select("fk_material = " & material)
+            If row.Length > 1 Then row = dtCenik.Select("fk_material = " & material & " And " & "Tloustka =" & CInt(ClassUF.nlNUM(grd.ActiveRow.Cells("Tloustka_Vrstvy").Value)))
+            If row.Length = 1 Then grd.ActiveRow.Cells("Cena_Izolace").Value = ClassUF.nlNUM(row(0)("Cena (Kc/m2)"))
+        End If
         Cursor.Current = Cursors.Default
     End Sub
 

@@ -129,6 +129,8 @@ Partial Public Class frmProject
 
                 Catch ex As Exception
                 End Try
+                ' The layer's price is the insulation plus the barrier; without a price-list price it stays.
+                If dKc2 + dKcPMV > 0 Then grd.ActiveRow.Cells("Cena_Izolace").Value = dKc2 + dKcPMV
             End If
 
         Catch ex As Exception
@@ -156,6 +158,7 @@ Partial Public Class frmProject
 
                 ' This is the same open-area scaling, using batten spacing and batten width.
                 dKcLaty = dKcLaty * (Me.txtLatRoztecLati.Text - Me.txtLatSirkaJedne.Text) / Me.txtLatRoztecLati.Text
+                If dKcLaty > 0 Then grd.ActiveRow.Cells("Cena_Izolace").Value = dKcLaty
 
             End If
         Catch ex As Exception

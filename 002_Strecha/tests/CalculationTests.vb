@@ -9,7 +9,7 @@ Imports Strecha.Mess
 Public Class CalculationTests
 
     ' 15 mm OSB, 100 mm EPS and 12,5 mm plasterboard between the wizard's Rse 0,04 and Rsi 0,10:
-    ' one-dimensional, so U = 1 / (Rse + Σ d/λ + Rsi) = 0,3317 W/m2K.
+    ' one-dimensional, so with the materials' λ U = 1 / (Rse + Σ d/λ + Rsi) = 0,3317 W/m2K.
     Private Shared ReadOnly UByHand As Double = 1 / (0.04 + 0.015 / 0.13 + 0.1 / 0.037 + 0.0125 / 0.22 + 0.1)
 
     ''' <summary>No error report came up (the program's and DBE's both show the source).</summary>
@@ -23,18 +23,18 @@ Public Class CalculationTests
     End Function
 
     ''' <summary>
-    ''' A saved sloping roof, top down: OSB, EPS (100 mm unless given), plasterboard, with μ and the
-    ''' price typed into their cells, under the climate of Praha. The protocol is kept, not opened.
+    ''' A saved sloping roof, top down: OSB, EPS (100 mm unless given), plasterboard, entered by their
+    ''' materials and thicknesses with the price typed into its cell, under the climate of Praha. The
+    ''' protocol is kept, not opened.
     ''' </summary>
     Private Shared Function Roof(ByVal p As Program, ByVal name As String, Optional ByVal eps As String = "100") As frmProject
         frmOptions.MySettings.OpenProtokol = False
         Dim f = p.Project()
         f.cboTypKonstrukce.SelectedIndex = 0
-        Dim vrstvy(,) As String = {{"OSB deska", "15", "0,13", "50", "200"}, {"Pěnový polystyren EPS 100", eps, "0,037", "50", "150"}, {"Sádrokartonová deska", "12,5", "0,22", "10", "100"}}
+        Dim vrstvy(,) As String = {{"OSB deska", "15", "200"}, {"Pěnový polystyren EPS 100", eps, "150"}, {"Sádrokartonová deska", "12,5", "100"}}
         For i As Integer = 0 To 2
-            Program.AddLayer(f, vrstvy(i, 0), vrstvy(i, 1), vrstvy(i, 2))
-            f.grd.ActiveRow.Cells("Fak_Dif_Odporu").Value = vrstvy(i, 3)
-            f.grd.ActiveRow.Cells("Cena_Izolace").Value = vrstvy(i, 4)
+            Program.AddLayer(f, vrstvy(i, 0), vrstvy(i, 1))
+            f.grd.ActiveRow.Cells("Cena_Izolace").Value = vrstvy(i, 2)
         Next
         Program.Climate(f, "Praha")
         f.txtProjektName.Text = name
@@ -211,6 +211,7 @@ Public Class CalculationTests
 
             f.TabMain.SelectedTab = f.tabVstupni
             Program.AddLayer(f, "OSB deska", "15", "0,13")
+            f.grd.ActiveRow.Cells("Fak_Dif_Odporu").Value = DBNull.Value
             f.btnSaveProjekt.PerformClick()
             Refused(f, Messages.msg(11))
 

@@ -56,9 +56,10 @@ Public Class Program
 
     ''' <summary>
     ''' Adds a layer as the user does: a click on the grid's add-row in the material column, the
-    ''' material picked from the cell's list, then the thickness and conductivity cells.
+    ''' material picked from the cell's list, then the thickness and conductivity cells; without
+    ''' lambda the thickness is entered in its cell's list and the rest is left to the material.
     ''' </summary>
-    Public Shared Sub AddLayer(ByVal f As frmProject, ByVal material As String, ByVal tloustka As String, ByVal lambda As String)
+    Public Shared Sub AddLayer(ByVal f As frmProject, ByVal material As String, ByVal tloustka As String, Optional ByVal lambda As String = Nothing)
         Dim grd = f.grd
         grd.Refresh()
         Dim x As Integer = grd.GetColumnDisplayRectangle(grd.Columns("Fk_Material").Index, False).Left + 5
@@ -69,6 +70,15 @@ Public Class Program
         list.DroppedDown = True
         list.SelectedIndex = list.FindStringExact(material)
         list.DroppedDown = False
+        If lambda Is Nothing Then
+            grd.CurrentCell = grd.CurrentRow.Cells("Tloustka_Vrstvy")
+            grd.BeginEdit(False)
+            list = CType(grd.EditingControl, ComboBox)
+            list.DroppedDown = True
+            list.Text = tloustka
+            list.DroppedDown = False
+            Return
+        End If
         grd.ActiveRow.Cells("Tloustka_Vrstvy").Value = tloustka
         grd.ActiveRow.Cells("Souc_Tepelne_Vodivosti").Value = lambda
     End Sub

@@ -108,10 +108,25 @@ Public Class ProjectTests
             f.cboKrTloustkaIzolace.SelectedIndex = 4
             f.txtProjektName.Text = "Vrstvy"
             f.btnSaveProjekt.PerformClick()
-            Assert.Equal("1|3|100.0|0.037 2|8|160.0|0.13|900.0|80.0|0.13|3.0|160.0",
+            ' The rafter layer's price: 184 Kč/m2 of the insulation on 820 of every 900 mm.
+            Assert.Equal("1|3|100.0|0.037 2|8|160.0|0.13|900.0|80.0|0.13|3.0|160.0|167.64",
                          Sql("SELECT group_concat(v, ' ') FROM (SELECT Cislo_Vrstvy || '|' || Fk_Material || '|' || Tloustka_Vrstvy || '|' || Souc_Tepelne_Vodivosti || " &
-                             "CASE Fk_Material WHEN 8 THEN '|' || Kr_Roztec || '|' || Kr_Sirka_Jedne || '|' || Kr_LDreva || '|' || Kr_Typ_Izolace || '|' || Kr_Tloustka_Izolace ELSE '' END AS v " &
+                             "CASE Fk_Material WHEN 8 THEN '|' || Kr_Roztec || '|' || Kr_Sirka_Jedne || '|' || Kr_LDreva || '|' || Kr_Typ_Izolace || '|' || Kr_Tloustka_Izolace || '|' || round(Cena_Izolace, 2) ELSE '' END AS v " &
                              "FROM Projekt_Vrstvy ORDER BY Cislo_Vrstvy)"))
+            NoErrorReported()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickedMaterialGivesTheLayerItsConstantsAndPriceListPrice()
+        Using p As New Program
+            Dim f = p.Project()
+            Program.AddLayer(f, "Pěnový polystyren EPS 100", "160")
+            Dim cells = {"Souc_Tepelne_Vodivosti", "Fak_Dif_Odporu", "Sd", "ed", "eh", "Hustota", "Vlhkost", "Cena_Izolace"}
+            Assert.Equal({"0,037", "50", "0", "0,9", "0,9", "20", "0", "178"}, cells.Select(Function(c) f.grd.ActiveRow.Cells(c).Text))
+            f.txtProjektName.Text = "Z ceníku"
+            f.btnSaveProjekt.PerformClick()
+            Assert.Equal("160.0|0.037|50.0|0.0|0.9|0.9|20.0|0.0|178.0", Sql("SELECT Tloustka_Vrstvy || '|' || " & String.Join(" || '|' || ", cells) & " FROM Projekt_Vrstvy"))
             NoErrorReported()
         End Using
     End Sub
