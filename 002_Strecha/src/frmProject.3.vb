@@ -153,6 +153,7 @@ Partial Public Class frmProject
         Me.LoadProjekt("-1")
         LoadEKO("-1")
         Me.PK_Project = "-1"
+        dataDir = ""
 
         'Ekonomika
         Me.txtEko_Cena_Tepla.Text = "0"
@@ -360,6 +361,7 @@ Partial Public Class frmProject
             Else
                 UpdateProjectHeader(Me.txtProjektName.Text)
             End If
+            dataDir = frmOptions.MySettings.WorkingDir & "\" & Me.txtProjektName.Text
 
             ' An empty key after the header insert or update stops the save before any layer row
             ' is touched.

@@ -220,6 +220,42 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Public Sub DeleteLeavesTheFolderOfTheProjectOpenedBefore()
+        Using p As New Program
+            Dim f = SavedProject(p, "Otevřený")
+            ChooseProject("Otevřený", New List(Of String))
+            f.mnuOpen.PerformClick()
+            f.mnuSmaz.PerformClick()
+            Program.AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
+            f.txtProjektName.Text = "Nový"
+            f.btnSaveProjekt.PerformClick()
+            Dim work As String = frmOptions.MySettings.WorkingDir.Replace("\", "/")
+            Directory.CreateDirectory(Path.Combine(work, "Otevřený"))
+            Directory.CreateDirectory(Path.Combine(work, "Nový"))
+            f.mnuProjektRemove.PerformClick()
+            Assert.True(Directory.Exists(Path.Combine(work, "Otevřený")))
+            Assert.False(Directory.Exists(Path.Combine(work, "Nový")))
+            NoErrorReported()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeletingALayerKeepsTheNextLayersOwnValues()
+        Using p As New Program
+            Dim f = SavedProject(p, "Latě")
+            Program.AddLayer(f, "Latě", "40", "0,13")
+            f.txtLatRoztecLati.Text = "300"
+            f.txtLatSirkaJedne.Text = "60"
+            f.grd.Rows(0).Activate()
+            f.grd.Rows(0).Selected = True
+            GetType(DataGridView).GetMethod("ProcessDataGridViewKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.grd, {New KeyEventArgs(Keys.Delete)})
+            f.btnSaveProjekt.PerformClick()
+            Assert.Equal("40|0.0 9|300.0", Sql("SELECT group_concat(Fk_Material || '|' || Lat_Roztec, ' ') FROM (SELECT * FROM Projekt_Vrstvy ORDER BY Cislo_Vrstvy)"))
+            NoErrorReported()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NumberFieldsTakeADecimalComma()
         Using p As New Program
             Dim f = p.Project()

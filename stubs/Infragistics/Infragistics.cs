@@ -416,7 +416,13 @@ namespace Infragistics.Win.UltraWinGrid
 			List<DataRowView> rows = new List<DataRowView>();
 			foreach (DataGridViewRow r in SelectedRows)
 				if (r.DataBoundItem is DataRowView) rows.Add((DataRowView)r.DataBoundItem);
-			foreach (DataRowView drv in rows) drv.Delete();
+			// Mono moves the current cell while the grid rows still show the items after the
+			// deleted ones, so the row events wait until the rows are gone.
+			bool binding = m_binding;
+			m_binding = true;
+			try { foreach (DataRowView drv in rows) drv.Delete(); }
+			finally { m_binding = binding; }
+			SyncActiveRow();
 			if (AfterRowsDeleted != null) AfterRowsDeleted(this, EventArgs.Empty);
 			return true;
 		}
@@ -455,7 +461,13 @@ namespace Infragistics.Win.UltraWinGrid
 
 		protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e)
 		{
-			if (Error == null || e.RowIndex < 0 || e.ColumnIndex < 0) { base.OnDataError(displayErrorDialogIfNoHandler, e); return; }
+			if (Error == null || e.RowIndex < 0 || e.ColumnIndex < 0)
+			{
+				// Mono's grid shows nothing here; the real grid tells the user and keeps the old value.
+				MessageBox.Show(e.Exception.Message);
+				CancelEdit();
+				return;
+			}
 			e.ThrowException = false;
 			Error(this, new ErrorEventArgs(new DataErrorInfo(new UltraGridCell(Wrap(base.Rows[e.RowIndex]), Col(Columns[e.ColumnIndex])))));
 		}
