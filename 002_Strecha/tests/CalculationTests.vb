@@ -311,17 +311,7 @@ Public Class CalculationTests
             Using b As New Drawing.Bitmap(chart)
                 Assert.True(Shows(f.pbEkonomika, b))
             End Using
-            Program.WhenShown(Function(x) TypeOf x Is frmProjectSelect,
-                              Sub(x)
-                                  Dim grid As DataGridView = CType(x, frmProjectSelect).UltraGrid1
-                                  For Each r As DataGridViewRow In grid.Rows
-                                      If r.Cells("Nazev_projektu").Value.ToString() = "Silnější" Then
-                                          grid.CurrentCell = r.Cells("Nazev_projektu")
-                                          r.Selected = True
-                                      End If
-                                  Next
-                                  CType(x, frmProjectSelect).btnOpen.PerformClick()
-                              End Sub)
+            Program.ChooseProject("Silnější")
             f.btnEkonomika.PerformClick()
             ' gnuplot gets the other project's costs by a path it can open.
             Dim plot As String = File.ReadAllLines(Path.Combine(Folder("Porovnání"), "Naklady.txt"), Text.Encoding.UTF8).Last()

@@ -6,21 +6,6 @@ Imports Strecha.Mess
 ''' </summary>
 Public Class KlimaTests
 
-    ''' <summary>Picks the project of that name in the next project list.</summary>
-    Private Shared Sub ChooseProject(ByVal name As String)
-        Program.WhenShown(Function(f) TypeOf f Is frmProjectSelect,
-                  Sub(f)
-                      Dim grid As DataGridView = CType(f, frmProjectSelect).UltraGrid1
-                      For Each r As DataGridViewRow In grid.Rows
-                          If r.Cells("Nazev_projektu").Value.ToString() = name Then
-                              grid.CurrentCell = r.Cells("Nazev_projektu")
-                              r.Selected = True
-                          End If
-                      Next
-                      CType(f, frmProjectSelect).btnOpen.PerformClick()
-                  End Sub)
-    End Sub
-
     ''' <summary>A project window whose locality list has been read (on its own thread) and whose construction type is set.</summary>
     Private Shared Function ProjectOfType(ByVal p As Program, ByVal typKce As Integer) As frmProject
         Dim f = p.Project()
@@ -117,7 +102,7 @@ Public Class KlimaTests
 
             f.mnuSmaz.PerformClick()
             Assert.Equal(0, f.UcKlima1.grd.Rows.Count)
-            ChooseProject("Klima")
+            Program.ChooseProject("Klima")
             f.mnuOpen.PerformClick()
             Assert.Equal(12, f.UcKlima1.grd.Rows.Count)
             Assert.Equal(12, f.UcKlima1.grd730540.Rows.Count)
@@ -141,7 +126,7 @@ Public Class KlimaTests
 
             p.Main().mnuNew.PerformClick()
             Dim b = ProjectOfType(p, 1)
-            ChooseProject("Zdroj")
+            Program.ChooseProject("Zdroj")
             b.TabMain.SelectedTab = b.tabKlima
             b.btnKlimaLoad.PerformClick()
             Assert.Equal(source.Take(14), fields(b).Take(14))
@@ -217,7 +202,7 @@ Public Class KlimaTests
             Dim rhInt = f.UcKlima1.grd.Rows(0).Cells("Rh_int").Value
             p.Main().mnuNew.PerformClick()
             Dim g = ProjectOfType(p, 1)
-            ChooseProject("Třída")
+            Program.ChooseProject("Třída")
             g.mnuOpen.PerformClick()
             Wizard(g, "Praha", Messages.msg(319), 0)
             Assert.Equal("2 - Kanceláře a obchody s nucenou výměnou vzduchu", g.txtEko_RhTrida.Text)

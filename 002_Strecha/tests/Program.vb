@@ -57,6 +57,22 @@ Public Class Program
         t.Start()
     End Sub
 
+    ''' <summary>Picks the project of that name in the next project list; rows, if given, gets the list's visible texts.</summary>
+    Public Shared Sub ChooseProject(ByVal name As String, Optional ByVal rows As List(Of String) = Nothing)
+        WhenShown(Function(f) TypeOf f Is frmProjectSelect,
+                  Sub(f)
+                      Dim grid As DataGridView = CType(f, frmProjectSelect).UltraGrid1
+                      For Each r As DataGridViewRow In grid.Rows
+                          If rows IsNot Nothing Then rows.Add(String.Join(" | ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.Visible).Select(Function(c) c.FormattedValue.ToString())))
+                          If r.Cells("Nazev_projektu").Value.ToString() = name Then
+                              grid.CurrentCell = r.Cells("Nazev_projektu")
+                              r.Selected = True
+                          End If
+                      Next
+                      CType(f, frmProjectSelect).btnOpen.PerformClick()
+                  End Sub)
+    End Sub
+
     ''' <summary>
     ''' Adds a layer as the user does: a click on the grid's add-row in the material column, the
     ''' material picked from the cell's list, then the thickness and conductivity cells; without

@@ -41,22 +41,6 @@ Public Class ProjectTests
                   End Sub)
     End Sub
 
-    ''' <summary>Picks the project of that name in the next project list; rows gets the list's visible texts.</summary>
-    Private Shared Sub ChooseProject(ByVal name As String, ByVal rows As List(Of String))
-        Program.WhenShown(Function(f) TypeOf f Is frmProjectSelect,
-                  Sub(f)
-                      Dim grid As DataGridView = CType(f, frmProjectSelect).UltraGrid1
-                      For Each r As DataGridViewRow In grid.Rows
-                          rows.Add(String.Join(" | ", r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.Visible).Select(Function(c) c.FormattedValue.ToString())))
-                          If r.Cells("Nazev_projektu").Value.ToString() = name Then
-                              grid.CurrentCell = r.Cells("Nazev_projektu")
-                              r.Selected = True
-                          End If
-                      Next
-                      CType(f, frmProjectSelect).btnOpen.PerformClick()
-                  End Sub)
-    End Sub
-
     <Fact>
     Public Sub NewProjectOpensAnEmptyWindowFromEitherMenu()
         Using p As New Program
@@ -181,7 +165,7 @@ Public Class ProjectTests
             p.Main().mnuNew.PerformClick()
             Dim f = p.Project()
             Dim rows As New List(Of String)
-            ChooseProject("Uložený", rows)
+            Program.ChooseProject("Uložený", rows)
             f.mnuOpen.PerformClick()
             Assert.StartsWith("Uložený | " & CDate(Sql("SELECT Datum_Vytvoreni FROM Projekt")).ToShortDateString(), rows.Single())
             Assert.Equal("Formulář projektu: Uložený", f.Text)
@@ -208,7 +192,7 @@ Public Class ProjectTests
             f.txtCyklusLet.Text = "3"
             f.btnSave3.PerformClick()
             f.mnuSmaz.PerformClick()
-            ChooseProject("Volby", New List(Of String))
+            Program.ChooseProject("Volby")
             f.mnuOpen.PerformClick()
             Assert.Equal(New Object() {True, True, False, True, True, "3"},
                          New Object() {f.chkDimenzeU3D.Checked, f.chkDimenze2DTeplota.Checked, f.chkBilance730540.Checked, f.chkSorpce.Checked, f.chkBilance13788.Checked, f.txtCyklusLet.Text})
@@ -224,7 +208,7 @@ Public Class ProjectTests
             f.btnSaveProjekt.PerformClick()
             f.mnuSmaz.PerformClick()
             Assert.Equal("", f.RtfEditor.rtbDoc.Text)
-            ChooseProject("Popsaný", New List(Of String))
+            Program.ChooseProject("Popsaný")
             f.mnuOpen.PerformClick()
             Assert.Equal("Šikmá střecha" & vbLf & "nad obytným podkrovím", f.RtfEditor.rtbDoc.Text)
             NoErrorReported()
@@ -238,7 +222,7 @@ Public Class ProjectTests
             Dim folder As String = Path.Combine(frmOptions.MySettings.WorkingDir.Replace("\", "/"), "Smazat")
             Directory.CreateDirectory(folder)
             File.WriteAllText(Path.Combine(folder, "Naklady.dat"), "")
-            ChooseProject("Smazat", New List(Of String))
+            Program.ChooseProject("Smazat")
             f.mnuOpen.PerformClick()
             Program.Answers.Enqueue(DialogResult.No)
             f.mnuProjektRemove.PerformClick()
@@ -258,7 +242,7 @@ Public Class ProjectTests
     Public Sub DeleteLeavesTheFolderOfTheProjectOpenedBefore()
         Using p As New Program
             Dim f = SavedProject(p, "Otevřený")
-            ChooseProject("Otevřený", New List(Of String))
+            Program.ChooseProject("Otevřený")
             f.mnuOpen.PerformClick()
             f.mnuSmaz.PerformClick()
             Program.AddLayer(f, "Sádrokartonová deska", "12,5", "0,22")
