@@ -222,10 +222,17 @@ Partial Public Class frmProject
                     grd.ActiveRow.Cells(col).Value = ClassUF.nlNUM(m(col))
                 Next
             End If
-            ' The price list's price of the material, narrowed by the thickness as in KalkulaceCenyKr.
-            Dim row() As DataRow = dtCenik.Select("fk_material = " & material)
-            If row.Length > 1 Then row = dtCenik.Select("fk_material = " & material & " And " & "Tloustka =" & CInt(ClassUF.nlNUM(grd.ActiveRow.Cells("Tloustka_Vrstvy").Value)))
-            If row.Length = 1 Then grd.ActiveRow.Cells("Cena_Izolace").Value = ClassUF.nlNUM(row(0)("Cena (Kc/m2)"))
+            If CInt(material) = 8 Or CInt(material) = 9 Then
+                ' Rafters and battens are priced from their group box, with the new thickness; their
+                ' own price-list rows only give the thickness list.
+                KalkulaceCenyKr()
+                KalkulaceCenyLat()
+            Else
+                ' The price list's price of the material, narrowed by the thickness as in KalkulaceCenyKr.
+                Dim row() As DataRow = dtCenik.Select("fk_material = " & material)
+                If row.Length > 1 Then row = dtCenik.Select("fk_material = " & material & " And " & "Tloustka =" & CInt(ClassUF.nlNUM(grd.ActiveRow.Cells("Tloustka_Vrstvy").Value)))
+                If row.Length = 1 Then grd.ActiveRow.Cells("Cena_Izolace").Value = ClassUF.nlNUM(row(0)("Cena (Kc/m2)"))
+            End If
         End If
         Cursor.Current = Cursors.Default
     End Sub

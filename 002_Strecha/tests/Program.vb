@@ -90,16 +90,22 @@ Public Class Program
         list.SelectedIndex = list.FindStringExact(material)
         list.DroppedDown = False
         If lambda Is Nothing Then
-            grd.CurrentCell = grd.CurrentRow.Cells("Tloustka_Vrstvy")
-            grd.BeginEdit(False)
-            list = CType(grd.EditingControl, ComboBox)
-            list.DroppedDown = True
-            list.Text = tloustka
-            list.DroppedDown = False
+            PickThickness(f, tloustka)
             Return
         End If
         grd.ActiveRow.Cells("Tloustka_Vrstvy").Value = tloustka
         grd.ActiveRow.Cells("Souc_Tepelne_Vodivosti").Value = lambda
+    End Sub
+
+    ''' <summary>The active layer's thickness picked from its cell's list.</summary>
+    Public Shared Sub PickThickness(ByVal f As frmProject, ByVal tloustka As String)
+        Dim grd = f.grd
+        grd.CurrentCell = grd.CurrentRow.Cells("Tloustka_Vrstvy")
+        grd.BeginEdit(False)
+        Dim list = CType(grd.EditingControl, ComboBox)
+        list.DroppedDown = True
+        list.Text = tloustka
+        list.DroppedDown = False
     End Sub
 
     ''' <summary>

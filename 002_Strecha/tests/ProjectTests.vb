@@ -97,6 +97,13 @@ Public Class ProjectTests
                          Sql("SELECT group_concat(v, ' ') FROM (SELECT Cislo_Vrstvy || '|' || Fk_Material || '|' || Tloustka_Vrstvy || '|' || Souc_Tepelne_Vodivosti || " &
                              "CASE Fk_Material WHEN 8 THEN '|' || Kr_Roztec || '|' || Kr_Sirka_Jedne || '|' || Kr_LDreva || '|' || Kr_Typ_Izolace || '|' || Kr_Tloustka_Izolace || '|' || round(Cena_Izolace, 2) ELSE '' END AS v " &
                              "FROM Projekt_Vrstvy ORDER BY Cislo_Vrstvy)"))
+            ' A thickness picked from the rafter layer's list keeps the group box's price, the barrier
+            ' now over 900 + 200 mm: 184·820/900 + 14·1100/900 (not the price list's rafter row, 160).
+            f.grd.Rows(1).Activate()
+            f.cboKrParobrzda.SelectedIndex = f.cboKrParobrzda.FindStringExact("Parozábrana PE fólie")
+            Program.PickThickness(f, "200")
+            f.btnSaveProjekt.PerformClick()
+            Assert.Equal("200.0|184.76", Sql("SELECT Tloustka_Vrstvy || '|' || round(Cena_Izolace, 2) FROM Projekt_Vrstvy WHERE Fk_Material = 8"))
             NoErrorReported()
         End Using
     End Sub
