@@ -167,10 +167,10 @@ namespace DBE
                     case enCTRL.cbo:
                         return val_;
                     case enCTRL.chk:
-                        // The check case mixes return types: "1" gives the int -1, "true" gives
-                        // the int 0, and anything else gives the bool false. Callers have to allow
-                        // for both int and bool.
-                        if (val_.ToString() == "1")
+                        // The check case mixes return types: "1" or a bool true gives the int -1,
+                        // "true" gives the int 0, and anything else gives the bool false. Callers
+                        // have to allow for both int and bool.
+                        if (val_.ToString() == "1" || (val_ is bool && (bool)val_))
                             return -1;
                         if (val_.ToString() == "true")
                             return 0;
@@ -291,8 +291,8 @@ namespace DBE
                 return;
 
             // Only the text before the caret is used. The key being pressed is not in cb.Text yet,
-            // so the search uses the previous prefix.
-            string strTemp = Left(cb.Text, cb.SelectionStart);
+            // so it is appended to that prefix for the search.
+            string strTemp = Left(cb.Text, cb.SelectionStart) + keyargs.KeyChar.ToString();
 
             int i;
             i = cb.FindString(strTemp);
@@ -306,8 +306,8 @@ namespace DBE
                 cb.Text = cb.Text;
                 cb.SelectionStart = strTemp.Length;
                 cb.SelectionLength = cb.Text.Length;
-                // Once a match is found the key is swallowed, so the typed character is never
-                // inserted.
+                // Once a match is found the key is swallowed, because the selected item's text
+                // already holds the typed character.
                 keyargs.Handled = true;
                 System.Media.SystemSounds.Beep.Play();
             }
@@ -469,18 +469,17 @@ namespace DBE
                 return false;
 
             mtemp = str.Substring(i1 + 1, i2 - i1 - 1);
-            if (!IsNumeric(mtemp))
+            if (mtemp == "" || !IsNumeric(mtemp))
                 return false;
 
             int mmm;
-            // An empty month such as "1..2007" passes IsNumeric but throws here. Month 0 is not
-            // rejected and is checked against a 30-day limit.
+            // Month must be from 1 to 12, and day 0 is rejected.
             mmm = System.Convert.ToInt32(mtemp);
-            if (mmm > 12)
+            if (mmm < 1 || mmm > 12 || System.Convert.ToInt32(dtemp) < 1)
                 return false;
 
             ytemp = str.Substring(i2 + 1, i3 - i2 - 1);
-            if (!IsNumeric(ytemp))
+            if (ytemp == "" || !IsNumeric(ytemp))
                 return false;
 
             if (System.Convert.ToInt32(ytemp) > 3000)
