@@ -183,9 +183,9 @@ Module SVC
             SendKeys.Send("{TAB}")
         Else
             Dim I As Integer
-            ' KeyPress fires before the key reaches the text, so the search uses only the text
-            ' before the caret.
-            Dim hledany As String = Left(obj.Text, obj.SelectionStart)
+            ' KeyPress fires before the key reaches the text, so the key is appended to the text
+            ' before the caret for the search.
+            Dim hledany As String = Left(obj.Text, obj.SelectionStart) & e.KeyChar
             I = obj.FindString(hledany)
             If I <> -1 Then
                 obj.SelectedIndex = I
