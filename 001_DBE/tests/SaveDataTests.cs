@@ -54,5 +54,20 @@ namespace DBE.Tests
 			Assert.True(ctrl.SaveData(dt, "Material", "Pk_Material", null, da));
 			Assert.Equal(0.0, Convert.ToDouble(ReadBack("Material", "Pk_Material", dt.Rows[0]["Pk_Material"], "Hustota")));
 		}
+
+		// a date box holding a date that doesn't exist or isn't finished yet saves null
+		[Fact]
+		public void Date_box_with_impossible_or_unfinished_date_gives_null()
+		{
+			ClassTextBox txt = new ClassTextBox();
+			txt._EntryType = ClassTextBox.enEntryType.DateShort;
+			foreach (string text in new string[] { "0.5.2020", "5.0.2020", "1..2020", "1.2." })
+			{
+				txt.Text = text;
+				Assert.Equal(DBNull.Value, txt._GetValue());
+			}
+			txt.Text = "29.2.2000";
+			Assert.Equal("29.2.2000", txt._GetValue());
+		}
 	}
 }
