@@ -354,7 +354,7 @@ Partial Friend Class Hlavni
     ''' in resistance between them.
     ''' </summary>
     Private Sub PočátečníTeplota()
-        Dim lambda1, Modullambda As Double
+        Dim spadTeploty, teplotaKonce As Double
         Dim l, m, h As Integer
         Dim Sum1lambda As Double = 0
         Dim Sum2lambda As Double = 0
@@ -404,20 +404,20 @@ Partial Friend Class Hlavni
                             'nic
                         Case Else
                             If l < i Then
-                                Modullambda = teplotaDole
-                                If i <> 0 Then Modullambda = teplotaVetraneMezery
-                                lambda1 = (Modullambda - teplotaNahoře) / Sum1lambda
-                                ' lambda1 is the temperature drop per unit of resistance. Example
+                                teplotaKonce = teplotaDole
+                                If i <> 0 Then teplotaKonce = teplotaVetraneMezery
+                                spadTeploty = (teplotaKonce - teplotaNahoře) / Sum1lambda
+                                ' spadTeploty is the temperature drop per unit of resistance. Example
                                 ' with no gap (so the branch below runs): teplotaNahoře -10,
                                 ' teplotaDole 20 and Sum2lambda 2.5 give 12. Two neighbours with
                                 ' dy / Lambda of 0.1 each then add 12 * (0.05 + 0.05) = 1.2.
-                                Bunka(l, m, h).Teplota = lambda1 * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
+                                Bunka(l, m, h).Teplota = spadTeploty * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
                             End If
                             If l > i Then
-                                Modullambda = teplotaNahoře
-                                If i <> 0 Then Modullambda = teplotaVetraneMezery
-                                lambda1 = (teplotaDole - Modullambda) / Sum2lambda
-                                Bunka(l, m, h).Teplota = lambda1 * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
+                                teplotaKonce = teplotaNahoře
+                                If i <> 0 Then teplotaKonce = teplotaVetraneMezery
+                                spadTeploty = (teplotaDole - teplotaKonce) / Sum2lambda
+                                Bunka(l, m, h).Teplota = spadTeploty * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
                             End If
                     End Select
                 Next l

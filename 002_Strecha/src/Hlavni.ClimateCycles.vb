@@ -28,7 +28,7 @@ Partial Class Hlavni
                                  ByVal prvniMesicVypoctu_Odhad As Integer,
                                  ByVal posledniMesicVypoctu As Integer)
 
-        Dim TeplotaOkolíNápovědaMax, VlhkostOkolíNápovědaMax As Double
+        Dim dnuVMesici, krok As Double
         Dim sitXPom, sitYPom, sitZPom As Integer
         Dim t_extPom As Double
         Dim bExit As Boolean
@@ -65,7 +65,7 @@ Partial Class Hlavni
         Dim npom, chybaSitePom, tminPovrchuOdhad As Double
         ' The NaN seeds make the first error estimate NaN. Every "<" test against NaN is false, so
         ' at least two grids are always computed before one is accepted.
-        Dim tminOdhad As Double = Double.NaN
+        Dim UPredchozi As Double = Double.NaN
         tminPovrchuOdhad = Double.NaN
         chybaSitePom = Double.NaN
         npom = Double.NaN
@@ -132,8 +132,8 @@ jump:
                                            bvypocetDleCSN730540,
                                            bvypocetProVypoctovéHodnoty,
                                            bVypocetU6946,
-                                           TeplotaOkolíNápovědaMax,
-                                           VlhkostOkolíNápovědaMax,
+                                           dnuVMesici,
+                                           krok,
                                            i)
 
                 VýpočetDifVodivostí()
@@ -153,8 +153,8 @@ jump:
                     ' grid.
                     CelkovyPrirustekVlhkostiZaMesic(i) = 0
 
-                    IteraceVlhkost(TeplotaOkolíNápovědaMax,
-                                   VlhkostOkolíNápovědaMax,
+                    IteraceVlhkost(dnuVMesici,
+                                   krok,
                                    i,
                                    prvniMesicVypoctu,
                                    posledniMesicVypoctu,
@@ -177,15 +177,15 @@ jump:
 
 
                     ' A grid is accepted when the error is below 1/30 of nejistotaKondenzace ×
-                    ' VlhkostOkolíNápovědaMax, or when more than 300 units of MyMath.time have
+                    ' krok, or when more than 300 units of MyMath.time have
                     ' passed this month.
-                    If chybaSitě < nejistotaKondenzace / 30 * VlhkostOkolíNápovědaMax Or
+                    If chybaSitě < nejistotaKondenzace / 30 * krok Or
                        dt > 300 Then
                         ' This is 0 when the gain is no larger in order of magnitude than the
                         ' tolerance; that case goes to the fixed grid further down. Otherwise it
                         ' is 1 when the relative error is under 2 % or more than 120 units have
                         ' passed.
-                        Dim poret_soucasny As Integer = If(MyMath.Order(Abs(CelkovyPrirustekVlhkostiZaMesic(i))) <= MyMath.Order(nejistotaKondenzace / 30 * VlhkostOkolíNápovědaMax), 0, If(chybaSitě / Abs(CelkovyPrirustekVlhkostiZaMesic(i)) < 0.02 Or dt > 120, 1, 0))
+                        Dim poret_soucasny As Integer = If(MyMath.Order(Abs(CelkovyPrirustekVlhkostiZaMesic(i))) <= MyMath.Order(nejistotaKondenzace / 30 * krok), 0, If(chybaSitě / Abs(CelkovyPrirustekVlhkostiZaMesic(i)) < 0.02 Or dt > 120, 1, 0))
 
                         ' The Integer is converted to Boolean, so any nonzero value means break.
                         Dim bBreak As Boolean = poret_soucasny Or
@@ -197,7 +197,7 @@ jump:
                                dt > 300 Then errorCounts += 1
                             bNetForMoistIsDefined = True
 
-                            chybaSitě = chybaSitě + Abs(tminOdhad - U) * CelkovyPrirustekVlhkostiZaMesic(i)
+                            chybaSitě = chybaSitě + Abs(UPredchozi - U) * CelkovyPrirustekVlhkostiZaMesic(i)
 
                             chybaSitě = 2 * chybaSitě
 
@@ -221,7 +221,7 @@ jump:
 
                         ' The gain is negligible against the tolerance, so a fixed small grid is
                         ' used. This is also counted as an error.
-                        If MyMath.Order(Abs(CelkovyPrirustekVlhkostiZaMesic(i))) <= MyMath.Order(nejistotaKondenzace / 30 * VlhkostOkolíNápovědaMax) Then
+                        If MyMath.Order(Abs(CelkovyPrirustekVlhkostiZaMesic(i))) <= MyMath.Order(nejistotaKondenzace / 30 * krok) Then
                             sitX = 4
                             sitY = 9
                             sitZ = 2
@@ -230,7 +230,7 @@ jump:
                             DefiniceSítě(bvypocetVlhkosti, False, 100)
                             IniciaceBunek(bvypocetVlhkosti, False)
 
-                            chybaSitě = chybaSitě + Abs(tminOdhad - U) * CelkovyPrirustekVlhkostiZaMesic(i)
+                            chybaSitě = chybaSitě + Abs(UPredchozi - U) * CelkovyPrirustekVlhkostiZaMesic(i)
                             errorCounts += 1
 
                             GoTo jump4
@@ -254,14 +254,14 @@ jump:
                         ' The relative change in U is scaled by the temperature difference.
                         ' Example: U 0.30 after 0.31 with a 35 K difference gives about 1.17 K,
                         ' plus the grid error.
-                        chybaTmin = Abs(((U - tminOdhad) / U) * (teplotaDole - teplotaNahoře)) + chybaSitě
+                        chybaTmin = Abs(((U - UPredchozi) / U) * (teplotaDole - teplotaNahoře)) + chybaSitě
                         Exit Do
                     End If
                     tminPovrchuOdhad = minTeplotaPovrchu
                 Else
                     ' When neither moisture nor surface temperatures are computed, convergence is
                     ' judged on the change in U alone.
-                    chybaSitě = 2 * Abs(tminOdhad - U) * Math.Max(npom / pocetBunekSite, 0.5)
+                    chybaSitě = 2 * Abs(UPredchozi - U) * Math.Max(npom / pocetBunekSite, 0.5)
                     If chybaSitě < nejistotaU Then
                         chybaU += chybaSitě
                         Exit Do
@@ -270,7 +270,7 @@ jump:
 
                 ' Saves this pass as the baseline for the next refinement. sitXPom..sitZPom are
                 ' the grid that is restored on acceptance.
-                tminOdhad = U
+                UPredchozi = U
 
 
                 npom = pocetBunekSite
@@ -414,7 +414,7 @@ jump4:
                                  ByVal prvniMesicVypoctu_Odhad As Integer,
                                  ByVal posledniMesicVypoctu As Integer)
 
-        Dim TeplotaOkolíNápovědaMax, VlhkostOkolíNápovědaMax As Double
+        Dim dnuVMesici, krok As Double
         Dim delkaObjektu As Double
         Dim j1, k As Integer
         Dim poradi13788 As Integer = 1
@@ -478,8 +478,8 @@ jump4:
                                            False,
                                            False,
                                            False,
-                                           TeplotaOkolíNápovědaMax,
-                                           VlhkostOkolíNápovědaMax,
+                                           dnuVMesici,
+                                           krok,
                                            i)
 
                 VýpočetDifVodivostí()
@@ -503,8 +503,8 @@ jump4:
                         If Me.exportXL And j = pocetRokuCyklu Then
                             Call IniciaceSorpcnichBunek(True, j1, delkaObjektu)
                             Call PočátečníTlak(True, True)
-                            Call IteraceVlhkost(TeplotaOkolíNápovědaMax,
-                                                VlhkostOkolíNápovědaMax,
+                            Call IteraceVlhkost(dnuVMesici,
+                                                krok,
                                                 i,
                                                 prvniMesicVypoctu,
                                                 posledniMesicVypoctu,
@@ -523,8 +523,8 @@ jump4:
                                            False)
 
 
-                        Call IteraceVlhkost(TeplotaOkolíNápovědaMax,
-                                            VlhkostOkolíNápovědaMax,
+                        Call IteraceVlhkost(dnuVMesici,
+                                            krok,
                                             i,
                                             prvniMesicVypoctu,
                                             posledniMesicVypoctu,
@@ -544,7 +544,7 @@ jump4:
 
                     Dim depozitoJ As Double
 
-                    Dim dobaMaterLoop As Double
+                    Dim tloustkaSorpcnichVrstev As Double
 
 
                     depozitoJ = 0
@@ -556,13 +556,13 @@ jump4:
                         For j1 = 2 To PočetŘádků - 1
 
                             If bJeSopcni(Bunka(j1, 2, 2).FkMaterial) Then
-                                Call IniciaceSorpcnichBunek(False, j1, dobaMaterLoop)
+                                Call IniciaceSorpcnichBunek(False, j1, tloustkaSorpcnichVrstev)
 
-                                VlhkostOkolíNápovědaMax = (TeplotaOkolíNápovědaMax / dobaMaterLoop * dy(j1))
+                                krok = (dnuVMesici / tloustkaSorpcnichVrstev * dy(j1))
 
-                                depozitoJ = depozitoJ + VlhkostOkolíNápovědaMax
-                                Call IteraceVlhkost(TeplotaOkolíNápovědaMax,
-                                                                         VlhkostOkolíNápovědaMax,
+                                depozitoJ = depozitoJ + krok
+                                Call IteraceVlhkost(dnuVMesici,
+                                                                         krok,
                                                                          i,
                                                                          prvniMesicVypoctu,
                                                                          posledniMesicVypoctu,
@@ -581,9 +581,9 @@ jump4:
                         Next
 
                     Else
-                        VlhkostOkolíNápovědaMax = TeplotaOkolíNápovědaMax
-                        Call IteraceVlhkost(TeplotaOkolíNápovědaMax,
-                                                                 VlhkostOkolíNápovědaMax,
+                        krok = dnuVMesici
+                        Call IteraceVlhkost(dnuVMesici,
+                                                                 krok,
                                                                  i,
                                                                  prvniMesicVypoctu,
                                                                  posledniMesicVypoctu,

@@ -90,10 +90,10 @@ Partial Class Hlavni
         pocetDenostupnu = (t_int - t_ext) * DelkaTopObdobi
 
         Me.Exterier = nlTXT(drProjekt_Ekonomika(0).Item("Exterier"))
-        Dim UverVeVysce, Uver, CeluDobaUveruVRokech, Udrzba, Diskont, inflace, T_Prum_Anual, T_Amp_Anual, LambdaZemina, celkW, Plocha_Strechy, ObvodKce, cducSrost As Double
+        Dim UverVeVysce, Urok, CeluDobaUveruVRokech, Udrzba, Diskont, inflace, T_Prum_Anual, T_Amp_Anual, LambdaZemina, celkW, Plocha_Strechy, ObvodKce, cRoZemina As Double
 
         UverVeVysce = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Uver")))
-        Uver = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Urok"))) / 100.0
+        Urok = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Urok"))) / 100.0
         inflace = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Inflace"))) / 100.0
         CeluDobaUveruVRokech = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Doba_splatnosti_uveru")))
         Udrzba = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Udrzba")))
@@ -104,7 +104,7 @@ Partial Class Hlavni
         celkW = CStr(nlNUM(drProjekt_Ekonomika(0).Item("celkW")))
         Plocha_Strechy = CStr(nlNUM(drProjekt_Ekonomika(0).Item("Plocha_Strechy")))
         ObvodKce = CStr(nlNUM(drProjekt_Ekonomika(0).Item("ObvodKce")))
-        cducSrost = CStr(nlNUM(drProjekt_Ekonomika(0).Item("cRoZemina")))
+        cRoZemina = CStr(nlNUM(drProjekt_Ekonomika(0).Item("cRoZemina")))
 
 
         Select Case Me.Exterier
@@ -123,7 +123,7 @@ Partial Class Hlavni
 
                 ' Heating-season loss minus the annual temperature swing term; * 24 / 1000 turns
                 ' W·days into kWh.
-                kWhm2rok = (DelkaTopObdobi * (t_int - T_Prum_Anual) * UseZeminou - (365 / DelkaTopObdobi / PI) * Sin((DelkaTopObdobi * PI / 365.0)) * 0.37 * ObvodKce * LambdaZemina * Log(Math.Sqrt(365 * 24 * 3600 * LambdaZemina / PI / cducSrost) / Rzu + 1) * T_Amp_Anual) * 24 / 1000
+                kWhm2rok = (DelkaTopObdobi * (t_int - T_Prum_Anual) * UseZeminou - (365 / DelkaTopObdobi / PI) * Sin((DelkaTopObdobi * PI / 365.0)) * 0.37 * ObvodKce * LambdaZemina * Log(Math.Sqrt(365 * 24 * 3600 * LambdaZemina / PI / cRoZemina) / Rzu + 1) * T_Amp_Anual) * 24 / 1000
             Case Else
                 ' E.g. 3200 degree-days * U 0.25 * 24 / 1000 = 19.2 kWh/m² per year.
                 kWhm2rok = pocetDenostupnu * U6946Kor * 24 / 1000
@@ -134,7 +134,7 @@ Partial Class Hlavni
         Dim rocniNaklady As Double = kWhm2rok * jednotkovaCenaTepla * Plocha_Strechy / 1000.0 / ucinnostSystemu * 100
 
         ' Annuity payment A = P * r(1+r)^n / ((1+r)^n - 1).
-        Dim CeluSkutecneZaplaceno As Double = UverVeVysce * Uver * (1 + Uver) ^ CeluDobaUveruVRokech / ((1 + Uver) ^ CeluDobaUveruVRokech - 1)
+        Dim CeluSkutecneZaplaceno As Double = UverVeVysce * Urok * (1 + Urok) ^ CeluDobaUveruVRokech / ((1 + Urok) ^ CeluDobaUveruVRokech - 1)
 
         ' With no loan the payment is forced to zero, so a zero rate cannot leave 0/0 here.
         If UverVeVysce = 0 Then

@@ -18,12 +18,12 @@ Partial Class Hlavni
 
         Try
 
-            Dim Pocet As String
+            Dim rMaxZ As String
             Dim rMaxX As String
             Dim rMinY As String
             Dim rMaxOsa As String
             Dim i, j As Integer
-            Dim PredchoziMesic As Integer
+            Dim mesic As Integer
             Dim vystup As String
             Dim zakrok As Integer
             Dim VlhkostRez(,) As Double
@@ -79,11 +79,11 @@ Partial Class Hlavni
             ' One z and colour range serves all twelve months, so colours compare across months.
             ' The top is at least 10 kg/m3: a peak of 3.2 gives 10, and a peak of 14.5 gives
             ' 14.51.
-            Pocet = CStr(Math.Max(10, MyMath.MaxPole(MaxVlhkost, Double.PositiveInfinity) + 0.01)).Replace(",", ".")
-            objWrite.WriteLine("set zrange [0:" & Pocet & "]")
-            objWrite.WriteLine("set cbrange [0:" & Pocet & "]")
+            rMaxZ = CStr(Math.Max(10, MyMath.MaxPole(MaxVlhkost, Double.PositiveInfinity) + 0.01)).Replace(",", ".")
+            objWrite.WriteLine("set zrange [0:" & rMaxZ & "]")
+            objWrite.WriteLine("set cbrange [0:" & rMaxZ & "]")
 
-            For PredchoziMesic = 1 To 12
+            For mesic = 1 To 12
 
                 Dim DataDoSouboru As String = "#sloupce: x-vzdalenost od osy krokve | y-vzdalenost od horniho povrchu konstrukce | vlhkost v rezu " & _
                     "  konstrukci (kg/m3)"
@@ -95,28 +95,28 @@ Partial Class Hlavni
                 For j = 2 To PočetŘádků - 1
                     For i = 2 To PočetSloupcůX - 1
                         ' Densities of 0.01 kg/m3 or less count as dry.
-                        If RoVlhkosti13788(j, i, PredchoziMesic) > 0.01 Then
-                            VlhkostRez(i, j) = RoVlhkosti13788(j, i, PredchoziMesic)
+                        If RoVlhkosti13788(j, i, mesic) > 0.01 Then
+                            VlhkostRez(i, j) = RoVlhkosti13788(j, i, mesic)
                             bJeVlhkost = True
                         End If
                     Next
                     ' The outer columns repeat their inner neighbours without the threshold, so
                     ' the map reaches the plot edges. These copies never set bJeVlhkost.
-                    VlhkostRez(1, j) = RoVlhkosti13788(j, 2, PredchoziMesic)
-                    VlhkostRez(PočetSloupcůX, j) = RoVlhkosti13788(j, PočetSloupcůX - 1, PredchoziMesic)
+                    VlhkostRez(1, j) = RoVlhkosti13788(j, 2, mesic)
+                    VlhkostRez(PočetSloupcůX, j) = RoVlhkosti13788(j, PočetSloupcůX - 1, mesic)
                 Next
 
-                DataWrite(DataDoSouboru, X, Y, VlhkostRez, dataDir & "\VlhkostRez" & PredchoziMesic & ".dat", True)
+                DataWrite(DataDoSouboru, X, Y, VlhkostRez, dataDir & "\VlhkostRez" & mesic & ".dat", True)
                 objWrite.WriteLine()
 
                 ' Only the month before the first condensation month gets the condensation title.
                 ' With prvniMesicKondenzace13788 = 3 this is (3 + 11) mod 12 = 2, February.
-                If PredchoziMesic = MyMath.Modulo(prvniMesicKondenzace13788 + 11, 12) Then
+                If mesic = MyMath.Modulo(prvniMesicKondenzace13788 + 11, 12) Then
                     ' msg(268) must carry its own quotes. msg(269) below supplies only the opening
                     ' one, which is closed after the month name.
                     objWrite.WriteLine("set title " + Strecha.Mess.Messages.msg(268))    '  "  kondenzace  ")
                 Else
-                    objWrite.WriteLine("set title " + Strecha.Mess.Messages.msg(269) & MyMath.MesicName(PredchoziMesic, 2) & "'")    '  "  Vlhkost :  ")
+                    objWrite.WriteLine("set title " + Strecha.Mess.Messages.msg(269) & MyMath.MesicName(mesic, 2) & "'")    '  "  Vlhkost :  ")
                 End If
 
 
@@ -136,16 +136,16 @@ Partial Class Hlavni
                     objWrite.WriteLine("set yrange [" & rMinY & ":10]")
                 End If
 
-                vystup = "VlhkostRez" & PredchoziMesic & ".png"
+                vystup = "VlhkostRez" & mesic & ".png"
 
                 ' Output and data files are named without a path while the .dat files are written
                 ' into dataDir, so gnuplot must run with dataDir as its working directory.
                 objWrite.WriteLine("set out '" & vystup & "'")
                 Select Case graph
                     Case "3D"
-                        objWrite.WriteLine("splot 'VlhkostRez" & PredchoziMesic & ".dat'")
+                        objWrite.WriteLine("splot 'VlhkostRez" & mesic & ".dat'")
                     Case "contour"
-                        objWrite.WriteLine("splot 'VlhkostRez" & PredchoziMesic & ".dat' with line palette lw 3")
+                        objWrite.WriteLine("splot 'VlhkostRez" & mesic & ".dat' with line palette lw 3")
                 End Select
 
             Next
@@ -445,8 +445,8 @@ Partial Class Hlavni
                 ' Bars are numbered from the start of the calculation, so bar i is calendar month
                 ' prvniMesicKondenzace13788 + i - 1 wrapped to 12. Starting in October, bar 4 is
                 ' (10 + 3) mod 12 = 1, January.
-                PredchoziMesic = CInt(MyMath.Modulo(prvniMesicKondenzace13788 + i - 1, 12))
-                vystup = vystup & "'" & MyMath.MesicName(PredchoziMesic, 1) & "'" & i & ","
+                mesic = CInt(MyMath.Modulo(prvniMesicKondenzace13788 + i - 1, 12))
+                vystup = vystup & "'" & MyMath.MesicName(mesic, 1) & "'" & i & ","
             Next
             vystup = vystup.TrimEnd(CType(",", Char)) & ")"
             objWrite.WriteLine(vystup)

@@ -189,12 +189,12 @@ Partial Friend Class Hlavni
             For i = 2 To PočetŘádků - 1
                 For j = 2 To PočetSloupcůX - 1
                     Me.hustotaBunky = Bunka(i, j, k).Hustota
-                    Dim JeSorpcni As Boolean, PomPhi As Double
+                    Dim JeSorpcni As Boolean, RoVlhkostiPred As Double
                     JeSorpcni = Me.bJeSorpcni_Bunka(i, j, k)
-                    PomPhi = Me.RoVlhkosti_Bunka(i, j, k)
+                    RoVlhkostiPred = Me.RoVlhkosti_Bunka(i, j, k)
 
-                    ' PomPhi holds the cell's moisture before this step's change.
-                    PomPhi = Bunka(i, j, k).RoVlhkosti
+                    ' RoVlhkostiPred holds the cell's moisture before this step's change.
+                    RoVlhkostiPred = Bunka(i, j, k).RoVlhkosti
 
                     If hustotaBunky > 0 AndAlso JeSorpcni Then
                         RoVlhkostiRovnVlhkosti = RhJakoFceVlhkostiDreva(Bunka(i, j, k).RoVlhkosti / hustotaBunky, Bunka(i, j, k).Teplota)
@@ -233,7 +233,7 @@ Partial Friend Class Hlavni
                                     ' water above the larger of the starting moisture and the
                                     ' equilibrium. The factor 4 and the division by the rafter and
                                     ' batten spacings match the other per-area totals.
-                                    KondenzátZaMěsícNetto13788(mesic) = KondenzátZaMěsícNetto13788(mesic) + Math.Max((Bunka(i, j, k).RoVlhkosti - Math.Max(PomPhi, PomVL)) * 2 * 2 * dy(i) * dx(j) * dz(k) / RoztečKrokví / RoztečLatí, 0)
+                                    KondenzátZaMěsícNetto13788(mesic) = KondenzátZaMěsícNetto13788(mesic) + Math.Max((Bunka(i, j, k).RoVlhkosti - Math.Max(RoVlhkostiPred, PomVL)) * 2 * 2 * dy(i) * dx(j) * dz(k) / RoztečKrokví / RoztečLatí, 0)
 
 
                                 End If

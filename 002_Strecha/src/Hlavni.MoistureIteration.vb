@@ -13,7 +13,7 @@ Partial Friend Class Hlavni 'vypocet
         Dim bilanceMax As Double
         Dim bilanceMin As Double
         Dim PoolVlhkosti(16) As Double
-        Dim i As Integer, iOblasti As Integer, iMaterial As Integer, iTeploty As Integer
+        Dim i As Integer, iMax As Integer, jMax As Integer, kMax As Integer
         Dim konvTol As Double = 100
         Dim iPruchodu As Long = 0
         Dim tokNaZacatkuKroku As Double
@@ -31,7 +31,7 @@ Partial Friend Class Hlavni 'vypocet
             tokNaKonciKroku = 0
             tokNaZacatkuKroku = 0
             CelkovyPrirustekVlhkostiBehemKroku = 0
-            BilanceVlhkosti(tokNaKonciKroku, tokNaZacatkuKroku, krajniBunky, Krok, nKroků, bSorpce, bVlhkostZMinula, vypocetDleEN_ISO13788, konvTol, iOblasti, iMaterial, iTeploty)
+            BilanceVlhkosti(tokNaKonciKroku, tokNaZacatkuKroku, krajniBunky, Krok, nKroků, bSorpce, bVlhkostZMinula, vypocetDleEN_ISO13788, konvTol, iMax, jMax, kMax)
             If krajniBunky = True Then
                 ' The sign is flipped so that prumerToku_iTm1 - prumerToku_iT0 is the net gain
                 ' used below.
@@ -90,7 +90,7 @@ Partial Friend Class Hlavni 'vypocet
                     Exit Do
                 End If
             End If
-            BilanceVlhkostiPavouk(iPruchodu, bSorpce, bVlhkostZMinula, vypocetDleEN_ISO13788, konvTol, konvKrit, iOblasti, iMaterial, iTeploty)
+            BilanceVlhkostiPavouk(iPruchodu, bSorpce, bVlhkostZMinula, vypocetDleEN_ISO13788, konvTol, konvKrit, iMax, jMax, kMax)
             iterace = iterace + 1
         Loop
         ' The step's gain is the mean of two estimates: net boundary flux times the step length,

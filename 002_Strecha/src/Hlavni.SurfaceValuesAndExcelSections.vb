@@ -1,7 +1,7 @@
 Option Explicit On
 Partial Class Hlavni
 
-  Private f As Boolean
+  Private bExcelBezi As Boolean
 
   Private Sub PovrchTeplotaTlak(mesic As Integer, vypocetDleEN_ISO13788 As Boolean, bNavrhove As Boolean)
     'vypočítá hodnoty teplot a tlaků na povrchu konstrukce
@@ -195,7 +195,7 @@ Partial Class Hlavni
     Dim ExcelApp As Excel.Application
     Dim WorkBook As Excel.Workbook
 
-    If f = False Then
+    If bExcelBezi = False Then
       ExcelApp = CreateObject("Excel.Application")
       WorkBook = ExcelApp.Workbooks.Add
     Else
