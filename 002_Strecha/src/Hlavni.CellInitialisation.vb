@@ -80,17 +80,17 @@ Partial Friend Class Hlavni
         ' The Fk codes registered here must match the codes written into cells below: 12 foil, 15
         ' rafter, 14 insulation. The air codes 13, 6, 2 and 33 all get StateVzduchMZK and zero
         ' critical moisture. FkMaterial is a class field, so it keeps whatever was assigned last.
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(224)
 
         FkMaterial = 15
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = True
         material(FkMaterial) = Mess.msg(225)
 
         FkMaterial = 14
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(226)
 
@@ -276,7 +276,7 @@ Partial Friend Class Hlavni
         ZjemneniOkraje(PočetSloupcůZLatě + 2, PočetSloupcůZUrsa, bUrsaMZL / 2, 3.2, ZjemneniPovrchu, dz, True)
 
         FkMaterial = 16
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         ' In 2D the batten moisture for this layer is zeroed before the fill, so its cells get no
         ' built-in moisture even when bZabudVlhkost is set. Any other value only shows message 229
         ' and carries on, leaving material 16 as it was.
@@ -292,7 +292,7 @@ Partial Friend Class Hlavni
         End Select
 
         FkMaterial = 17
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(230)
 

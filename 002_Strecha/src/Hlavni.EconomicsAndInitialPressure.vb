@@ -29,12 +29,7 @@ Partial Class Hlavni
 
             Dim drMaterial() As DataRow = dtMaterial.Select("pk_material = " & pk_materialint)
 
-            Dim cena_izolaceDouble As Double = nlNUM(drMaterial_Investice(0).Item("Cena_Izolace"))
-
-            Dim cena_izolace As Double = CType(cena_izolaceDouble, Double)
-
-
-            Investice_vrstvy(CisloVrstvy) = cena_izolace
+            Investice_vrstvy(CisloVrstvy) = nlNUM(drMaterial_Investice(0).Item("Cena_Izolace"))
             InvesticeCelkem += Investice_vrstvy(CisloVrstvy)
         Next
 
@@ -52,22 +47,17 @@ Partial Class Hlavni
         Dim drProjekt_Ekonomika() As DataRow = dtProjekt_Ekonomika.Select("Fk_Projekt = " & PkProject)
 
         With Me
-            Dim zivotnostDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Zivotnost"))
-            .zivotnost = CType(zivotnostDouble, Integer)
+            .zivotnost = CType(nlNUM(drProjekt_Ekonomika(0).Item("Zivotnost")), Integer)
         End With
 
         ' Holds zivotnost + 1 values, with index 0 for year 0 (the investment).
         ReDim soucasnaHodnotaNakladu(zivotnost)
 
-        Dim t_IntVzduchDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_intVzduch"))
-        Dim t_int As Double = CType(t_IntVzduchDouble, Double)
+        Dim t_int As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_intVzduch"))
 
-        Dim t_extDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_ext"))
-        Dim t_ext As Double = CType(t_extDouble, Double)
+        Dim t_ext As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_ext"))
 
-        Dim DelkaTopObdobi As Double
-        Dim delka_Otop_ObdobiDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Delka_Otop_Obdobi"))
-        DelkaTopObdobi = CType(delka_Otop_ObdobiDouble, Double)
+        Dim DelkaTopObdobi As Double = nlNUM(drProjekt_Ekonomika(0).Item("Delka_Otop_Obdobi"))
 
         ' proc tento blbe prirazeni
         Me.jednotkovaCenaTepla = nlNUM(drProjekt_Ekonomika(0).Item("Cena_Tepla"))
@@ -81,10 +71,7 @@ Partial Class Hlavni
         End If
 
 
-        Dim rocniRustTepla As Double
-
-        Dim rocniRustTeplaDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Rocni_Rust_Tepla"))
-        rocniRustTepla = CType(rocniRustTeplaDouble, Double) / 100
+        Dim rocniRustTepla As Double = nlNUM(drProjekt_Ekonomika(0).Item("Rocni_Rust_Tepla")) / 100
 
         ' Degree-days, e.g. (20 - 4) * 200 days = 3200.
         pocetDenostupnu = (t_int - t_ext) * DelkaTopObdobi

@@ -126,7 +126,7 @@ Partial Friend Class Hlavni
                         mboxEx(Messages.msg(Mess.Message.I195T))  'Hodnota "Sd" není definovaná nebo nemá nulovou hodnotu
                         chybaVZadavaniHodnot = True : Exit Sub
                     End If
-                    lambdaFolieShora = 1
+                    lambdaFolieShora = lambdaFolie
 
                 End If
                 '****************************

@@ -48,13 +48,13 @@ Partial Friend Class Hlavni
     ''' </summary>
     Private Sub NajdiBunkuSMax_MinHodnotou(ByVal hodnota As Double, ByRef max As Double, ByRef min As Double, ByRef iMax As Integer, ByRef jMax As Integer, ByRef kMax As Integer, ByRef iMin As Integer, ByRef jMin As Integer, ByRef kMin As Integer, ByVal i As Integer, ByVal j As Integer, ByVal k As Integer)
         If hodnota > max Then
-            max = CDbl(hodnota)
+            max = hodnota
             iMax = i
             jMax = j
             kMax = k
         End If
         If hodnota < min Then
-            min = CDbl(hodnota)
+            min = hodnota
             iMin = i
             jMin = j
             kMin = k

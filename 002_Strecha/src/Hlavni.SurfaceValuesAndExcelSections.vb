@@ -10,7 +10,6 @@ Partial Class Hlavni
     ReDim PovrchTeplota(PočetSloupcůX, PočetSloupcůZ)
     ReDim tokIntm2(PočetSloupcůX, PočetSloupcůZ)
     ReDim PovrchRh(PočetSloupcůX, PočetSloupcůZ)
-    ReDim tokIntm2(PočetSloupcůX, PočetSloupcůZ)
     Call TlakSytéPáry()
     ' Sentinels outside any realistic range, so the first cell sets both min and max.
     minTeplotaPovrchu = 200
