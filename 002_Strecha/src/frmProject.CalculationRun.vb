@@ -267,8 +267,8 @@ MazeniPouzeTechSoubT:
         ' Switched off because the engine's worker thread sets controls too (Hlavni).
         Control.CheckForIllegalCrossThreadCalls = False
 
-        txtStav.Text = Mess.Messages.msg(79)
-        panel1.Text = Mess.Messages.msg(79)
+        txtStav.Text = Mess.Messages.msg(Mess.Messages.Menu.Ulozeno)
+        panel1.Text = Mess.Messages.msg(Mess.Messages.Menu.Ulozeno)
         txtStav.BackColor = Color.Gainsboro
 
         ' Disables controls down to three levels of nesting. The lines after the loops re-enable

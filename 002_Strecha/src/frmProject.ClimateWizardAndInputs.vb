@@ -144,9 +144,7 @@ Partial Public Class frmProject
         ' This is a process-wide switch so the loader thread can touch form controls; it stays off
         ' afterwards.
         Control.CheckForIllegalCrossThreadCalls = False
-        Control.CheckForIllegalCrossThreadCalls = False
         frmKlimaLokalita1.Enabled = False
-        Dim LastText As String = btnKlimaPruvodce.Text
         frmKlimaLokalita1.cboLokalita.Text = Mess.Messages.msg(312)
         CollLokality = Klima()
         Try
@@ -186,7 +184,7 @@ Partial Public Class frmProject
                 ' TrimEnd removes any trailing run of the characters \, b, i and n, so
                 ' "...\App\bin" becomes "...\App". Code page 1250 is Windows Central European, and
                 ' the fields are separated by semicolons.
-                srOblasti = New StreamReader(Application.StartupPath.TrimEnd(CStr("\bin").ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\ClimaWizzardOblasti.csv", System.Text.Encoding.GetEncoding(1250))
+                srOblasti = New StreamReader(Application.StartupPath.TrimEnd("\bin".ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\ClimaWizzardOblasti.csv", System.Text.Encoding.GetEncoding(1250))
                 Dim lokality As New Collection
                 frmKlimaVenkovni1.CollOblasti.Clear()
                 ' jen ctení - Oblasti tuhého paliva
@@ -210,7 +208,7 @@ Partial Public Class frmProject
 
                 ' jen ctení - Lokality teploty
                 frmKlimaLokalita1.cboTem.Items.Clear()
-                sr = New StreamReader(Application.StartupPath.TrimEnd(CStr("\bin").ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\ClimaWizzardLokality.csv", System.Text.Encoding.GetEncoding(1250))
+                sr = New StreamReader(Application.StartupPath.TrimEnd("\bin".ToCharArray) & "\lang\" & frmOptions.MySettings.Language & "\ClimaWizzardLokality.csv", System.Text.Encoding.GetEncoding(1250))
                 ' The three lines before the band-size header are skipped.
                 For n = 0 To 2
                     sr.ReadLine()
@@ -353,7 +351,7 @@ Partial Public Class frmProject
 
             ' Storage mode 3 and ukladat 2 both map to mode 2.
             If frmOptions.MySettings.zpusobUkladani = 3 Or frmOptions.MySettings.ukladat = 2 Then
-                iZpusobUlozeni = 2
+                iZpusobUlozeni = ProjectSettings.ZPUSOB_UKLADANI.DB
             Else
                 iZpusobUlozeni = frmOptions.MySettings.zpusobUkladani
             End If
@@ -381,7 +379,7 @@ Partial Public Class frmProject
         End Try
     End Sub
 
-    Private Sub grd_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles grd.KeyPress
+    Private Sub grd_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles grd.KeyPress
         If e.KeyChar.ToString = "." Or e.KeyChar.ToString = "," Then
             ' Both '.' and ',' become the first character of the current culture's decimal
             ' separator.
@@ -398,13 +396,13 @@ Partial Public Class frmProject
 
     End Sub
 
-    Private Sub TabMain_Selecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabMain.Deselecting
+    Private Sub TabMain_Deselecting(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabMain.Deselecting
         ' During Deselecting, e.TabPageIndex is the tab being left (Mono raises Selecting after the
         ' new tab is selected). This blocks leaving tab 2 while the state shows message 78 and the
         ' project has a name.
         Select Case e.TabPageIndex
             Case 2 'kluzavy teplotni tok
-                If txtStav.Text = Mess.Messages.msg(78) AndAlso txtProjektName.Text <> "" Then
+                If txtStav.Text = Mess.Messages.msg(Mess.Messages.Menu.ZmenaQ) AndAlso txtProjektName.Text <> "" Then
                     SVC.mbox(Mess.Messages.msg(387))
                     e.Cancel = True
                 End If

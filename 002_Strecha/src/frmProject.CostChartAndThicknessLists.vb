@@ -354,7 +354,7 @@ Partial Public Class frmProject
             Exit Sub
         End If
 
-        Dim m = CStr(kv_fk_material.VAL)
+        Dim m = kv_fk_material.VAL
 
         If m = "" Then Exit Sub
 
@@ -388,24 +388,24 @@ Partial Public Class frmProject
 
         If kv_fk_material Is Nothing Then Exit Sub
 
-        Dim m = CStr(cboKrTloustkaIzolace.Text)
+        Dim m = cboKrTloustkaIzolace.Text
 
         If m = "" Then Exit Sub
 
-        Dim e1 As Boolean
+        Dim Valid As Boolean
         ' kv_fk_material is reused as the loop variable. The null check above only ensures that an
         ' insulation type is selected.
         For Each kv_fk_material In cboKrTloustkaIzolace.Items
             ' Thicknesses are compared as numbers rather than as text.
             If CDbl(kv_fk_material.TEXT) = CDbl(m) Then
-                e1 = True
+                Valid = True
                 Exit For
             End If
         Next
 
         ' A value is accepted when it matches a listed thickness, when the list is empty, or when
         ' it is "0". Otherwise a message is shown and the text stays as entered.
-        If Not e1 And Not cboKrTloustkaIzolace.Items.Count = 0 And Not cboKrTloustkaIzolace.Text = "0" Then
+        If Not Valid And Not cboKrTloustkaIzolace.Items.Count = 0 And Not cboKrTloustkaIzolace.Text = "0" Then
             SVC.mbox(Messages.msg(119))
             Exit Sub
         End If
@@ -428,7 +428,7 @@ Partial Public Class frmProject
             Exit Sub
         End If
 
-        Dim m = CStr(kv_fk_material.VAL)
+        Dim m = kv_fk_material.VAL
 
         If m = "" Then Exit Sub
 

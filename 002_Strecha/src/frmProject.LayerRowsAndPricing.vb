@@ -171,21 +171,17 @@ Partial Public Class frmProject
 
     Private Function InsertProjectHeader(ByVal project_Name_ As String) As String
 
-        Dim res As String
-
         ' Single quotes are doubled so the name stays inside the SQL string literal.
-        res = ClassShared.ADO.ExecuteNonQuery("INSERT INTO Projekt (Nazev_projektu) VALUES ('" & Replace(project_Name_, "'", "''") & "')")
+        ClassShared.ADO.ExecuteNonQuery("INSERT INTO Projekt (Nazev_projektu) VALUES ('" & Replace(project_Name_, "'", "''") & "')")
         ' @@Identity returns the last identity made on the connection, so this must follow the
         ' INSERT on the same connection. The new key comes back as a string.
-        res = ClassShared.ADO.ExecuteScalar("SELECT @@Identity")
-        Return res
+        Return ClassShared.ADO.ExecuteScalar("SELECT @@Identity")
 
     End Function
     Private Sub UpdateProjectHeader(ByVal project_Name_ As String)
         ' A project that has never been saved has no key and is not updated.
         If PK_Project = "" Then Exit Sub
-        Dim res As String
-        res = ClassShared.ADO.ExecuteNonQuery("UPDATE Projekt SET Nazev_projektu = '" & Replace(project_Name_, "'", "''") & "' WHERE Pk_Projekt = " & PK_Project)
+        ClassShared.ADO.ExecuteNonQuery("UPDATE Projekt SET Nazev_projektu = '" & Replace(project_Name_, "'", "''") & "' WHERE Pk_Projekt = " & PK_Project)
 
     End Sub
     Private Function DeleteProjectHeader(ByVal PK_ As String) As Boolean
@@ -448,7 +444,7 @@ Partial Public Class frmProject
         SetUpdate(True, False)
     End Sub
 
-    Private Sub txtStav_TextChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStav.KeyPress
+    Private Sub txtStav_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtStav.KeyPress
         ' Swallowing every key keeps the status box read-only.
         e.Handled = True
     End Sub

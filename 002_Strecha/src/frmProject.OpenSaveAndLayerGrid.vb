@@ -41,7 +41,7 @@ Partial Public Class frmProject
 
         ' This status text marks unsaved changes; answering No cancels the close and leaves the
         ' form open.
-        If Me.txtStav.Text = Mess.Messages.msg(78) Then
+        If Me.txtStav.Text = Mess.Messages.msg(Mess.Messages.Menu.ZmenaQ) Then
             s = SVC.mboxq(Mess.Messages.msg(0))
             If s = DialogResult.No Then
                 e.Cancel = True
@@ -56,7 +56,7 @@ Partial Public Class frmProject
     Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
         ' An unsaved project with an empty name is replaced without asking; any answer but Yes
         ' keeps the current project.
-        If Me.txtStav.Text = Mess.Messages.msg(78) Then
+        If Me.txtStav.Text = Mess.Messages.msg(Mess.Messages.Menu.ZmenaQ) Then
             If Me.txtProjektName.Text <> "" Then
                 Dim r As DialogResult
                 r = SVC.mboxq(Mess.Messages.msg(1) & vbCrLf & Mess.Messages.msg(2))

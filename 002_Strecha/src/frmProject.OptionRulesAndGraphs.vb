@@ -13,9 +13,9 @@ Partial Public Class frmProject
     Private Sub ValidateLatTloustka_Vrstvy()
         Dim Valid As Boolean
         Dim it As DBE.ClassList
-        Dim mykey As DBE.ClassList
-        mykey = cboLatTypIzolace.SelectedItem
-        If mykey Is Nothing Then
+        Dim kv_fk_material As DBE.ClassList
+        kv_fk_material = cboLatTypIzolace.SelectedItem
+        If kv_fk_material Is Nothing Then
             Exit Sub
         End If
         Dim tloustka As String = cboLatTloustka_Vrstvy.Text
@@ -51,7 +51,7 @@ Partial Public Class frmProject
         End If
     End Sub
 
-    Private Sub tabLate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grbLate.Click
+    Private Sub grbLate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grbLate.Click
         If grbLate.Controls(0).Enabled = False Then
 
             'nejprve vyberte materiál 

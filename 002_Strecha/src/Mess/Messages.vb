@@ -620,7 +620,7 @@ Module Messages
     ''' <summary>
     ''' States of the project shown in txtStav: ZmenaQ "Neuloženo" (changed, not saved),
     ''' NutnoUlozitQ "Nevypočteno" (saved, results not computed yet; red), Ulozeno "Připraven"
-    ''' (just loaded). The form tests msg(78) and msg(77) by number.
+    ''' (just loaded).
     ''' </summary>
     Public Enum Menu
         NutnoUlozitQ = 77
