@@ -60,8 +60,7 @@ Public Class ClassAdoData
         Return dataAdapter
     End Function
     Public Function GetNewParameter() As IDataParameter
-        Dim prm As IDataParameter = New OleDbParameter()
-        Return prm
+        Return New OleDbParameter()
     End Function
 
     Private Function GetNewCommandBuilder() As System.ComponentModel.Component

@@ -4,8 +4,7 @@ Public Class ClassUF ''''''############################ User Functions #########
 
     Public Shared Function GetEmbeddedImage _
        (ByVal Filename As String) As Bitmap
-        Dim cu As New ClassUF
-        Dim t As Type = cu.GetType
+        Dim t As Type = GetType(ClassUF)
         ' The name is resolved under ClassUF's namespace, so pass only the part after that
         ' namespace.
         Dim s As Stream = t.Module.Assembly.GetManifestResourceStream(t, Filename)
@@ -18,8 +17,7 @@ Public Class ClassUF ''''''############################ User Functions #########
 
         Dim assem As Reflection.Assembly = Reflection.Assembly.GetExecutingAssembly()
         ' Here the resource name must be fully qualified; a missing resource returns Nothing.
-        Dim s As Stream = assem.GetManifestResourceStream(Filename)
-        GetEmbeddedStream = s
+        GetEmbeddedStream = assem.GetManifestResourceStream(Filename)
     End Function
     Public Shared Function GetActiveRow(ByVal grd_ As Infragistics.Win.UltraWinGrid.UltraGrid) As Data.DataRow
         If IsNothing(grd_.ActiveRow) Then Return Nothing

@@ -13,7 +13,7 @@ Module DAOServices
         File.Copy(dbProjektyPath, Application.LocalUserAppDataPath.TrimEnd(Application.ProductVersion.ToCharArray) & "Projekty-zaloha.mdb", True)
         Dim s As DAO.Database = DBEngine1.OpenDatabase(newdbProjektyPath)
         Dim t As DAO.Database = DBEngine1.OpenDatabase(dbProjektyPath, vbNullString, vbNullString, "; pwd=DB_PASSWORD")
-        Dim sTdf As TableDef, sFld As Object, tFld As TableDef, sFlin As Object
+        Dim sTdf As TableDef, sFld As Object, tTdf As TableDef, tNewFld As Object
         Dim sTableName As String, sFieldName As Object
 
         sTableName = ""
@@ -46,7 +46,7 @@ Module DAOServices
         'pridani/doplneni struktur novych tabulek
         For Each sTdf In s.TableDefs
             Try
-                tFld = t.TableDefs(sTdf.Name)
+                tTdf = t.TableDefs(sTdf.Name)
             Catch ex As Exception
             End Try
 
@@ -56,10 +56,10 @@ Module DAOServices
                 Try
                     ' Looking up a field that does not exist raises, and that error is what marks
                     ' the field as missing.
-                    sFieldName = tFld.Fields(sFld.Name).Name
+                    sFieldName = tTdf.Fields(sFld.Name).Name
                 Catch ex As Exception
-                    sFlin = tFld.CreateField(sFld.Name, sFld.Type, sFld.size)
-                    tFld.Fields.Append(sFlin)
+                    tNewFld = tTdf.CreateField(sFld.Name, sFld.Type, sFld.size)
+                    tTdf.Fields.Append(tNewFld)
                 End Try
             Next
         Next
@@ -85,8 +85,7 @@ Module DAOServices
             colLinks = fGetLinkedTables(dbpath)
             dbs = DBEngine1.OpenDatabase(dbpath)
 
-                Dim strName As String, strPath As String, strLink As String, strTbl As String
-                Dim newDbProjekty = dbProjektyPath
+                Dim strPath As String, strTbl As String
 
                 ' Loop through the list and reset the link to its new path.
                 ' choose dbProjektyPath, if set else derive from LinkedTables definitions
@@ -97,20 +96,18 @@ Module DAOServices
 
                 If Microsoft.VisualBasic.Left(strPath, 4) = "ODBC" Then
                     ' ODBC links are left as they are.
-                    GoTo ContinueLinkExependnt 'preskacu ODBC
+                    GoTo NextLink 'preskacu ODBC
                 End If
 
                 ' set chosen path, if any
-                If newDbProjekty <> vbNullString Then
-                    strPath = newDbProjekty
+                If dbProjektyPath <> vbNullString Then
+                    strPath = dbProjektyPath
                     ' else, if it doesnt exist continue with loop, but didnt link, if colLinks() diretory not set and does not exist
                 ElseIf Len(Dir(strPath)) = 0 AndAlso strPath = vbNullString Then
                     Err.Raise(-2147220504)
                 End If
 
                 dbsRemote = DBEngine1.OpenDatabase(strPath, vbNullString, vbNullString, "; pwd=DB_PASSWORD")
-
-                strTbl = fParseTable(colLinks(i))
 
                 ' Only tables that exist in the chosen file are relinked; the others keep their
                 ' current link.
@@ -126,7 +123,7 @@ Module DAOServices
                     End With
                 End If
 
-ContinueLinkExependnt:
+NextLink:
                 Next i
 
                 fRefreshLinks = True

@@ -9,16 +9,16 @@ Module INIAccess
     Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     Public Function INIRead(ByVal INIPath As String, ByVal SectionName As String, ByVal KeyName As String, ByVal DefaultValue As String) As String
-        Dim ss As String
+        Dim buffer As String
         Dim iLen As Integer
         ' Create string space to retrieve data.
-        ss = Space(1024)
+        buffer = Space(1024)
         ' The buffer holds 1024 characters, so longer values come back cut short. iLen is the
         ' count copied, without the terminating null. When the key is missing, the API copies
         ' DefaultValue instead.
-        iLen = GetPrivateProfileString(SectionName, KeyName, DefaultValue, ss, ss.Length, INIPath) ' Preform API call to access INI file.
+        iLen = GetPrivateProfileString(SectionName, KeyName, DefaultValue, buffer, buffer.Length, INIPath) ' Preform API call to access INI file.
         If iLen > 0 Then
-            INIRead = ss.Substring(0, iLen)
+            INIRead = buffer.Substring(0, iLen)
             ' VB has no escape sequences, so this is a literal double backslash. INIWrite stores
             ' line breaks that way, and this turns them back.
             INIRead = INIRead.Replace("\\", ControlChars.NewLine)
@@ -131,7 +131,7 @@ Module INIAccess
                         If Mess.Messages.msg(i) <> "" Then
                             ' The quotes keep leading and trailing spaces, since the API strips a
                             ' pair of enclosing quotes on reading.
-                            INIWrite(CurrLangPath, "Messages", "msg" & i, ControlChars.Quote + Mess.Messages.msg(i).Replace(ControlChars.NewLine, "\\").replace(ControlChars.NewLine, "\\") + ControlChars.Quote)
+                            INIWrite(CurrLangPath, "Messages", "msg" & i, ControlChars.Quote + Mess.Messages.msg(i).Replace(ControlChars.NewLine, "\\") + ControlChars.Quote)
                         End If
                     Catch ex As Exception
                     End Try

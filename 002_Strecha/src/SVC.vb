@@ -315,50 +315,39 @@ Module SVC
                 FileClose(1)
             End If
 
-            Dim Zprava As String = "V aplikaci došlo k výjimce:" & vbCrLf & vbCrLf & "'" & ex.Message & "'" & vbCrLf & vbCrLf & vbCrLf
-
         Catch ex_ As Exception
 
         End Try
     End Sub
 
     Function mboxIn(ByVal message_ As String, ByVal defaultResponse As String) As String
-        Dim Zprava As String = message_
-        Dim x As String = InputBox(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, defaultResponse)
-        mboxIn = x
+        mboxIn = InputBox(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, defaultResponse)
     End Function
 
     Public Sub mbox(ByVal message_ As String)
-        Dim Zprava As String = message_
         ' Every message box title is built the same way: company name, product name, then version.
-        MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+        MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
     End Sub
 
     Public Function mboxq(ByVal message_ As String) As DialogResult
-        Dim Zprava As String = message_
-        Return MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+        Return MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
     End Function
 
     Public Function mboxq(ByVal message_ As String, ByVal defButton As MessageBoxDefaultButton) As DialogResult
-        Dim Zprava As String = message_
-        Return MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Question, defButton)
+        Return MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Question, defButton)
     End Function
 
     Public Function mboxqs(ByVal message_ As String) As DialogResult
-        Dim Zprava As String = message_
-        Return MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
+        Return MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
     End Function
     Public Function mboxqs(ByVal message_ As String, ByVal defButton As MessageBoxDefaultButton) As DialogResult
-        Dim Zprava As String = message_
-        Return MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, defButton)
+        Return MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, defButton)
     End Function
     Public Sub mboxEx(ByVal message_ As String)
-        Dim Zprava As String = message_
-        MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+        MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
     End Sub
     Public Function mboxQEx(ByVal message_ As String) As DialogResult
-        Dim Zprava As String = message_
-        Return MessageBox.Show(Zprava, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+        Return MessageBox.Show(message_, frmOptions.MySettings.CompanyName & " " & System.Windows.Forms.Application.ProductName & " " & version.ToString, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
     End Function
 
     ''' <summary>

@@ -16,7 +16,6 @@ Public Class clsEmajl
 
     End Sub
     Public Sub Main()
-        Dim sender As String
 
 
         Dim MyNC As New NetworkCredential
@@ -44,7 +43,7 @@ Public Class clsEmajl
         client.SendAsync(message, token)
         Console.WriteLine("Sending message... press c to cancel mail. Press any other key to exit.")
         ' Any input line ends the wait, and the text read is not inspected.
-        sender = Console.ReadLine()
+        Console.ReadLine()
 
         message.Dispose()
         Console.WriteLine("Goodbye.")

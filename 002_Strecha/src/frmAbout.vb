@@ -24,7 +24,6 @@ Public Class frmAbout
     Dim langDir As String = Application.StartupPath.Remove(Application.StartupPath.LastIndexOfAny("\/"), Application.StartupPath.Length - Application.StartupPath.LastIndexOfAny("\/")) & "\lang"
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
-        Dim gr As Drawing.Graphics = e.Graphics
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click

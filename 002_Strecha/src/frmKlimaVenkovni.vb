@@ -288,7 +288,7 @@ Public Class frmKlimaVenkovni
             Try
                 ' Only checks that the text converts to Double. The value is discarded, and an
                 ' error box appears on every keystroke that leaves the text invalid.
-                Dim record As Double = sender.text
+                Dim hodnota As Double = sender.text
             Catch ex As Exception
                 SVC.mboxEx(Mess.Messages.msg(138))
             End Try

@@ -4,9 +4,9 @@ Partial Public Class frmKlimaVnitrni
     Public Class VlhTrida
         Private myShortName As Integer
         Private myLongName As String
-        Public Sub New(ByVal strlongName As String, ByVal strShortName As Integer)
-            myShortName = strShortName
-            myLongName = strlongName
+        Public Sub New(ByVal longName_ As String, ByVal shortName_ As Integer)
+            myShortName = shortName_
+            myLongName = longName_
         End Sub
         Public ReadOnly Property ShortName() As Integer
             Get

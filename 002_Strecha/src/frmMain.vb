@@ -68,23 +68,23 @@ Public Class frmMain
             If My.Computer.Network.IsAvailable Then
 
 
-                Dim aa As String
-                Dim ss As String
+                Dim otazka As String
+                Dim webAdresa As String
                 Dim answer As DialogResult
 
                 ' Both branches build the same question. Only the address opened on Yes differs.
                 If frmOptions.MySettings.CompanyName.ToUpper = "URSA" Then
-                    aa = msg(146) & " " & frmOptions.MySettings.CompanyName & " " & Application.ProductName & "." & vbCrLf & msg(147) & frmOptions.MySettings.CompanyName & "?"
-                    ss = msg(378)
+                    otazka = msg(146) & " " & frmOptions.MySettings.CompanyName & " " & Application.ProductName & "." & vbCrLf & msg(147) & frmOptions.MySettings.CompanyName & "?"
+                    webAdresa = msg(378)
                 Else
-                    aa = msg(146) & " " & frmOptions.MySettings.CompanyName & " " & Application.ProductName & "." & vbCrLf & msg(147) & frmOptions.MySettings.CompanyName & "?"
-                    ss = "http://www.selneza.example"
+                    otazka = msg(146) & " " & frmOptions.MySettings.CompanyName & " " & Application.ProductName & "." & vbCrLf & msg(147) & frmOptions.MySettings.CompanyName & "?"
+                    webAdresa = "http://www.selneza.example"
                 End If
 
                 ' The second button is the default. Yes opens the site, Cancel keeps the window
                 ' open, and any other answer closes it.
-                answer = mboxqs(aa, MessageBoxDefaultButton.Button2)
-                If answer = DialogResult.Yes Then Process.Start("xdg-open", ss)
+                answer = mboxqs(otazka, MessageBoxDefaultButton.Button2)
+                If answer = DialogResult.Yes Then Process.Start("xdg-open", webAdresa)
                 If answer = DialogResult.Cancel Then e.Cancel = True
 
             End If
@@ -157,11 +157,10 @@ Public Class frmMain
         ' Otherwise the first older copy found is taken, or else the database shipped for the
         ' language.
         If frmOptions.MySettings.JustInstalled Then
-            Dim Result As Boolean
             If File.Exists(dbProjektyPath) Then
                 Try
                     ' A failed refresh only beeps, and startup goes on.
-                    Result = dbProjektyRefresh(dbProjektyPath, newdbProjektyPath)
+                    dbProjektyRefresh(dbProjektyPath, newdbProjektyPath)
                 Catch ex As Exception
                     Beep()
                 End Try
@@ -309,8 +308,7 @@ Public Class frmMain
 
     Private Sub mnuWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWeb.Click
         If frmOptions.MySettings.CompanyName.ToUpper = "URSA" Then
-            Dim ss As String = msg(378)
-            Process.Start("xdg-open", ss)
+            Process.Start("xdg-open", msg(378))
         Else
             Process.Start("xdg-open", "http://www.selneza.example")
         End If

@@ -48,8 +48,6 @@ Public Class frmOptions
         If ValidateMoznosti() Then
         Else
             ErrorMessages()
-
-            Dim visible_temp As Boolean = Me.Visible
         End If
 
         btnOK.Focus()
@@ -70,10 +68,9 @@ Public Class frmOptions
                                 "\" + frmOptions.MySettings.CompanyName + "-Strecha-Projekty"
             ' When even the default folder is missing, the user is told and the folder is created.
             If Not System.IO.Directory.Exists(workingDir) Then
-                Dim msg = Mess.Messages.msg(177) & vbNewLine & vbNewLine & _
+                mbox(Mess.Messages.msg(177) & vbNewLine & vbNewLine & _
                                workingDir & vbNewLine & vbNewLine & _
-                               Mess.Messages.msg(179)
-                mbox(msg)
+                               Mess.Messages.msg(179))
 
                 If workingDir <> "" Then _
                                        System.IO.Directory.CreateDirectory(workingDir)
@@ -105,22 +102,22 @@ Public Class frmOptions
             cboZobrazeni.SelectedIndex = frmOptions.MySettings.zobrazeni
             txtNoIzocar.Text = CStr(frmOptions.MySettings.pocetIzocar)
             ' premapovat podle umisteni programu:
-            Dim strg As String
-            strg = frmOptions.MySettings.gnuplotExeFilePath
+            Dim gnuplotPath As String
+            gnuplotPath = frmOptions.MySettings.gnuplotExeFilePath
             ' Lookup order is the stored path, then Program Files (x86)\gnuplot, then the
             ' application's own gnuplot folder. The last candidate is stored even if it does not
             ' exist, and validation reports it.
-            If Not System.IO.File.Exists(strg) Then
+            If Not System.IO.File.Exists(gnuplotPath) Then
                 'vychozi
-                strg = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + _
+                gnuplotPath = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + _
                     "\gnuplot\bin\wgnuplot_pipes.exe"
-                If Not System.IO.File.Exists(strg) Then
-                    strg = System.Windows.Forms.Application.StartupPath.TrimEnd("\bin".ToCharArray) _
+                If Not System.IO.File.Exists(gnuplotPath) Then
+                    gnuplotPath = System.Windows.Forms.Application.StartupPath.TrimEnd("\bin".ToCharArray) _
                              & "\gnuplot\bin\wgnuplot_pipes.exe"
                 End If
             End If
-            txtGnuPlotExeFile.Text = strg
-            frmOptions.MySettings.gnuplotExeFilePath = strg
+            txtGnuPlotExeFile.Text = gnuplotPath
+            frmOptions.MySettings.gnuplotExeFilePath = gnuplotPath
             chkTise.Checked = frmOptions.MySettings.tise
             chkOpenProtokol.Checked = frmOptions.MySettings.OpenProtokol
             ' If the stored language has no Translate.ini, the language is derived from the OS
@@ -372,7 +369,7 @@ Public Class frmOptions
             If System.IO.File.Exists(txtGnuPlotExeFile.Text) = True Then
                 objFBrws.FileName = txtGnuPlotExeFile.Text
             Else
-                objFBrws.InitialDirectory = CStr(Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles))
+                objFBrws.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
             End If
             objFBrws.Title = Mess.Messages.msg(178)
             If objFBrws.ShowDialog = Windows.Forms.DialogResult.OK Then
