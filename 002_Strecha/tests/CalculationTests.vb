@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 Imports Strecha.Mess
 
 ''' <summary>
-''' Jobs 9–15: the economics inputs, the calculation (approximate and full, stopped, refused), the
+''' The economics inputs, the calculation (approximate and full, stopped, refused), the
 ''' protocol, the results, the economics chart and the Excel export, through the buttons and menus
 ''' the user has, on a small roof of plain layers whose U value is known by hand.
 ''' </summary>
@@ -221,8 +221,8 @@ Public Class CalculationTests
                 w.btnSaveProjekt.PerformClick()
                 Program.Messages.Clear()
                 Program.HoldAnswersUntil = Date.Now.AddSeconds(2.5)
-                Refused(w, Messages.msg(192) & "1")
-                Assert.Equal({Messages.msg(192) & "1"}, Program.Messages)
+                Refused(w, Messages.msg(Mess.Message.I192T) & "1")
+                Assert.Equal({Messages.msg(Mess.Message.I192T) & "1"}, Program.Messages)
                 Assert.DoesNotContain("Spočtená", w.rtb.Text)
             Next
 

@@ -1,7 +1,7 @@
 Imports Strecha.Mess
 
 ''' <summary>
-''' Job 8: the boundary conditions (climate control, the wizard with its region map, the climate
+''' The boundary conditions (climate control, the wizard with its region map, the climate
 ''' of another project), through the buttons and dialogs the user has.
 ''' </summary>
 Public Class KlimaTests
@@ -70,7 +70,7 @@ Public Class KlimaTests
             Assert.Equal({"Jihlava", "2", "525", "13", Messages.msg(319), "255", "3,7", "20,6", "Radiátory", "4 - Běžné obytné budovy, kuchyně, jídelny", "50", "20"},
                          {f.txtEko_Lokalita.Text, f.txtEko_Oblast.Text, f.txtEko_mnm.Text, f.txtEko_Tem.Text, f.txtEko_Exterier.Text, f.txtEkot_DelkaOtop.Text,
                           f.txtEkot_Ext.Text, f.txtEkot_Int.Text, f.txtEko_Vytapeni.Text, f.txtEko_RhTrida.Text, f.txtEko_RhInt.Text, f.txtEko_Ti_n.Text})
-            Assert.Equal(Messages.msg(78), f.txtStav.Text)
+            Assert.Equal(Messages.msg(Messages.Menu.ZmenaQ), f.txtStav.Text)
         End Using
     End Sub
 
@@ -133,7 +133,7 @@ Public Class KlimaTests
             ' The soil fields were empty; their boxes save an empty value as 0.
             Assert.Equal({"0", "0", "0", "0", "0"}, fields(b).Skip(14))
             Assert.Equal(12, b.UcKlima1.grd.Rows.Count)
-            Assert.Equal(Messages.msg(78), b.txtStav.Text)
+            Assert.Equal(Messages.msg(Messages.Menu.ZmenaQ), b.txtStav.Text)
             b.txtProjektName.Text = "Kopie"
             b.btnSaveKlima.PerformClick()
             For Each table In {"Klima13788", "Klima730540", "Klima_VypoctoveHodnoty"}

@@ -3,7 +3,7 @@ Imports System.Text
 Imports Strecha.Mess
 
 ''' <summary>
-''' Jobs 17 and 19–22: the options and settings, the database menu, help and the documents, the
+''' The options and settings, the database menu, help and the documents, the
 ''' error report and closing, through the main window's menus and the dialogs the user answers.
 ''' </summary>
 Public Class MainTests

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Strecha.Mess
 
 ''' <summary>
-''' Jobs 2–7, 10, 16 and 18: the project window (new project, the layers, save, save as, open,
+''' The project window (new project, the layers, save, save as, open,
 ''' delete, the calculation options, the description) and the price list, through the menus and buttons the user has.
 ''' </summary>
 Public Class ProjectTests
@@ -128,14 +128,14 @@ Public Class ProjectTests
             Dim f = SavedProject(p, "Střecha")
             Assert.Contains(Messages.msg(58), Program.Messages)
             Assert.Equal("Formulář projektu: Střecha", f.Text)
-            Assert.Equal(Messages.msg(77), f.txtStav.Text)
+            Assert.Equal(Messages.msg(Messages.Menu.NutnoUlozitQ), f.txtStav.Text)
             Assert.Equal("Střecha", Sql("SELECT Nazev_projektu FROM Projekt"))
             Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy WHERE Fk_projekt = ?", f.PK_Project))
             Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt_Ekonomika WHERE Fk_Projekt = ?", f.PK_Project))
             Assert.Equal("1", Sql("SELECT Typ_Kce FROM Klima_Vypocet WHERE Fk_Projekt = ?", f.PK_Project))
 
             f.txtEko_Inflace.Text = "3,5"
-            Assert.Equal(Messages.msg(78), f.txtStav.Text)
+            Assert.Equal(Messages.msg(Messages.Menu.ZmenaQ), f.txtStav.Text)
             f.mnuSave.PerformClick()
             Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt"))
             Assert.Equal("2", Sql("SELECT COUNT(*) FROM Projekt_Vrstvy"))
@@ -182,7 +182,7 @@ Public Class ProjectTests
             Assert.True(f.grbKrokve.Visible)
             Assert.Equal("900", f.txtKrRoztec.Text)
             Assert.Equal("Minerální vata skelná", f.cboKrTypIzolace.Text)
-            Assert.Equal(Messages.msg(79), f.txtStav.Text)
+            Assert.Equal(Messages.msg(Messages.Menu.Ulozeno), f.txtStav.Text)
             NoErrorReported()
         End Using
     End Sub
