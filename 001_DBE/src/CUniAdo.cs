@@ -236,20 +236,17 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
 					case enProvider.ACCESS:
-						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = dataAdapter as System.Data.OleDb.OleDbDataAdapter;
-						dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
+						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
@@ -407,20 +404,17 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
 					case enProvider.ACCESS:
-						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = dataAdapter as System.Data.OleDb.OleDbDataAdapter;
-						dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
+						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
@@ -456,20 +450,17 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
 						dataAdapterOdbc.Fill(dt_);
 						break;
 					case enProvider.ACCESS:
-						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = dataAdapter as System.Data.OleDb.OleDbDataAdapter;
-						dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
+						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
 						dataAdapterAccess.Fill(dt_);
 						break;
 					default:
-						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = dataAdapter as System.Data.Odbc.OdbcDataAdapter;
-						dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
+						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
 						dataAdapterOdbc1.Fill(dt_);
 						break;
@@ -650,7 +641,7 @@ namespace DBE
 		public System.Data.IDbCommand CreateUpdateDataCommand(string cmdText_, string PrimaryKey_, params string[] list_)
 		{
 			System.Data.IDbDataParameter par;
-			string whereString = "";
+			string setString = "";
 			IDbCommand cmd = this.GetDataCommand();
 			
 			for(int i=0; i<list_.Length; i++)
@@ -658,23 +649,23 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += list_[i] + " = ?";
 						par = GetDataParameter();
 						break;
 					case enProvider.ACCESS:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += list_[i] + " = ?";
 						par = GetDataParameter();
 						break;
 					case enProvider.ORACLE:
-						if(whereString.Length > 0) whereString += ",";
-						whereString += list_[i] + " = :" + list_[i];
+						if(setString.Length > 0) setString += ",";
+						setString += list_[i] + " = :" + list_[i];
 						par = GetDataParameter();
 						break;
 					default:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += list_[i] + " = ?";
 						par = GetDataParameter();
 						break;
 				}
@@ -690,7 +681,7 @@ namespace DBE
 			par.ParameterName = PrimaryKey_;
 			par.SourceColumn = PrimaryKey_;
 			cmd.Parameters.Add(par);
-			cmdText_ = cmdText_.Replace("<0>", whereString);
+			cmdText_ = cmdText_.Replace("<0>", setString);
 
 			switch (Provider)
 			{
@@ -797,7 +788,7 @@ namespace DBE
 			// key out of the INSERT, for example when the database assigns the key itself.
 			for(int i = 0; i < size; i ++)
 			{
-				if(list_[i].ToString().ToUpper() == primaryKey_)
+				if(list_[i].ToUpper() == primaryKey_)
 					continue;
 				if(colCntrlStr.Length > 0) colCntrlStr +=",";
 				if(parCntrlStr.Length > 0) parCntrlStr +=",";
@@ -805,7 +796,7 @@ namespace DBE
 				{
 					// DataColumnCollection's string indexer returns null for an unknown name
 					// instead of throwing, so this catch mainly covers a null entry in list_.
-					col = dt.Columns[list_[i].ToString()];
+					col = dt.Columns[list_[i]];
 				}
 				catch(Exception ex)
 				{
@@ -854,7 +845,7 @@ namespace DBE
 		{
 			System.Data.DataColumn col = new System.Data.DataColumn(); 
 			System.Data.IDbDataParameter par = null;
-			string whereString = "";
+			string setString = "";
 			IDbCommand cmd = this.GetDataCommand();
 			bool isBuildAllcol = false;
 			if(list_ == null)
@@ -900,23 +891,23 @@ namespace DBE
 				switch (Provider)
 				{
 					case enProvider.ODBC:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += "[" + list_[i] + "] = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += "[" + list_[i] + "] = ?";
 						par = GetDataParameter(col);
 						break;
 					case enProvider.ACCESS:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += "[" + list_[i] + "] = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += "[" + list_[i] + "] = ?";
 						par = GetDataParameter(col);
 						break;
 					case enProvider.ORACLE:
-						if(whereString.Length > 0) whereString += ",";
-						whereString += list_[i] + " = :" + list_[i];
+						if(setString.Length > 0) setString += ",";
+						setString += list_[i] + " = :" + list_[i];
 						par = GetDataParameter(col);
 						break;
 					default:
-						if(whereString.Length > 0) whereString += " , ";
-						whereString += list_[i] + " = ?";
+						if(setString.Length > 0) setString += " , ";
+						setString += list_[i] + " = ?";
 						par = GetDataParameter(col);
 						break;
 				}
@@ -960,7 +951,7 @@ namespace DBE
 					break;
 			}
 
-			cmd.CommandText = "UPDATE " + tableName + " SET " + whereString + " WHERE " + condition;
+			cmd.CommandText = "UPDATE " + tableName + " SET " + setString + " WHERE " + condition;
 			cmd.Connection = this.Connection();
 			return cmd;
 		}

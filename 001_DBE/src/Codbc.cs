@@ -182,13 +182,11 @@ namespace DBE
         /// </summary>
         public Codbc()
         {
-            CPublicVaiables cpv = new CPublicVaiables();
             CPublicVaiables.Provider = CPublicVaiables.enProvider.ODBC;
         }
 
         public Codbc(string ConnectString_)
         {
-            CPublicVaiables cpv = new CPublicVaiables();
             CPublicVaiables.Provider = CPublicVaiables.enProvider.ODBC;
 
             m_ConnectString = ConnectString_;
@@ -231,14 +229,14 @@ namespace DBE
         {
             try
             {
-                OdbcCommand odbcoder = new OdbcCommand(sql_, m_Connection);
+                OdbcCommand cmd = new OdbcCommand(sql_, m_Connection);
                 if (Transaction)
                 {
-                    odbcoder.Transaction = m_ODbcTrans;
+                    cmd.Transaction = m_ODbcTrans;
                 }
                 // The caller owns the reader and must close it; the connection stays busy until
                 // then.
-                reader = odbcoder.ExecuteReader();
+                reader = cmd.ExecuteReader();
                 return true;
             }
             catch (Exception ex)
@@ -254,12 +252,12 @@ namespace DBE
         {
             try
             {
-                OdbcCommand odbcoder = new OdbcCommand(sql_, m_Connection, null);
+                OdbcCommand cmd = new OdbcCommand(sql_, m_Connection, null);
                 if (Transaction)
                 {
-                    odbcoder.Transaction = m_ODbcTrans;
+                    cmd.Transaction = m_ODbcTrans;
                 }
-                odbcoder.ExecuteNonQuery();
+                cmd.ExecuteNonQuery();
                 return true;
             }
             catch (Exception ex)
@@ -275,15 +273,14 @@ namespace DBE
             try
             {
 
-                OdbcCommand odbcoder = new OdbcCommand(sql_, m_Connection, null);
+                OdbcCommand cmd = new OdbcCommand(sql_, m_Connection, null);
                 if (Transaction)
                 {
-                    odbcoder.Transaction = m_ODbcTrans;
+                    cmd.Transaction = m_ODbcTrans;
                 }
                 // A query with no rows gives null from ExecuteScalar, and ToString then throws.
                 // That lands in the catch, so no rows and a real error both return "".
-                string value = odbcoder.ExecuteScalar().ToString();
-                return value;
+                return cmd.ExecuteScalar().ToString();
             }
             catch (Exception ex)
             {
@@ -321,7 +318,6 @@ namespace DBE
         public bool GetDataTable(string sql_, out DataTable dt_)
         {
             dt_ = new DataTable();
-            DataTable dtReturn = new DataTable();
 
             try
             {
@@ -340,7 +336,7 @@ namespace DBE
         {
             // The command builder attaches itself to the adapter and creates insert, update and
             // delete commands from its SELECT. The variable itself is not used again.
-            OdbcCommandBuilder cmd = new OdbcCommandBuilder(da_);
+            OdbcCommandBuilder builder = new OdbcCommandBuilder(da_);
             DataTable exportTable = dt_.GetChanges();
 
             if (exportTable != null)

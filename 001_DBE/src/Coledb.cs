@@ -316,8 +316,7 @@ namespace DBE
 				// ExecuteScalar gives null when there are no rows. ToString then throws a
 				// NullReferenceException, which the handler below turns into "". A DBNull result
 				// becomes "" through ToString.
-				string hod = cmd.ExecuteScalar().ToString();
-				return hod;
+				return cmd.ExecuteScalar().ToString();
 			} 
 			catch (NullReferenceException)
 			{
@@ -451,29 +450,29 @@ namespace DBE
 		public System.Data.OleDb.OleDbCommand CreateInsertDataCommand(string cmdText_, params string[] list_)
 		{
 			System.Data.OleDb.OleDbParameter parameter;
-			string values, columns;
+			string columnList, paramList;
 			
-			values = columns = "";
+			columnList = paramList = "";
 			System.Data.OleDb.OleDbCommand cmd = new System.Data.OleDb.OleDbCommand();
-			// The values string holds the column names and the columns string holds the
+			// The columnList string holds the column names and the paramList string holds the
 			// placeholders. For example, list "A","B" with "INSERT INTO T (<0>) VALUES (<1>)"
 			// gives "INSERT INTO T (A,B) VALUES (?,?)".
 			for (int i = 0; i < list_.Length; i++)
 			{
-				if (values.Length > 0) values += ",";
-				if (columns.Length > 0) columns += ",";
-				values += list_[i];
-				columns += "?";
+				if (columnList.Length > 0) columnList += ",";
+				if (paramList.Length > 0) paramList += ",";
+				columnList += list_[i];
+				paramList += "?";
 				// OLE DB parameters are positional, so their order must match the order of the ?
-				// marks. The names only map to source columns.
+				// marks. The names only map to source paramList.
 				parameter = new System.Data.OleDb.OleDbParameter();
 				parameter.ParameterName = list_[i];
 				parameter.SourceColumn  = list_[i];
 				cmd.Parameters.Add(parameter);
 
 			}
-			cmdText_ = cmdText_.Replace("<0>", values);
-			cmdText_ = cmdText_.Replace("<1>", columns);
+			cmdText_ = cmdText_.Replace("<0>", columnList);
+			cmdText_ = cmdText_.Replace("<1>", paramList);
 			cmd.CommandText = cmdText_;
 			cmd.Connection = Connection();
 			

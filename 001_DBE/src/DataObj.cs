@@ -572,7 +572,7 @@ namespace DBE
                 ClassTextBox TB; 
 				ClassCheckBox ChB;
 				ClassCombo Cmb;
-				bool buz;
+				bool found;
 				String TextVal;
 				ClassRadio Rd;
 
@@ -621,7 +621,7 @@ namespace DBE
 						else
 						{
 							// set by text, combosavemember is text
-							buz = false;
+							found = false;
 							TextVal = cs.nlTXT(row[Cmb._DataField]);
 							// In text mode, a value not found among the items is still shown as
 							// free text in the combo.
@@ -634,12 +634,12 @@ namespace DBE
 									{
 										// found in items - select it
 										Cmb.SelectedItem = cl_;
-										buz = true;
+										found = true;
 										break;
 									}
 								}
 								// not found in item <- enter unhounded value
-								if ( !buz)
+								if ( !found)
 									Cmb.Text = cs.nlTXT(row[Cmb._DataField]);
 							}	// end if Cmb.Items.Count > 0
 							else

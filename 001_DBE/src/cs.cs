@@ -22,7 +22,7 @@ namespace DBE
             System.Data.DataRowView drv = (System.Data.DataRowView)grd_.ActiveRow.ListObject;
             if (null == drv)
                 return null;
-            return (System.Data.DataRow)drv.Row;
+            return drv.Row;
         }
 
         /// <summary>
@@ -449,8 +449,7 @@ namespace DBE
         {
             int i1 = str.IndexOf('.', 0, str.Length);
             // If there is no first dot, i1 is -1, so this search starts at 0 and the i1 test below
-            // rejects the string. An empty string still throws here, because the search starts
-            // past the end.
+            // rejects the string.
             int i2 = str.IndexOf('.', i1 + 1, str.Length - (i1 + 1));
             int i3 = str.IndexOf(' ', i2 + 1, str.Length - (i2 + 1));
 

@@ -329,7 +329,7 @@ namespace DBE
 			// Neni zaznam
 			if (this.BindingContext[dvData].Count < 1) {Close(); return;}
 			// Takes the row at the current position of dvData's binding.
-			this.m_SelectedRow = (DataRowView) dvData[this.BindingContext[dvData].Position]; 
+			this.m_SelectedRow = dvData[this.BindingContext[dvData].Position]; 
 			// OnSelect runs before Close, so overrides can read m_SelectedRow while the form is
 			// still open.
 			if (m_SelectedRow != null) {OnSelect(); Close(); }
