@@ -80,17 +80,17 @@ Partial Friend Class Hlavni
         ' The Fk codes registered here must match the codes written into cells below: 12 foil, 15
         ' rafter, 14 insulation. The air codes 13, 6, 2 and 33 all get StateVzduchMZK and zero
         ' critical moisture. FkMaterial is a class field, so it keeps whatever was assigned last.
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(224)
 
         FkMaterial = 15
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = True
         material(FkMaterial) = Mess.msg(225)
 
         FkMaterial = 14
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(226)
 
@@ -276,7 +276,7 @@ Partial Friend Class Hlavni
         ZjemneniOkraje(PočetSloupcůZLatě + 2, PočetSloupcůZUrsa, bUrsaMZL / 2, 3.2, ZjemneniPovrchu, dz, True)
 
         FkMaterial = 16
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         ' In 2D the batten moisture for this layer is zeroed before the fill, so its cells get no
         ' built-in moisture even when bZabudVlhkost is set. Any other value only shows message 229
         ' and carries on, leaving material 16 as it was.
@@ -292,7 +292,7 @@ Partial Friend Class Hlavni
         End Select
 
         FkMaterial = 17
-        RoKritickeVlhkosti(FkMaterial) = 20
+        RoKritickeVlhkosti(FkMaterial) = Tbunka.RoKritickeVlhkosti
         bJeSopcni(FkMaterial) = False
         material(FkMaterial) = Mess.msg(230)
 
@@ -354,7 +354,7 @@ Partial Friend Class Hlavni
     ''' in resistance between them.
     ''' </summary>
     Private Sub PočátečníTeplota()
-        Dim lambda1, Modullambda As Double
+        Dim spadTeploty, teplotaKonce As Double
         Dim l, m, h As Integer
         Dim Sum1lambda As Double = 0
         Dim Sum2lambda As Double = 0
@@ -404,20 +404,20 @@ Partial Friend Class Hlavni
                             'nic
                         Case Else
                             If l < i Then
-                                Modullambda = teplotaDole
-                                If i <> 0 Then Modullambda = teplotaVetraneMezery
-                                lambda1 = (Modullambda - teplotaNahoře) / Sum1lambda
-                                ' lambda1 is the temperature drop per unit of resistance. Example
+                                teplotaKonce = teplotaDole
+                                If i <> 0 Then teplotaKonce = teplotaVetraneMezery
+                                spadTeploty = (teplotaKonce - teplotaNahoře) / Sum1lambda
+                                ' spadTeploty is the temperature drop per unit of resistance. Example
                                 ' with no gap (so the branch below runs): teplotaNahoře -10,
                                 ' teplotaDole 20 and Sum2lambda 2.5 give 12. Two neighbours with
                                 ' dy / Lambda of 0.1 each then add 12 * (0.05 + 0.05) = 1.2.
-                                Bunka(l, m, h).Teplota = lambda1 * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
+                                Bunka(l, m, h).Teplota = spadTeploty * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
                             End If
                             If l > i Then
-                                Modullambda = teplotaNahoře
-                                If i <> 0 Then Modullambda = teplotaVetraneMezery
-                                lambda1 = (teplotaDole - Modullambda) / Sum2lambda
-                                Bunka(l, m, h).Teplota = lambda1 * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
+                                teplotaKonce = teplotaNahoře
+                                If i <> 0 Then teplotaKonce = teplotaVetraneMezery
+                                spadTeploty = (teplotaDole - teplotaKonce) / Sum2lambda
+                                Bunka(l, m, h).Teplota = spadTeploty * (dy(l - 1) / Bunka(l - 1, m, h).Lambda / 2 + dy(l) / Bunka(l, m, h).Lambda / 2) + Bunka(l - 1, m, h).Teplota
                             End If
                     End Select
                 Next l

@@ -29,12 +29,7 @@ Partial Class Hlavni
 
             Dim drMaterial() As DataRow = dtMaterial.Select("pk_material = " & pk_materialint)
 
-            Dim cena_izolaceDouble As Double = nlNUM(drMaterial_Investice(0).Item("Cena_Izolace"))
-
-            Dim cena_izolace As Double = CType(cena_izolaceDouble, Double)
-
-
-            Investice_vrstvy(CisloVrstvy) = cena_izolace
+            Investice_vrstvy(CisloVrstvy) = nlNUM(drMaterial_Investice(0).Item("Cena_Izolace"))
             InvesticeCelkem += Investice_vrstvy(CisloVrstvy)
         Next
 
@@ -52,22 +47,17 @@ Partial Class Hlavni
         Dim drProjekt_Ekonomika() As DataRow = dtProjekt_Ekonomika.Select("Fk_Projekt = " & PkProject)
 
         With Me
-            Dim zivotnostDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Zivotnost"))
-            .zivotnost = CType(zivotnostDouble, Integer)
+            .zivotnost = CType(nlNUM(drProjekt_Ekonomika(0).Item("Zivotnost")), Integer)
         End With
 
         ' Holds zivotnost + 1 values, with index 0 for year 0 (the investment).
         ReDim soucasnaHodnotaNakladu(zivotnost)
 
-        Dim t_IntVzduchDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_intVzduch"))
-        Dim t_int As Double = CType(t_IntVzduchDouble, Double)
+        Dim t_int As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_intVzduch"))
 
-        Dim t_extDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_ext"))
-        Dim t_ext As Double = CType(t_extDouble, Double)
+        Dim t_ext As Double = nlNUM(drProjekt_Ekonomika(0).Item("t_ext"))
 
-        Dim DelkaTopObdobi As Double
-        Dim delka_Otop_ObdobiDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Delka_Otop_Obdobi"))
-        DelkaTopObdobi = CType(delka_Otop_ObdobiDouble, Double)
+        Dim DelkaTopObdobi As Double = nlNUM(drProjekt_Ekonomika(0).Item("Delka_Otop_Obdobi"))
 
         ' proc tento blbe prirazeni
         Me.jednotkovaCenaTepla = nlNUM(drProjekt_Ekonomika(0).Item("Cena_Tepla"))
@@ -81,19 +71,16 @@ Partial Class Hlavni
         End If
 
 
-        Dim rocniRustTepla As Double
-
-        Dim rocniRustTeplaDouble As Double = nlNUM(drProjekt_Ekonomika(0).Item("Rocni_Rust_Tepla"))
-        rocniRustTepla = CType(rocniRustTeplaDouble, Double) / 100
+        Dim rocniRustTepla As Double = nlNUM(drProjekt_Ekonomika(0).Item("Rocni_Rust_Tepla")) / 100
 
         ' Degree-days, e.g. (20 - 4) * 200 days = 3200.
         pocetDenostupnu = (t_int - t_ext) * DelkaTopObdobi
 
         Me.Exterier = nlTXT(drProjekt_Ekonomika(0).Item("Exterier"))
-        Dim UverVeVysce, Uver, CeluDobaUveruVRokech, Udrzba, Diskont, inflace, T_Prum_Anual, T_Amp_Anual, LambdaZemina, celkW, Plocha_Strechy, ObvodKce, cducSrost As Double
+        Dim UverVeVysce, Urok, CeluDobaUveruVRokech, Udrzba, Diskont, inflace, T_Prum_Anual, T_Amp_Anual, LambdaZemina, celkW, Plocha_Strechy, ObvodKce, cRoZemina As Double
 
         UverVeVysce = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Uver")))
-        Uver = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Urok"))) / 100.0
+        Urok = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Urok"))) / 100.0
         inflace = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Inflace"))) / 100.0
         CeluDobaUveruVRokech = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Doba_splatnosti_uveru")))
         Udrzba = nlNUM(CarkaToDot(drProjekt_Ekonomika(0).Item("Udrzba")))
@@ -104,7 +91,7 @@ Partial Class Hlavni
         celkW = CStr(nlNUM(drProjekt_Ekonomika(0).Item("celkW")))
         Plocha_Strechy = CStr(nlNUM(drProjekt_Ekonomika(0).Item("Plocha_Strechy")))
         ObvodKce = CStr(nlNUM(drProjekt_Ekonomika(0).Item("ObvodKce")))
-        cducSrost = CStr(nlNUM(drProjekt_Ekonomika(0).Item("cRoZemina")))
+        cRoZemina = CStr(nlNUM(drProjekt_Ekonomika(0).Item("cRoZemina")))
 
 
         Select Case Me.Exterier
@@ -123,7 +110,7 @@ Partial Class Hlavni
 
                 ' Heating-season loss minus the annual temperature swing term; * 24 / 1000 turns
                 ' W·days into kWh.
-                kWhm2rok = (DelkaTopObdobi * (t_int - T_Prum_Anual) * UseZeminou - (365 / DelkaTopObdobi / PI) * Sin((DelkaTopObdobi * PI / 365.0)) * 0.37 * ObvodKce * LambdaZemina * Log(Math.Sqrt(365 * 24 * 3600 * LambdaZemina / PI / cducSrost) / Rzu + 1) * T_Amp_Anual) * 24 / 1000
+                kWhm2rok = (DelkaTopObdobi * (t_int - T_Prum_Anual) * UseZeminou - (365 / DelkaTopObdobi / PI) * Sin((DelkaTopObdobi * PI / 365.0)) * 0.37 * ObvodKce * LambdaZemina * Log(Math.Sqrt(365 * 24 * 3600 * LambdaZemina / PI / cRoZemina) / Rzu + 1) * T_Amp_Anual) * 24 / 1000
             Case Else
                 ' E.g. 3200 degree-days * U 0.25 * 24 / 1000 = 19.2 kWh/m² per year.
                 kWhm2rok = pocetDenostupnu * U6946Kor * 24 / 1000
@@ -134,7 +121,7 @@ Partial Class Hlavni
         Dim rocniNaklady As Double = kWhm2rok * jednotkovaCenaTepla * Plocha_Strechy / 1000.0 / ucinnostSystemu * 100
 
         ' Annuity payment A = P * r(1+r)^n / ((1+r)^n - 1).
-        Dim CeluSkutecneZaplaceno As Double = UverVeVysce * Uver * (1 + Uver) ^ CeluDobaUveruVRokech / ((1 + Uver) ^ CeluDobaUveruVRokech - 1)
+        Dim CeluSkutecneZaplaceno As Double = UverVeVysce * Urok * (1 + Urok) ^ CeluDobaUveruVRokech / ((1 + Urok) ^ CeluDobaUveruVRokech - 1)
 
         ' With no loan the payment is forced to zero, so a zero rate cannot leave 0/0 here.
         If UverVeVysce = 0 Then
