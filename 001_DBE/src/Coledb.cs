@@ -464,7 +464,7 @@ namespace DBE
 				columnList += list_[i];
 				paramList += "?";
 				// OLE DB parameters are positional, so their order must match the order of the ?
-				// marks. The names only map to source paramList.
+				// marks. The names only map to source columns.
 				parameter = new System.Data.OleDb.OleDbParameter();
 				parameter.ParameterName = list_[i];
 				parameter.SourceColumn  = list_[i];

@@ -55,7 +55,7 @@ namespace DBE.Tests
 			Assert.Equal(0.0, Convert.ToDouble(ReadBack("Material", "Pk_Material", dt.Rows[0]["Pk_Material"], "Hustota")));
 		}
 
-		// a date box holding a date that doesn't exist or isn't finished yet saves null
+		// a date box holding a date that doesn't exist or isn't finished yet gives null
 		[Fact]
 		public void Date_box_with_impossible_or_unfinished_date_gives_null()
 		{
