@@ -101,8 +101,8 @@ namespace DBE
 			}
 			catch(Exception ex)
 			{
-				this.ProcessException(ex, "");
 				this.Transaction = false;
+				this.ProcessException(ex, "");
 				return false;
 			}
 			this.Transaction = false;
@@ -1000,9 +1000,13 @@ namespace DBE
 					cmd.Parameters.Add(par);
 					whereString = PrimaryKey_ + " = :" + PrimaryKey_;
 					break;
-				// For this provider no parameter is added, yet the text still contains one "?", so
-				// executing the command has no value to bind.
+				// For this provider the key parameter is bound to the single "?" marker.
 				default:
+					par = GetDataParameter(col);
+					par.ParameterName = PrimaryKey_;
+					par.SourceColumn = PrimaryKey_;
+					par.DbType = this.GetDBTypeFormColumnType(col);
+					cmd.Parameters.Add(par);
 					whereString = PrimaryKey_ + " = ?";
 					break;
 			}
