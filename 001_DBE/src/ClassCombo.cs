@@ -64,7 +64,7 @@ namespace DBE
 
             // Only an editable combo can hold free text that does not match an item, so only that
             // kind has its text cleared.
-            if (this.DropDownStyle == System.Windows.Forms.ComboBoxStyle.DropDown)
+            if (m_ClearItem == -1 && this.DropDownStyle == System.Windows.Forms.ComboBoxStyle.DropDown)
                 this.Text = "";
             m_bIsChanged = false;
         }
