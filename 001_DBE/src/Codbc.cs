@@ -114,8 +114,8 @@ namespace DBE
             }
             catch (Exception ex)
             {
-                ProcessException(ex);
                 Transaction = false;
+                ProcessException(ex);
                 return false;
             }
             //'no longer in transaction
@@ -208,6 +208,7 @@ namespace DBE
             // The adapter is kept in dataAdapter so GetLastDataAdapter and the three-argument
             // GetDataTable can hand it to SaveChangesInTable.
             dataAdapter = new OdbcDataAdapter(sql_, m_Connection);
+            if (Transaction) dataAdapter.SelectCommand.Transaction = m_ODbcTrans;
             ds_ = new DataSet();
 
             try
@@ -295,6 +296,7 @@ namespace DBE
             try
             {
                 dataAdapter = new OdbcDataAdapter(sql_, m_Connection);
+                if (Transaction) dataAdapter.SelectCommand.Transaction = m_ODbcTrans;
                 dataAdapter.Fill(ds_, dataTable_);
             }
             catch (Exception ex)
@@ -322,6 +324,7 @@ namespace DBE
             try
             {
                 dataAdapter = new OdbcDataAdapter(sql_, m_Connection);
+                if (Transaction) dataAdapter.SelectCommand.Transaction = m_ODbcTrans;
                 dataAdapter.Fill(dt_);
                 return true;
             }
