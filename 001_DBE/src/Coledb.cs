@@ -122,10 +122,10 @@ namespace DBE
 			}
 			catch (Exception ex)
 			{
-				// ProcessException calls back into this method while the flag is still true, so
-				// the flag is cleared after the call returns.
-				ProcessException(ex);
+				// ProcessException would call back into this method while the flag is still true, so
+				// the flag is cleared before the call.
 				this.Transaction = false; // priznak transakce
+				ProcessException(ex);
 				return false;
 			}
 			this.Transaction=false; // priznak transakce
@@ -235,6 +235,9 @@ namespace DBE
 
 			// new adapter
 			this.dataAdapter = new OleDbDataAdapter(sql_, m_Connection);
+			// transakce
+			if (Transaction == true)
+				this.dataAdapter.SelectCommand.Transaction = this.m_OleTrans;
 			ds_ = new DataSet();
 
 			try 
@@ -349,6 +352,9 @@ namespace DBE
 			{
 				// new adapter
 				this.dataAdapter = new OleDbDataAdapter(sql_, m_Connection);
+				// transakce
+				if (Transaction == true)
+					this.dataAdapter.SelectCommand.Transaction = this.m_OleTrans;
 				// fill the table
 				this.dataAdapter.Fill(ds_, dataTable_);
 			} 
@@ -386,6 +392,9 @@ namespace DBE
 			{
 				// new adapter
 				this.dataAdapter = new OleDbDataAdapter(sql_, m_Connection);
+				// transakce
+				if (Transaction == true)
+					this.dataAdapter.SelectCommand.Transaction = this.m_OleTrans;
 				// fill the table
 				this.dataAdapter.Fill(dt_);
 				return true;
@@ -404,6 +413,9 @@ namespace DBE
 		public bool SaveChangesInTable(DataTable dt_, OleDbDataAdapter da_)
 		{
 		
+			// transakce - generated commands take the transaction of the select command
+			if (Transaction == true && da_.SelectCommand != null)
+				da_.SelectCommand.Transaction = this.m_OleTrans;
 			// and save changes to dataTable only
 			OleDbCommandBuilder cb = new OleDbCommandBuilder(da_);
 			// GetChanges returns null when nothing changed. In that case the method returns true
