@@ -120,10 +120,9 @@ namespace DBE
 	           case enEntryType.Price:
 					try
 					{
-						// Both the '.' and the ',' forms must parse with the current decimal
-						// separator. For example, "12.50" passes, while "abc" clears the box.
-						double.Parse(this.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator));
-						double.Parse(this.Text.Replace(",", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator));
+						// Both '.' and ',' are read as the current decimal separator. For example,
+						// "12.50" and "12,50" pass, while "abc" clears the box.
+						double.Parse(this.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator).Replace(",", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator));
 					}
 					catch
 					{
