@@ -558,7 +558,7 @@ namespace DBE
 		 ********************/
 		public void ShowControls(DataRow row)
 		{
-			if (row == null) 
+			if (row != null) 
 				m_row = row;
 	
 			RecordStateLast = RecordState;
