@@ -118,8 +118,8 @@ Public Class ClassAdoData
         Try
             m_OleTrans.Rollback()
         Catch ex As Exception
-            Call ProcessException(ex)
             Transaction = False
+            Call ProcessException(ex)
             Return False
         End Try
         Transaction = False
