@@ -8,7 +8,9 @@ Public Class ClassUF ''''''############################ User Functions #########
         ' The name is resolved under ClassUF's namespace, so pass only the part after that
         ' namespace.
         Dim s As Stream = t.Module.Assembly.GetManifestResourceStream(t, Filename)
-        Dim img As New Bitmap(s)
+        Dim src As New Bitmap(s)
+        Dim img As New Bitmap(src)
+        src.Dispose()
         s.Close()
         Return img
     End Function
