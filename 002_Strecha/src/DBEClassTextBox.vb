@@ -11,7 +11,12 @@ Public Class DBEClassTextBox
             Case enEntryType.Number, enEntryType.Numeric
                 ' Assigning Text raises TextChanged again when the value differs, so the
                 ' conversion must leave already converted text unchanged.
-                sender.text = MyMath.CarkaToDot(sender.text)
+                Dim converted As String = MyMath.CarkaToDot(sender.text)
+                If converted <> sender.text Then
+                    Dim caretPos As Integer = sender.SelectionStart
+                    sender.text = converted
+                    sender.SelectionStart = Math.Min(caretPos, converted.Length)
+                End If
         End Select
     End Sub
     Private Sub keyEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
