@@ -68,16 +68,18 @@ Partial Friend Class Hlavni
     ''' </summary>
     Private Sub ZjemneniOkraju(ByVal prvniRadek As Integer, ByVal pocetRadku As Integer, ByVal dVrstvy As Double, ByVal strmostZjemneni As Double, ByVal zjemneniPovrchu As Double, ByRef dxy() As Double)
         If pocetRadku <= 0 Then Exit Sub
-        ' z = 1 would divide by zero in the weights, so it is treated as uniform cells.
-        If pocetRadku = 1 Or zjemneniPovrchu = 1 Then
+        ' z = 1 would divide by zero in the weights, so it is treated as uniform cells. Two rows
+        ' have no middle cell and are uniform too.
+        If pocetRadku <= 2 Or zjemneniPovrchu = 1 Then
             For i = 1 To pocetRadku
                 dxy(prvniRadek + i - 1) = dVrstvy / pocetRadku
             Next
         Else
             ' For an odd count StredI is the exact middle row, and the cells sum to dVrstvy.
-            Dim StredI As Integer = (pocetRadku - 1) / 2 + 1
+            ' For an even count the two middle rows share StredI and are both counted.
+            Dim StredI As Integer = (pocetRadku + 1) \ 2
             Dim moznostiStredniBunky As Double = 0
-            Dim MoznostiKrajnichBunek As Double = (StredI ^ strmostZjemneni + (StredI ^ strmostZjemneni - zjemneniPovrchu) / (zjemneniPovrchu - 1))
+            Dim MoznostiKrajnichBunek As Double = (StredI ^ strmostZjemneni + (StredI ^ strmostZjemneni - zjemneniPovrchu) / (zjemneniPovrchu - 1)) * (2 - pocetRadku Mod 2)
             For i = 1 To StredI - 1
                 MoznostiKrajnichBunek = MoznostiKrajnichBunek + (i ^ strmostZjemneni + (StredI ^ strmostZjemneni - zjemneniPovrchu) / (zjemneniPovrchu - 1)) * 2
             Next
@@ -527,9 +529,10 @@ Partial Friend Class Hlavni
             For i = 2 To PočetŘádků - 1
                 For j = 2 To PočetSloupcůX - 1
                     ' A cell above 20 holds more than the saturation value. The box around it
-                    ' grows until its volume-weighted mean is 20 or less, then every cell in the
-                    ' box gets that mean, so the water in the box is kept. Example: 50 beside two
-                    ' equal cells at 0 gives about 16.7 in all three.
+                    ' grows until its volume-weighted mean is 20 or less, or until it fills the
+                    ' interior, then every cell in the box gets that mean, so the water in the
+                    ' box is kept. Example: 50 beside two equal cells at 0 gives about 16.7 in
+                    ' all three.
                     If Bunka(i, j, k).RoVlhkosti > 20 Then
                         Dim Pocet_i As Integer = 0
                         Dim Pocet_j As Integer = 0
@@ -549,10 +552,13 @@ Partial Friend Class Hlavni
                             pomX = dx(j)
                             pomY = dy(i)
                             pomZ = dz(k)
+                            If i - Pocet_i <= 2 AndAlso i + Pocet_i >= PočetŘádků - 1 Then pomY = Double.PositiveInfinity
+                            If j - Pocet_j <= 2 AndAlso j + Pocet_j >= PočetSloupcůX - 1 Then pomX = Double.PositiveInfinity
+                            If k - Pocet_k <= 2 AndAlso k + Pocet_k >= PočetSloupcůZ - 1 Then pomZ = Double.PositiveInfinity
 
                             ' The box widens along the axis where the central cell is thinnest,
                             ' and along each tied axis on a tie. Sizes come from the central cell,
-                            ' so the same axes grow on every pass.
+                            ' and an axis whose box already spans the interior is skipped.
                             If pomY <= pomX AndAlso pomY <= pomZ Then
                                 Pocet_i = Pocet_i + 1
                             End If
@@ -595,7 +601,7 @@ Partial Friend Class Hlavni
                             ' excess.
                             ObjemNaUpravuPomerKG = ObjemNaUpravuCelkKG / ObjemNaUpravuCelkG
 
-                            If ObjemNaUpravuPomerKG > 1 Then
+                            If ObjemNaUpravuPomerKG > 1 AndAlso Not (ii1 = 2 AndAlso ii2 = PočetŘádků - 1 AndAlso jj1 = 2 AndAlso jj2 = PočetSloupcůX - 1 AndAlso kk1 = 2 AndAlso kk2 = PočetSloupcůZ - 1) Then
 
                             Else
 
