@@ -24,7 +24,7 @@ Partial Friend Class Hlavni
     Public chybaVZadavaniHodnot As Boolean = False
     Private akumulovanaVlhkost(15) As Double
     Private sorpceVlhkosti(15) As Double
-    Private graph As String = 3D
+    Private graph As String = "3D"
     ' The log: the worker writes it while the form's timer reads it, so it is kept as plain text
     ' (Mono's RichTextBox breaks when its text is read during a write from another thread).
     Public rtbReport As New Label
