@@ -198,6 +198,7 @@ Partial Class Hlavni
       ExcelApp = CreateObject("Excel.Application")
       WorkBook = ExcelApp.Workbooks.Add
     Else
+      ExcelApp = GetObject(, "Excel.Application")
       WorkBook = ExcelApp.Workbooks.Item(1)
     End If
 
@@ -275,7 +276,7 @@ Partial Class Hlavni
 
     ArPricPomVlhKzaM(14, 0) = "(kg/m2)"
     ArZmenaVlhkKrok(1, 0) = "Vlhkost:"
-    ArZmenaVlhkKrok(14, 0) = "=suma(a16:a27)"
+    ArZmenaVlhkKrok(14, 0) = "=suma(a17:a28)"
     For a = 1 To 12
       ArPricPomVlhKzaM(a, 0) = CelkovyPrirustekVlhkostiZaMesic(a)
       ArZmenaVlhkKrok(1 + a, 0) = ZmenaVlhkostiZaMesic(a)
@@ -288,12 +289,13 @@ Partial Class Hlavni
     WorkBook.Worksheets("TlakPáry").Range(WorkBook.Worksheets("TlakPáry").Cells(1, 1), WorkBook.Worksheets("TlakPáry").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = TlakPáry
     WorkBook.Worksheets("TlakSytéPáry").Range(WorkBook.Worksheets("TlakSytéPáry").Cells(1, 1), WorkBook.Worksheets("TlakSytéPáry").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = TlakSytéPáryArray
     WorkBook.Worksheets("Vlhkost").Range(WorkBook.Worksheets("Vlhkost").Cells(1, 1), WorkBook.Worksheets("Vlhkost").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = RoVlhkosti
-    WorkBook.Worksheets("Vlhkost").Range(WorkBook.Worksheets("Vlhkost").Cells(1, 1), WorkBook.Worksheets("Vlhkost").Cells(14, 1)) = ArPricPomVlhKzaM
-    WorkBook.Worksheets("Vlhkost").Range(WorkBook.Worksheets("Vlhkost").Cells(15, 1), WorkBook.Worksheets("Vlhkost").Cells(28, 1)) = ArZmenaVlhkKrok
+    WorkBook.Worksheets("Vlhkost").Range(WorkBook.Worksheets("Vlhkost").Cells(15, 1), WorkBook.Worksheets("Vlhkost").Cells(29, 1)) = ArZmenaVlhkKrok
+    WorkBook.Worksheets("Vlhkost").Range(WorkBook.Worksheets("Vlhkost").Cells(1, 1), WorkBook.Worksheets("Vlhkost").Cells(15, 1)) = ArPricPomVlhKzaM
 
     WorkBook.Worksheets("teplota").Range(WorkBook.Worksheets("teplota").Cells(1, 1), WorkBook.Worksheets("teplota").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = Teplota
     WorkBook.Worksheets("Materiál").Range(WorkBook.Worksheets("Materiál").Cells(1, 1), WorkBook.Worksheets("Materiál").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = Materiál
     WorkBook.Worksheets("Lambda").Range(WorkBook.Worksheets("Lambda").Cells(1, 1), WorkBook.Worksheets("Lambda").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = Lambda
+    WorkBook.Worksheets("SoučDifVodivosti").Range(WorkBook.Worksheets("SoučDifVodivosti").Cells(1, 1), WorkBook.Worksheets("SoučDifVodivosti").Cells(PočetŘádků + 1, PočetSloupcůZ + 1)) = SoučDifVodivosti
     WorkBook.SaveAs(fileName)
   End Sub
 

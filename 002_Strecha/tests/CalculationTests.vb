@@ -340,9 +340,13 @@ Public Class CalculationTests
                 Assert.True(File.Exists(Path.Combine(Folder("Excel"), "Rezy" & m & ".xls")), "Rezy" & m)
             Next
             ' The sheet of conductivities: the outer surface (1/Rse), the three layers, the inner surface (1/Rsi).
-            Dim lambda = File.ReadAllText(Path.Combine(Folder("Excel"), "Rezy1.xls")).Split({"[lambda]"}, StringSplitOptions.None)(1).Split("["c)(0)
-            Dim values = lambda.Split({vbLf, vbTab}, StringSplitOptions.RemoveEmptyEntries).Select(Function(v) v.Trim()).Where(Function(v) v <> "0").Distinct()
-            Assert.Equal({"25", "0.13", "0.037", "0.22", "10"}, values)
+            Dim xls = File.ReadAllText(Path.Combine(Folder("Excel"), "Rezy1.xls"))
+            Dim values = Function(sheet As String) xls.Split({"[" & sheet & "]"}, StringSplitOptions.None)(1).Split("["c)(0).
+                Split({vbLf, vbTab}, StringSplitOptions.RemoveEmptyEntries).Select(Function(v) v.Trim()).Where(Function(v) v <> "0").Distinct()
+            Assert.Equal({"25", "0.13", "0.037", "0.22", "10"}, values("lambda"))
+            ' The diffusion conductivities, and the year's sum under the monthly moisture changes.
+            Assert.NotEmpty(values("SoučDifVodivosti"))
+            Assert.Contains("=suma(a17:a28)", values("Vlhkost"))
             f.mnuExportExcel.PerformClick()
             Assert.False(f.mnuExportExcel.Checked)
             NoErrorReported()
