@@ -71,10 +71,11 @@ Partial Class Hlavni
         Do
             j = PočetŘádků - 1
 
-            ' The answer is converted to Integer, so non-numeric text throws. The default offered
-            ' is the last grid row, PočetŘádků - 1.
-            j = InputBox("i? PočetŘádků=" & PočetŘádků, _
+            ' The answer is converted to Integer; a cancelled or non-numeric answer ends the export.
+            ' The default offered is the last grid row, PočetŘádků - 1.
+            Dim odpovedJ As String = InputBox("i? PočetŘádků=" & PočetŘádků, _
                          "Rez rovnoběžný s povrchem kce", PočetŘádků - 1)
+            If Not Integer.TryParse(odpovedJ, j) Then Exit Sub
 
             oSheet(k) = xlBook.Worksheets.Add()
             oSheet(k).Name = "teplota" & j
