@@ -529,9 +529,9 @@ Partial Friend Class Hlavni
                 'definice chyby je rozdíl mezi deltaU_int a deltaU_Ext plus rozdíly v hodnotách kolem minima
                 absDeltaU = System.Math.Abs(Uint - Uext)
 
-                ' An infinite value here, for instance from a zero spacing, ends the iteration
-                ' with U as NaN and one more error counted.
-                If absDeltaU = Double.PositiveInfinity Then
+                ' An infinite or undefined value here, for instance from a zero spacing (both U
+                ' infinite), ends the iteration with U as NaN and one more error counted.
+                If absDeltaU = Double.PositiveInfinity OrElse Double.IsNaN(absDeltaU) Then
                     errorCounts += 1
                     U = Double.NaN
                     Exit Sub
