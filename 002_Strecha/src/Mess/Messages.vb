@@ -185,10 +185,10 @@ Module Messages
                       "uvažováno jako nestejnorodá vrstva)."
 
             msg(87) = "Dimenze výpočtu bilance vlhkosti: "
-            msg(88) = " (zateplení v příčných roštech bylo při výpočtu bilance vlhkosti uvažováno jako" & _
-                      " stejnorodá (kvazihomogenní) vrstva). "
             msg(88) = " (zateplení v příčných roštech bylo při výpočtu bilance vlhkosti " & _
                       "uvažováno jako nestejnorodá vrstva)."
+            msg(88) = " (zateplení v příčných roštech bylo při výpočtu bilance vlhkosti uvažováno jako" & _
+                      " stejnorodá (kvazihomogenní) vrstva). "
             msg(89) = "Nekondenzuje"
 
             msg(90) = "Při výpočtu byly uvažovány sorpční vlastnosti dřevěných prvků konstrukce" & _
