@@ -10,6 +10,7 @@ Public Class clsEmajl
     ''' </summary>
     Private WithEvents client As SmtpClient = New SmtpClient("smtp.seznam.cz", 25)
     Dim mailSent As Boolean = False
+    Private sendDone As New System.Threading.ManualResetEvent(False)
 
 
     Public Sub SendCompletedCallback(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
@@ -40,11 +41,13 @@ Public Class clsEmajl
         ' The userState can be any object that allows your callback 
         ' method to identify this send operation.
         ' For this example, the userToken is a string constant.
+        sendDone.Reset()
         client.SendAsync(message, token)
         Console.WriteLine("Sending message... press c to cancel mail. Press any other key to exit.")
         ' Any input line ends the wait, and the text read is not inspected.
         Console.ReadLine()
 
+        sendDone.WaitOne()
         message.Dispose()
         Console.WriteLine("Goodbye.")
     End Sub
@@ -61,5 +64,6 @@ Public Class clsEmajl
             Console.WriteLine("Message sent.")
             mailSent = True
         End If
+        sendDone.Set()
     End Sub
 End Class
