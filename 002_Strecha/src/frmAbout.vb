@@ -56,6 +56,8 @@ Public Class frmAbout
         grphx.DrawString(strTextTitel, ltrFont, brush, stringPosition)
 
         grphx.Dispose()
+        brush.Dispose()
+        ltrFont.Dispose()
 
         intCurrentGradientShift += intGradiantStep
         ' The shift bounces between -50 and 500. The equality tests only work because it starts at
@@ -85,13 +87,13 @@ Public Class frmAbout
             If IO.File.Exists(frmMain.helpfile) Then
                 Help.ShowHelp(Me, frmMain.helpfile)
             Else
-                ' The changed path stays in frmMain.helpfile for later clicks, and Replace changes
-                ' every "pdf" in the path, not only the extension.
-                frmMain.helpfile = frmMain.helpfile.Replace("pdf", "doc")
-                If IO.File.Exists(frmMain.helpfile) Then
-                    Help.ShowHelp(Me, frmMain.helpfile)
+                ' The fallback document has the same path with only the extension changed to .doc;
+                ' frmMain.helpfile itself is left as it is.
+                Dim docFile As String = IO.Path.ChangeExtension(frmMain.helpfile, "doc")
+                If IO.File.Exists(docFile) Then
+                    Help.ShowHelp(Me, docFile)
                 Else
-                    mbox(Mess.Messages.msg(151) & frmMain.helpfile & Mess.Messages.msg(152))
+                    mbox(Mess.Messages.msg(151) & docFile & Mess.Messages.msg(152))
                 End If
             End If
         Catch ex As Exception
