@@ -1,6 +1,8 @@
 Partial Public Class frmKlimaVnitrni
     Inherits System.Windows.Forms.Form
 
+    Private myTiVzduchOdvozeno As String = ""
+
     Public Class VlhTrida
         Private myShortName As Integer
         Private myLongName As String
@@ -76,9 +78,9 @@ Partial Public Class frmKlimaVnitrni
                 Return False
             End If
 
-            ' A typed air temperature is kept as is; only an empty field is derived from the
-            ' indoor temperature and heating method.
-            If txtTiVzduch.Text = "" Then
+            ' A typed air temperature is kept as is; an empty field, or one still holding the
+            ' derived value, is derived anew from the indoor temperature and heating method.
+            If txtTiVzduch.Text = "" OrElse txtTiVzduch.Text = myTiVzduchOdvozeno Then
                 If Me.txtTeplotaVnitrni.Text = "" Then
                     mbox("Nezadali jste návrhovou vnitřní teplotu.")
                     Return False
@@ -88,6 +90,7 @@ Partial Public Class frmKlimaVnitrni
                     Return False
                 End If
                 txtTiVzduch.Text = TiVzduch()
+                myTiVzduchOdvozeno = txtTiVzduch.Text
                 If Me.txtTiVzduch.Text = "" Then
                     mbox("Není definována návrhová  teplota vnitřního vzduchu.")
                     Return False
@@ -136,6 +139,7 @@ Partial Public Class frmKlimaVnitrni
     ''' </summary>
     Private Sub txtTiVzduch_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTiVzduch.Enter
         Me.txtTiVzduch.Text = TiVzduch()
+        myTiVzduchOdvozeno = Me.txtTiVzduch.Text
 
     End Sub
 

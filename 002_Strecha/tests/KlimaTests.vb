@@ -24,7 +24,8 @@ Public Class KlimaTests
     ''' The last step ends with Dokončit, or with Zrušit when cancel is set.
     ''' </summary>
     Private Shared Sub Wizard(ByVal f As frmProject, ByVal lokalita As String, ByVal exterier As String, ByVal trida As Integer,
-                              Optional ByVal cancel As Boolean = False, Optional ByVal venkovni As Action(Of frmKlimaVenkovni) = Nothing)
+                              Optional ByVal cancel As Boolean = False, Optional ByVal venkovni As Action(Of frmKlimaVenkovni) = Nothing,
+                              Optional ByVal vnitrni As Action(Of frmKlimaVnitrni) = Nothing)
         Program.WhenShown(Function(x) TypeOf x Is frmKlimaLokalita,
                   Sub(x)
                       f.frmKlimaLokalita1.cboLokalita.SelectedItem = lokalita
@@ -43,6 +44,7 @@ Public Class KlimaTests
                       d.txtVlhkostVnitrni.Text = "50"
                       d.cboZpusobVytapeni.SelectedItem = "Radiátory"
                       If trida > 0 Then d.cboVlhkostniTrida.SelectedIndex = trida - 1
+                      If vnitrni IsNot Nothing Then vnitrni(d)
                       If cancel Then d.btnCancel.PerformClick() Else d.btnOK.PerformClick()
                   End Sub)
         f.TabMain.SelectedTab = f.tabKlima
@@ -71,6 +73,13 @@ Public Class KlimaTests
                          {f.txtEko_Lokalita.Text, f.txtEko_Oblast.Text, f.txtEko_mnm.Text, f.txtEko_Tem.Text, f.txtEko_Exterier.Text, f.txtEkot_DelkaOtop.Text,
                           f.txtEkot_Ext.Text, f.txtEkot_Int.Text, f.txtEko_Vytapeni.Text, f.txtEko_RhTrida.Text, f.txtEko_RhInt.Text, f.txtEko_Ti_n.Text})
             Assert.Equal(Messages.msg(Messages.Menu.ZmenaQ), f.txtStav.Text)
+
+            ' The air temperature offered on entering its field follows a later indoor temperature.
+            Wizard(f, "Jihlava", Messages.msg(319), 0, vnitrni:=Sub(d)
+                                                                    d.ActiveControl = d.txtTiVzduch
+                                                                    d.txtTeplotaVnitrni.Text = "22"
+                                                                End Sub)
+            Assert.Equal("22,6", f.txtEkot_Int.Text)
         End Using
     End Sub
 
