@@ -86,9 +86,10 @@ Partial Public Class frmProject
         Next
 
         ' The worker thread starts as soon as the form is built and runs alongside the rest of the
-        ' form setup. It is not marked as a background thread, so if fillCollLokality is still
-        ' running after the form closes, it keeps the process alive.
+        ' form setup. It is marked as a background thread, so if fillCollLokality is still
+        ' running after the form closes, it does not keep the process alive.
         FillCollLokalityThread = New Thread(AddressOf fillCollLokality)
+        FillCollLokalityThread.IsBackground = True
         FillCollLokalityThread.Priority = ThreadPriority.Lowest
         FillCollLokalityThread.Name = "FillCollThread"
         FillCollLokalityThread.Start()
