@@ -38,8 +38,9 @@ Partial Public Class frmProject
                     If Me.txtKrRoztec.Text <= 0 Or Me.txtKrSirkaJedne.Text <= 0 Or Me.txtKrRoztec.Text <= 0 Then
                         SVC.mbox(Messages.msg(Messages.Valid.EmptyRoztecKrokvi))
                         Me.cboKrTloustkaIzolace.SelectedIndex = -1
-                        ' Returning skips writing the controls into the row. e.Cancel is not set,
-                        ' so the row change itself still happens.
+                        ' Returning skips writing the controls into the row. e.Cancel is set,
+                        ' so the row stays active and its edits are kept.
+                        e.Cancel = True
                         Return
                     Else
                         sirkaKrokve = CSng(Me.txtKrSirkaJedne.Text)
@@ -48,6 +49,7 @@ Partial Public Class frmProject
                 Catch ex As Exception
                     SVC.mbox(Messages.msg(Messages.Valid.EmptyRoztecKrokvi))
                     Me.cboKrTloustkaIzolace.SelectedIndex = -1
+                    e.Cancel = True
                     Exit Sub
                 End Try
 
@@ -57,6 +59,7 @@ Partial Public Class frmProject
                 Try
                     If Me.txtLatRoztecLati.Text <= 0 Or Me.txtLatSirkaJedne.Text <= 0 Or Me.txtLatRoztecLati.Text <= 0 Then
                         SVC.mbox(Messages.msg(Messages.Valid.EmptyRoztecLati))
+                        e.Cancel = True
                         Exit Sub
                     Else
                         sirkaLate = CSng(Me.txtLatSirkaJedne.Text)
@@ -65,6 +68,7 @@ Partial Public Class frmProject
 
                 Catch ex As Exception
                     SVC.mbox(Messages.msg(Messages.Valid.EmptyRoztecLati))
+                    e.Cancel = True
                     Exit Sub
                 End Try
 
@@ -231,7 +235,7 @@ Partial Public Class frmProject
             Exit Sub
         End If
         If PK_Project = "" Then SVC.mbox(Messages.msg(Messages.Valid.ProjektNelzeSmazat)) : Exit Sub
-        If SVC.mboxq(Messages.msg(Messages.Valid.SmazatProjektSOpravnenim) & txtProjektName.Text & Messages.msg(Messages.Valid.SmazatProjektOpravneno)) = DialogResult.No Then Exit Sub
+        If SVC.mboxq(Messages.msg(Messages.Valid.SmazatProjektSOpravnenim) & txtProjektName.Text & Messages.msg(Messages.Valid.SmazatProjektOpravneno)) <> DialogResult.Yes Then Exit Sub
 
         If SVC.mboxq(Messages.msg(Messages.Valid.VymazatAdresar)) = DialogResult.Yes Then
             If Directory.Exists(dataDir) Then
@@ -436,8 +440,8 @@ Partial Public Class frmProject
             If nlNUM(row.Cells("CISLO_VRSTVY").Value) >= dCisloVrstvy Then dCisloVrstvy = nlNUM(row.Cells("CISLO_VRSTVY").Value) + 1
 
         Next
-        ' After the loop, row is the last row in grd.Rows, which is taken to be the inserted one.
-        row.Cells("CISLO_VRSTVY").Value = dCisloVrstvy
+        ' The number is written to the inserted row.
+        e.Row.Cells("CISLO_VRSTVY").Value = dCisloVrstvy
         'zesezeni aby TRUE davalo uklada se uplne vse
 
 

@@ -353,9 +353,14 @@ Public Class ProjectTests
     Public Sub RaftersWithoutSpacingAreRefused()
         Using p As New Program
             Dim f = p.Project()
-            Program.AddLayer(f, "Krokve", "160", "0,13")
             Program.AddLayer(f, "OSB deska", "15", "0,13")
+            Program.AddLayer(f, "Krokve", "160", "0,13")
+            Dim rafters = f.grd.ActiveRow
+            Dim grid As DataGridView = f.grd
+            grid.CurrentCell = grid.Rows(0).Cells("Tloustka_Vrstvy")
             Assert.Equal(1, Program.Messages.Where(Function(m) m = Messages.msg(Messages.Valid.EmptyRoztecKrokvi)).Count())
+            ' The rafters stay the active row, so their spacing can still be filled in.
+            Assert.Same(rafters, f.grd.ActiveRow)
             f.txtProjektName.Text = "Bez rozteče"
             f.btnSaveProjekt.PerformClick()
             Assert.Equal(2, Program.Messages.Where(Function(m) m = Messages.msg(Messages.Valid.EmptyRoztecKrokvi)).Count())

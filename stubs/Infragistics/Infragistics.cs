@@ -104,7 +104,11 @@ namespace Infragistics.Win.UltraWinGrid
 	}
 
 	public class CellEventArgs : EventArgs { }
-	public class RowEventArgs : EventArgs { }
+	public class RowEventArgs : EventArgs
+	{
+		internal RowEventArgs(UltraGridRow row) { Row = row; }
+		public UltraGridRow Row { get; private set; }
+	}
 	public class BeforeColPosChangedEventArgs : CancelEventArgs { }
 
 	public class BeforeCellUpdateEventArgs : CancelEventArgs
@@ -257,21 +261,35 @@ namespace Infragistics.Win.UltraWinGrid
 		}
 
 		// Raises BeforeRowDeactivate for the row left (still the ActiveRow meanwhile) and
-		// AfterRowActivate for the row entered, once per change of the active row.
+		// AfterRowActivate for the row entered, once per change of the active row. When
+		// BeforeRowDeactivate cancels, the current cell goes back, so the row left stays active.
 		private void SyncActiveRow()
 		{
 			if (m_binding) return;
 			UltraGridRow now = CurrentGridRow();
 			if (now == m_active) return;
-			UltraGridRow old = m_active;
-			m_active = now;
-			if (old != null && old.m_row.DataGridView == this && BeforeRowDeactivate != null)
+			if (!LeaveActiveRow())
 			{
-				m_leaving = old;
-				try { BeforeRowDeactivate(this, new CancelEventArgs()); }
-				finally { m_leaving = null; }
+				DataGridViewCell c = CurrentCell;
+				m_binding = true;
+				try { CurrentCell = m_active.m_row.Cells[c != null ? c.ColumnIndex : FirstVisibleColumn()]; }
+				finally { m_binding = false; }
+				return;
 			}
+			m_active = now;
 			if (now != null && now == CurrentGridRow() && AfterRowActivate != null) AfterRowActivate(this, EventArgs.Empty);
+		}
+
+		// Asks BeforeRowDeactivate whether the active row may be left; false when it cancels.
+		private bool LeaveActiveRow()
+		{
+			UltraGridRow old = m_active;
+			if (old == null || old.m_row.DataGridView != this || BeforeRowDeactivate == null) return true;
+			CancelEventArgs a = new CancelEventArgs();
+			m_leaving = old;
+			try { BeforeRowDeactivate(this, a); }
+			finally { m_leaving = null; }
+			return !a.Cancel;
 		}
 
 		protected override void OnCurrentCellChanged(EventArgs e)
@@ -360,6 +378,7 @@ namespace Infragistics.Win.UltraWinGrid
 		{
 			if (!EndCellEdit()) return;
 			CommitRow();
+			if (!LeaveActiveRow()) return;
 			// A row added to the table reaches the grid as one new item (DataView.AddNew gives two
 			// grid rows under Mono).
 			DataTable table = BoundView().Table;
@@ -372,13 +391,14 @@ namespace Infragistics.Win.UltraWinGrid
 				if (drv != null && drv.Row == row) index = i;
 			}
 			if (index < 0) return;
+			m_active = null;
 			bool binding = m_binding;
 			m_binding = true;
 			try
 			{
 				if (column < 0 || !Columns[column].Visible) column = FirstVisibleColumn();
 				if (column >= 0) CurrentCell = base.Rows[index].Cells[column];
-				if (AfterRowInsert != null) AfterRowInsert(this, new RowEventArgs());
+				if (AfterRowInsert != null) AfterRowInsert(this, new RowEventArgs(Wrap(base.Rows[index])));
 			}
 			finally { m_binding = binding; }
 			SyncActiveRow();
