@@ -3007,6 +3007,7 @@ Partial Class frmProject
         Me.gbTepZtraty.ResumeLayout(False)
         Me.gbEkonPosouzeni.ResumeLayout(False)
         Me.grbExterier.ResumeLayout(False)
+        Me.grbInterier.ResumeLayout(False)
         Me.tabVypocet.ResumeLayout(False)
         Me.GroupBox2.ResumeLayout(False)
         Me.GroupBox3.ResumeLayout(False)
