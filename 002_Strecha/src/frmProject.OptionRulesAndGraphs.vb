@@ -20,11 +20,14 @@ Partial Public Class frmProject
         End If
         Dim tloustka As String = cboLatTloustka_Vrstvy.Text
         If tloustka = "" Then Exit Sub
-        For Each it In cboLatTloustka_Vrstvy.Items
-            ' Compares as numbers, so "120" and "120,0" match. Text that CDbl cannot convert
-            ' throws an InvalidCastException.
-            If CDbl(it.TEXT) = CDbl(tloustka) Then Valid = True : Exit For
-        Next
+        Dim tloustkaNum As Double
+        If Double.TryParse(tloustka, tloustkaNum) Then
+            For Each it In cboLatTloustka_Vrstvy.Items
+                ' Compares as numbers, so "120" and "120,0" match. Typed text that is not a
+                ' number matches no item.
+                If CDbl(it.TEXT) = tloustkaNum Then Valid = True : Exit For
+            Next
+        End If
 
         ' With an empty thickness list there is nothing to check against, so no warning is shown.
         If Valid = False And cboLatTloustka_Vrstvy.Items.Count <> 0 Then
