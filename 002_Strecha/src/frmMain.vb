@@ -285,8 +285,8 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' helpfile keeps the .doc path after the fallback, so later clicks check that path first.
-    ''' Replace changes every "pdf" in the whole path.
+    ''' The fallback document has the same path with only the extension changed to .doc;
+    ''' helpfile itself is left as it is.
     ''' </summary>
     Private Sub mnuHelp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp1.Click
         Try
@@ -294,11 +294,11 @@ Public Class frmMain
             If File.Exists(helpfile) Then
                 Help.ShowHelp(Me, helpfile)
             Else
-                helpfile = helpfile.Replace("pdf", "doc")
-                If File.Exists(helpfile) Then
-                    Help.ShowHelp(Me, helpfile)
+                Dim docFile As String = Path.ChangeExtension(helpfile, "doc")
+                If File.Exists(docFile) Then
+                    Help.ShowHelp(Me, docFile)
                 Else
-                    mbox(msg(151) & helpfile & msg(152))
+                    mbox(msg(151) & docFile & msg(152))
                 End If
             End If
         Catch ex As Exception
