@@ -28,6 +28,7 @@ Partial Class Hlavni
             xlBook = appExcel.Workbooks.Add
 
         Else
+            appExcel = GetObject(, "Excel.Application")
             xlBook = appExcel.Workbooks.Item(1)
 
         End If
