@@ -238,16 +238,19 @@ namespace DBE
 					case enProvider.ODBC:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
 					case enProvider.ACCESS:
 						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
 				}
@@ -406,16 +409,19 @@ namespace DBE
 					case enProvider.ODBC:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc.Fill(ds_,dataTable_);
 						break;
 					case enProvider.ACCESS:
 						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterAccess.Fill(ds_,dataTable_);
 						break;
 					default:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc1.Fill(ds_,dataTable_);
 						break;
 
@@ -452,16 +458,19 @@ namespace DBE
 					case enProvider.ODBC:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc.Fill(dt_);
 						break;
 					case enProvider.ACCESS:
 						System.Data.OleDb.OleDbDataAdapter dataAdapterAccess = new System.Data.OleDb.OleDbDataAdapter(sql_, (System.Data.OleDb.OleDbConnection)m_Connection);
 						dataAdapter = dataAdapterAccess;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterAccess.Fill(dt_);
 						break;
 					default:
 						System.Data.Odbc.OdbcDataAdapter dataAdapterOdbc1 = new System.Data.Odbc.OdbcDataAdapter(sql_, (System.Data.Odbc.OdbcConnection)m_Connection);
 						dataAdapter = dataAdapterOdbc1;
+						if(Transaction) dataAdapter.SelectCommand.Transaction = m_Trans;
 						dataAdapterOdbc1.Fill(dt_);
 						break;
 				}
@@ -480,6 +489,9 @@ namespace DBE
 		/// </summary>
 		public bool SaveChangesInTable(DataTable dt_, IDbDataAdapter da_)
 		{
+			// The generated commands take the transaction of the select command.
+			if(Transaction && da_.SelectCommand != null)
+				da_.SelectCommand.Transaction = m_Trans;
 			try
 			{
 				switch (Provider)

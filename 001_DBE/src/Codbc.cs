@@ -339,6 +339,7 @@ namespace DBE
         {
             // The command builder attaches itself to the adapter and creates insert, update and
             // delete commands from its SELECT. The variable itself is not used again.
+            if (Transaction && da_.SelectCommand != null) da_.SelectCommand.Transaction = m_ODbcTrans;
             OdbcCommandBuilder builder = new OdbcCommandBuilder(da_);
             DataTable exportTable = dt_.GetChanges();
 
