@@ -986,7 +986,9 @@ namespace DBE
 			System.Data.IDbDataParameter par;
 			switch (Provider)
 			{
+				// The other providers go through ODBC too, with the key bound to the one "?".
 				case enProvider.ODBC:
+				default:
 					par = GetDataParameter(col);
 					par.ParameterName = PrimaryKey_;
 					par.SourceColumn = PrimaryKey_;
@@ -1011,15 +1013,6 @@ namespace DBE
 					par.DbType = this.GetDBTypeFormColumnType(col);
 					cmd.Parameters.Add(par);
 					whereString = PrimaryKey_ + " = :" + PrimaryKey_;
-					break;
-				// For this provider the key parameter is bound to the single "?" marker.
-				default:
-					par = GetDataParameter(col);
-					par.ParameterName = PrimaryKey_;
-					par.SourceColumn = PrimaryKey_;
-					par.DbType = this.GetDBTypeFormColumnType(col);
-					cmd.Parameters.Add(par);
-					whereString = PrimaryKey_ + " = ?";
 					break;
 			}
 
