@@ -448,7 +448,7 @@ Partial Public Class MaterialyDataSet
                 Me.tableVersion.InitVars
             End If
         End If
-        Me.relationProjekt_Projekt_Vrstvy = Me.Relations("")
+        Me.relationProjekt_Projekt_Vrstvy = Me.Relations("Projekt_Projekt_Vrstvy")
     End Sub
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -483,7 +483,7 @@ Partial Public Class MaterialyDataSet
         MyBase.Tables.Add(Me.tableProjekt_Vrstvy)
         Me.tableVersion = New VersionDataTable
         MyBase.Tables.Add(Me.tableVersion)
-        Me.relationProjekt_Projekt_Vrstvy = New Global.System.Data.DataRelation("", New Global.System.Data.DataColumn() {Me.tableProjekt.PK_ProjektColumn}, New Global.System.Data.DataColumn() {Me.tableProjekt_Vrstvy.Fk_projektColumn}, false)
+        Me.relationProjekt_Projekt_Vrstvy = New Global.System.Data.DataRelation("Projekt_Projekt_Vrstvy", New Global.System.Data.DataColumn() {Me.tableProjekt.PK_ProjektColumn}, New Global.System.Data.DataColumn() {Me.tableProjekt_Vrstvy.Fk_projektColumn}, false)
         Me.Relations.Add(Me.relationProjekt_Projekt_Vrstvy)
     End Sub
     

@@ -132,10 +132,10 @@ Partial Public Class MaterialyDataSet
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Function GetProjekt_VrstvyRows() As Projekt_VrstvyRow()
-            If (Me.Table.ChildRelations("") Is Nothing) Then
+            If (Me.Table.ChildRelations("Projekt_Projekt_Vrstvy") Is Nothing) Then
                 Return New Projekt_VrstvyRow(-1) {}
             Else
-                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("")),Projekt_VrstvyRow())
+                Return CType(MyBase.GetChildRows(Me.Table.ChildRelations("Projekt_Projekt_Vrstvy")),Projekt_VrstvyRow())
             End If
         End Function
     End Class
