@@ -45,9 +45,13 @@ Module DAOServices
 
         'pridani/doplneni struktur novych tabulek
         For Each sTdf In s.TableDefs
+            Dim bNew As Boolean = False
             Try
                 tTdf = t.TableDefs(sTdf.Name)
             Catch ex As Exception
+                ' A table missing from the target is made new, with all the source's fields.
+                tTdf = t.CreateTableDef(sTdf.Name)
+                bNew = True
             End Try
 
             ' Only fields missing from the target are appended; existing fields keep their type
@@ -62,6 +66,7 @@ Module DAOServices
                     tTdf.Fields.Append(tNewFld)
                 End Try
             Next
+            If bNew Then t.TableDefs.Append(tTdf)
         Next
 
         t.Close()

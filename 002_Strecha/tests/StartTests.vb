@@ -41,19 +41,21 @@ Public Class StartTests
     <Fact>
     Public Sub AFirstStartUpgradesAnOlderProjectFile()
         Using p As New Program
-            ' A project file of an older version: one column fewer, with a project in it.
+            ' A project file of an older version: one column and one table fewer, with a project in it.
             Directory.CreateDirectory(Application.LocalUserAppDataPath)
             Dim projekty As String = Path.Combine(Application.LocalUserAppDataPath, "Projekty.mdb")
             File.Copy(Path.Combine(Application.StartupPath, "../lang/Cesky/UrsaProjekty.mdb"), projekty)
             Dim db As New DBE.CUniAdo(DBE.CUniAdo.enProvider.ODBC, "Driver=" & Application.StartupPath & "/libjetodbc.so;Database=" & projekty)
             db.Connect()
             Assert.True(db.ExecuteNonQuery("ALTER TABLE Projekt DROP COLUMN Vypocet_U"))
+            Assert.True(db.ExecuteNonQuery("DROP TABLE Klima_VypoctoveHodnoty"))
             db.ExecuteNonQuery("INSERT INTO Projekt (Nazev_projektu) VALUES ('Starý')")
             db.DisConnect()
             p.Main()
             Assert.Contains(Program.Messages, Function(m) m.Contains("byla úspěšně aktualizována"))
             Assert.Equal("1", Sql("SELECT COUNT(*) FROM Projekt WHERE Nazev_projektu = ?", "Starý"))
             Assert.Equal("0", Sql("SELECT COUNT(Vypocet_U) FROM Projekt"))
+            Assert.Equal("0", Sql("SELECT COUNT(t_ext) FROM Klima_VypoctoveHodnoty"))
         End Using
     End Sub
 

@@ -56,6 +56,16 @@ namespace DAO
 			m_Connection.Close();
 		}
 
+		/// <summary>
+		/// A new table, made in the file by TableDefs.Append with the fields appended to it before.
+		/// </summary>
+		public TableDef CreateTableDef(object Name)
+		{
+			TableDef t = new TableDef(this, Name.ToString(), Name.ToString(), "");
+			t.NewFields = new List<Field>();
+			return t;
+		}
+
 		internal void Execute(string sql, params object[] values)
 		{
 			using(OdbcCommand cmd = new OdbcCommand(sql, m_Connection))
@@ -123,6 +133,14 @@ namespace DAO
 				db.Execute("DROP TABLE " + Jet.Quote(t.Name));
 		}
 
+		public void Append(object Object)
+		{
+			TableDef t = (TableDef)Object;
+			List<string> columns = t.NewFields.ConvertAll(f => Jet.Quote(f.Name) + " " + Jet.SqlType(f.Type, f.Size));
+			db.Execute("CREATE TABLE " + Jet.Quote(t.Name) + " (" + string.Join(", ", columns) + ")");
+			t.NewFields = null;
+		}
+
 		public IEnumerator GetEnumerator()
 		{
 			return List().GetEnumerator();
@@ -147,6 +165,7 @@ namespace DAO
 	public class TableDef
 	{
 		internal Database db;
+		internal List<Field> NewFields;
 		private string m_Name, m_ForeignName, m_Connect;
 		private Fields m_Fields;
 
@@ -227,11 +246,16 @@ namespace DAO
 		}
 
 		/// <summary>
-		/// Adds the column to the table.
+		/// Adds the column to the table, or to the new table's list until it is appended.
 		/// </summary>
 		public void Append(object Object)
 		{
 			Field f = (Field)Object;
+			if(table.NewFields != null)
+			{
+				table.NewFields.Add(f);
+				return;
+			}
 			table.db.Execute("ALTER TABLE " + Jet.Quote(table.Name) + " ADD COLUMN " + Jet.Quote(f.Name) + " " + Jet.SqlType(f.Type, f.Size));
 		}
 
