@@ -121,8 +121,8 @@ Module DAOServices
                     tdfLinked = dbs.TableDefs(strTbl)
 
                     With tdfLinked
-                        ' The new connect string holds only the database path, with no password.
-                        .Connect = ";Database=" & strPath
+                        ' The new connect string holds the password before the database path.
+                        .Connect = "; pwd=DB_PASSWORD;Database=" & strPath
                         .RefreshLink()
                         colLinks.Remove(.Name)
                     End With
@@ -193,9 +193,9 @@ NextLink:
         ' and takes out anything before the final path\db.
 
         If Microsoft.VisualBasic.Left$(strIn, 4) <> "ODBC" Then
-            ' The "DATABASE=" match is case-sensitive. For ";DATABASE=C:\a.mdb" InStr gives 2,
+            ' The "DATABASE=" match ignores case. For ";DATABASE=C:\a.mdb" InStr gives 2,
             ' plus 8 is 10, Len is 18, so the rightmost 8 characters, "C:\a.mdb", are returned.
-            fParsePath = Microsoft.VisualBasic.Right$(strIn, Len(strIn) - (InStr(1, strIn, "DATABASE=", vbBinaryCompare) + 8))
+            fParsePath = Microsoft.VisualBasic.Right$(strIn, Len(strIn) - (InStr(1, strIn, "DATABASE=", vbTextCompare) + 8))
         Else
             fParsePath = strIn
         End If
