@@ -660,6 +660,7 @@ jump4:
                     If (KondenzátZaMěsícNetto13788(i) <= 0 Or MyMath.Order(KondenzátZaMěsícNetto13788(i)) < MyMath.Order(chybaVlhkosti)) And i = prvniMesicVypoctu Then
 
                         prvniMesicVypoctu = prvniMesicVypoctu + 1
+                        If prvniMesicVypoctu = 13 Then prvniMesicVypoctu = 1
                         ' Stepping poradi13788 back makes the next month overwrite the dropped
                         ' slot.
                         poradi13788 = poradi13788 - 1
@@ -709,6 +710,7 @@ jump4:
 
             ' The next year resumes after the last month; poradi13788 keeps counting across years.
             i = i + 1
+            If i = 13 Then i = 1
             poradi13788 = poradi13788 + 1
         Next j
 
