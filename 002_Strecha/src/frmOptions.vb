@@ -392,7 +392,7 @@ Public Class frmOptions
         'omezeni aby se nedaly nastavit neplatne parametry. Nezobrazit form dokud se to nenastavi
         If Not ValidateMoznosti() Then ErrorMessages()
 
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
     End Sub
 
