@@ -295,7 +295,7 @@ Partial Public Class frmProject
             EnableDisbaleTAB(-1)
         End If
 
-        Me.UpdateTloustkamaterialuCBOvGridu(ClassUF.nlTXT(row_("fk_material")))
+        Me.UpdateTloustkamaterialuCBOvGridu(If(IsNothing(row_), "", ClassUF.nlTXT(row_("fk_material"))))
         Me.cboLatTloustka_Vrstvy.Items.Clear()
         Me.cboKrTloustkaIzolace.Items.Clear()
         ctrl.OnDataGridPosChanged(grd)
