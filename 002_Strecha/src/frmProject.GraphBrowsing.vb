@@ -36,9 +36,9 @@ Partial Public Class frmProject
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         ' After a browse handler clears the box and finds no file, a repaint of the form puts back
-        ' the last animation frame rather than leaving the section chart empty.
-        If (Me.pbGrafRezy.Image Is Nothing) Then
-            Me.pbGrafRezy.Image = Me.img
+        ' a copy of the last animation frame rather than leaving the section chart empty.
+        If (Me.pbGrafRezy.Image Is Nothing) AndAlso Not Me.img Is Nothing Then
+            Me.pbGrafRezy.Image = New Bitmap(Me.img)
         End If
     End Sub
 
@@ -62,10 +62,12 @@ Partial Public Class frmProject
         Try
             If System.IO.File.Exists(Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png") Then
                 ' The new frame is loaded before the old one is disposed, so the box never shows
-                ' an empty frame between ticks. Me.img is kept so OnPaint can restore it.
+                ' an empty frame between ticks. The box shows a copy, so Me.img, kept for OnPaint
+                ' to restore, is never the image that a browse handler disposes.
+                If Not Me.img Is Nothing Then Me.img.Dispose()
                 Me.img = Me.img.FromFile((Me.dataDir & "\" & Me.grafRezy & Me.mesic & ".png").Replace("\", "/"))
                 If Not Me.pbGrafRezy.Image Is Nothing Then Me.pbGrafRezy.Image.Dispose()
-                Me.pbGrafRezy.Image = Me.img
+                Me.pbGrafRezy.Image = New Bitmap(Me.img)
                 Me.pbGrafRezy.Refresh()
                 Me.pbGrafRezy.Visible = True
             End If

@@ -184,6 +184,17 @@ Public Class CalculationTests
             Dim animated = Month(f.pbGrafRezy, dir, "TeplotaRez")
             Assert.NotEqual(0, animated)
             Assert.NotEqual(shown, animated)
+            ' A browse that finds no file leaves the form to put the last frame back.
+            Dim hidden As String = Directory.CreateDirectory(Path.Combine(dir, "skryte")).FullName
+            For Each png In Directory.GetFiles(dir, "TeplotaRez*.png")
+                File.Move(png, Path.Combine(hidden, Path.GetFileName(png)))
+            Next
+            f.btnProchazetTeplotu.PerformClick()
+            Assert.Contains(Messages.msg(139), Program.Messages)
+            Program.Messages.Clear()
+            Using b As New Drawing.Bitmap(Path.Combine(hidden, "TeplotaRez" & animated & ".png"))
+                Assert.True(Shows(f.pbGrafRezy, b))
+            End Using
 
             f.btnProchazetTlak.PerformClick()
             Assert.NotEqual(0, Month(f.pbGrafRezy, dir, "RhRez"))
