@@ -123,9 +123,12 @@ Partial Class Hlavni
         ' Annuity payment A = P * r(1+r)^n / ((1+r)^n - 1).
         Dim CeluSkutecneZaplaceno As Double = UverVeVysce * Urok * (1 + Urok) ^ CeluDobaUveruVRokech / ((1 + Urok) ^ CeluDobaUveruVRokech - 1)
 
-        ' With no loan the payment is forced to zero, so a zero rate cannot leave 0/0 here.
+        ' With no loan the payment is forced to zero; at a zero rate the loan is repaid in equal
+        ' parts, so neither leaves 0/0 here.
         If UverVeVysce = 0 Then
             CeluSkutecneZaplaceno = 0
+        ElseIf Urok = 0 Then
+            CeluSkutecneZaplaceno = UverVeVysce / CeluDobaUveruVRokech
         End If
 
         ' With v = 1/(1+Diskont), this and the next line multiply the payment by (v^n - 1)/(v - 1)
@@ -139,17 +142,18 @@ Partial Class Hlavni
         soucasnaHodnotaNakladu(0) = Investice(Plocha_Strechy, PocetVrstev) - UverVeVysce + CeluSkutecneZaplaceno
 
         Dim i As Integer
+        Me.soucasnaHodnotaNakladuNaUdrzbu = 0
 
         For i = 1 To zivotnost
 
             ' Cumulative: each year adds heat cost grown by rocniRustTepla and maintenance grown
             ' by inflace, both discounted to year 0.
             soucasnaHodnotaNakladu(i) = soucasnaHodnotaNakladu(i - 1) + rocniNaklady * ((1 + rocniRustTepla) / (1 + Diskont)) ^ (i) + Udrzba * ((1 + inflace) / (1 + Diskont)) ^ (i)
+            ' The maintenance share sums the same grown, discounted terms as the total.
+            Me.soucasnaHodnotaNakladuNaUdrzbu += Udrzba * ((1 + inflace) / (1 + Diskont)) ^ (i)
         Next
 
         Me.soucasnaHodnotaNakladuNaFinancovani = CeluSkutecneZaplaceno - UverVeVysce
-        ' Udrzba times years, without growth or discounting.
-        Me.soucasnaHodnotaNakladuNaUdrzbu = Udrzba * zivotnost
         ' The heat share is what remains of the final total after investment, financing and
         ' maintenance.
         Me.soucasnaHodnotaNakladuNaTeplo = soucasnaHodnotaNakladu(zivotnost) - Investice(Plocha_Strechy, PocetVrstev) - Me.soucasnaHodnotaNakladuNaFinancovani - Me.soucasnaHodnotaNakladuNaUdrzbu

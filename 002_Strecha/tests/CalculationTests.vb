@@ -307,7 +307,12 @@ Public Class CalculationTests
     Public Sub EconomicsChartAddsAnotherProject()
         Using p As New Program
             Dim f = Roof(p, "Porovnání")
+            ' A loan at the default zero rate, repaid in equal parts.
+            f.txtEko_Uver.Text = "10"
+            f.txtEko_DobaSplatnostiUveru.Text = "10"
             Calculate(f, f.btnpreCalc)
+            Dim costs As String = File.ReadAllText(Path.Combine(Folder("Porovnání"), "Naklady.dat"))
+            Assert.DoesNotContain("NaN", costs)
             p.Main().mnuNew.PerformClick()
             Dim g = Roof(p, "Silnější", "200")
             Calculate(g, g.btnpreCalc)
