@@ -366,9 +366,9 @@ Module SVC
     End Sub
 
 
-    Public Function GetINILong(ByRef Section_ As String, ByRef Key_ As String) As String
+    Public Function GetINILong(ByRef Section_ As String, ByRef Key_ As String, ByRef INIFile As String) As String
         ' A missing key gives 0, and the integer is returned as its string form.
-        Return GetPrivateProfileInt(Section_, Key_, 0, Nothing)
+        Return GetPrivateProfileInt(Section_, Key_, 0, INIFile)
     End Function
 
     Public Function GetINIBool(ByRef Section_ As String, ByRef Key_ As String, IniFile As String) As Boolean
