@@ -160,12 +160,12 @@ Partial Public Class frmProject
                     frmKlimaVenkovni1.cboOblast.Items.Add(KlimaOblast(0))
                 End If
             Next
+            ' Defaults to the first locality and the second temperature band.
+            frmKlimaLokalita1.cboLokalita.SelectedIndex = 0
+            frmKlimaLokalita1.cboTem.SelectedIndex = 1
         Catch ex As Exception
             SVC.gShowError(ex, "")
         End Try
-        ' Defaults to the first locality and the second temperature band.
-        frmKlimaLokalita1.cboLokalita.SelectedIndex = 0
-        frmKlimaLokalita1.cboTem.SelectedIndex = 1
         frmKlimaLokalita1.Enabled = True
     End Sub
 
