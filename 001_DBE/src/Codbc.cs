@@ -279,9 +279,9 @@ namespace DBE
                 {
                     cmd.Transaction = m_ODbcTrans;
                 }
-                // A query with no rows gives null from ExecuteScalar, and ToString then throws.
-                // That lands in the catch, so no rows and a real error both return "".
-                return cmd.ExecuteScalar().ToString();
+                // A query with no rows gives null from ExecuteScalar, and Convert.ToString turns
+                // it into "" without an error, so an open transaction is kept.
+                return Convert.ToString(cmd.ExecuteScalar());
             }
             catch (Exception ex)
             {
