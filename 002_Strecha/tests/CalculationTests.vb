@@ -184,6 +184,17 @@ Public Class CalculationTests
             Dim animated = Month(f.pbGrafRezy, dir, "TeplotaRez")
             Assert.NotEqual(0, animated)
             Assert.NotEqual(shown, animated)
+            ' A browse that finds no file leaves the form to put the last frame back.
+            Dim hidden As String = Directory.CreateDirectory(Path.Combine(dir, "skryte")).FullName
+            For Each png In Directory.GetFiles(dir, "TeplotaRez*.png")
+                File.Move(png, Path.Combine(hidden, Path.GetFileName(png)))
+            Next
+            f.btnProchazetTeplotu.PerformClick()
+            Assert.Contains(Messages.msg(139), Program.Messages)
+            Program.Messages.Clear()
+            Using b As New Drawing.Bitmap(Path.Combine(hidden, "TeplotaRez" & animated & ".png"))
+                Assert.True(Shows(f.pbGrafRezy, b))
+            End Using
 
             f.btnProchazetTlak.PerformClick()
             Assert.NotEqual(0, Month(f.pbGrafRezy, dir, "RhRez"))
@@ -296,7 +307,12 @@ Public Class CalculationTests
     Public Sub EconomicsChartAddsAnotherProject()
         Using p As New Program
             Dim f = Roof(p, "Porovnání")
+            ' A loan at the default zero rate, repaid in equal parts.
+            f.txtEko_Uver.Text = "10"
+            f.txtEko_DobaSplatnostiUveru.Text = "10"
             Calculate(f, f.btnpreCalc)
+            Dim costs As String = File.ReadAllText(Path.Combine(Folder("Porovnání"), "Naklady.dat"))
+            Assert.DoesNotContain("NaN", costs)
             p.Main().mnuNew.PerformClick()
             Dim g = Roof(p, "Silnější", "200")
             Calculate(g, g.btnpreCalc)
