@@ -147,10 +147,10 @@ Partial Class Hlavni
         For i = 1 To zivotnost
 
             ' Cumulative: each year adds heat cost grown by rocniRustTepla and maintenance grown
-            ' by inflace, both discounted to year 0.
-            soucasnaHodnotaNakladu(i) = soucasnaHodnotaNakladu(i - 1) + rocniNaklady * ((1 + rocniRustTepla) / (1 + Diskont)) ^ (i) + Udrzba * ((1 + inflace) / (1 + Diskont)) ^ (i)
-            ' The maintenance share sums the same grown, discounted terms as the total.
-            Me.soucasnaHodnotaNakladuNaUdrzbu += Udrzba * ((1 + inflace) / (1 + Diskont)) ^ (i)
+            ' by inflace, both discounted to year 0. The maintenance share sums the same terms.
+            Dim udrzbaRoku As Double = Udrzba * ((1 + inflace) / (1 + Diskont)) ^ (i)
+            soucasnaHodnotaNakladu(i) = soucasnaHodnotaNakladu(i - 1) + rocniNaklady * ((1 + rocniRustTepla) / (1 + Diskont)) ^ (i) + udrzbaRoku
+            Me.soucasnaHodnotaNakladuNaUdrzbu += udrzbaRoku
         Next
 
         Me.soucasnaHodnotaNakladuNaFinancovani = CeluSkutecneZaplaceno - UverVeVysce
