@@ -315,7 +315,7 @@ namespace DBE
 
         /// <summary>
         /// For ACCESS every '.' becomes ','. For example "12.50" gives "12,50". Any other provider
-        /// falls outside the switch and gets "", not the input.
+        /// gets the price as it is.
         /// </summary>
         public static string GetPriceByProvider(string price, CPublicVaiables.enProvider DBprovider)
         {
@@ -333,6 +333,9 @@ namespace DBE
                         else
                             txt += ch.ToString();
                     }
+                    break;
+                default:
+                    txt = price;
                     break;
             }
             return txt;
