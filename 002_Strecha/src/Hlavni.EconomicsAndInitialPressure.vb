@@ -131,11 +131,15 @@ Partial Class Hlavni
             CeluSkutecneZaplaceno = UverVeVysce / CeluDobaUveruVRokech
         End If
 
-        ' With v = 1/(1+Diskont), this and the next line multiply the payment by (v^n - 1)/(v - 1)
-        ' = 1 + v + ... + v^(n-1). For d = 0.05 and n = 2 that is 1.952. Diskont must be nonzero,
-        ' because zero gives 0/0.
-        CeluSkutecneZaplaceno *= ((1 / (1 + Diskont)) ^ CeluDobaUveruVRokech - 1)
-        CeluSkutecneZaplaceno /= (1 / (1 + Diskont) - 1)
+        ' With v = 1/(1+Diskont), the payment is multiplied by (v^n - 1)/(v - 1)
+        ' = 1 + v + ... + v^(n-1). For d = 0.05 and n = 2 that is 1.952. With no discount v = 1,
+        ' and the sum is n.
+        If Diskont = 0 Then
+            CeluSkutecneZaplaceno *= CeluDobaUveruVRokech
+        Else
+            CeluSkutecneZaplaceno *= ((1 / (1 + Diskont)) ^ CeluDobaUveruVRokech - 1)
+            CeluSkutecneZaplaceno /= (1 / (1 + Diskont) - 1)
+        End If
 
         ' Year 0 is the investment minus the part paid from the loan, plus the present value of
         ' the repayments.

@@ -315,7 +315,10 @@ Public Class CalculationTests
             Assert.DoesNotContain("NaN", costs)
             p.Main().mnuNew.PerformClick()
             Dim g = Roof(p, "Silnější", "200")
+            ' No discount: the repayments are summed as they are.
+            g.txtEko_Diskont.Text = "0"
             Calculate(g, g.btnpreCalc)
+            Assert.DoesNotContain("NaN", File.ReadAllText(Path.Combine(Folder("Silnější"), "Naklady.dat")))
             g.Close()
             ' Mono leaves the other window minimized: the user maximizes it again.
             f.WindowState = FormWindowState.Maximized
